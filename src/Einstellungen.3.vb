@@ -1,0 +1,245 @@
+Partial Public Class Einstellungen
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Fills every page of the dialog. Office, court, municipality and fee data come from the
+    ''' opened case data (CuFASVerfahren); print positions, the advance fee and user preferences
+    ''' come from the per-user registry.
+    ''' </summary>
+    Private Sub Einstellungen_Load (ByVal sender As System.Object,ByVal e As System.EventArgs) Handles MyBase.Load
+        lblAmtsdaten28.Text = "* Pflichtangabe   ** inkl. Bezeichnung der Körperschaft, z.B." & Chr(132) & "Stadt Köln" & Chr(147)
+
+        tabEinstellungen.BackColor = Color.Transparent
+
+        ' A differing file with a licence of its own keeps the warning hidden at first; the tab
+        ' change handler shows it only on the pages holding file data. A locked file shows it from
+        ' the start on every page.
+        If gblnAbweichung And Not gblnSperren Then
+            lblWarnung.Text = "ACHTUNG: Die hier angezeigten Einstellungen wurden aus der geöffneten Datei übernommen. Mit »OK« werden sie dauerhaft gespeichert."
+            lblWarnung.Visible = False
+        ElseIf gblnSperren Then
+            lblWarnung.Text = "ACHTUNG: Die hier angezeigten Einstellungen wurden aus der geöffneten Datei übernommen, die mit einer fremden Lizenz erstellt wurde. Speichern ist nicht möglich."
+            lblWarnung.Visible = True
+        Else
+            lblWarnung.Visible = False
+        End If
+        ' A locked file cannot be saved, so OK is disabled and the licence district from the file
+        ' replaces the licence selection.
+        If gblnSperren Then
+            buttonOK.Enabled = False
+            boxLizenz.Visible  = False
+            boxLizenzAlternativ.Visible  = True
+            txtLizenzAlternativ.Text = CuFASVerfahren.Amtsdaten.Bezirk
+        End If
+
+        ' Must run before the licence choice checkbox is enabled or disabled at the end of this
+        ' method, which depends on the number of listed licences.
+        FuelleLizenzListe()
+
+        ' Allgemein
+        txtBenutzer.Text = Environment.UserName
+
+        ' Formulardruck
+        txtXWertNummer.Text = FormatiereBetrag(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "XNummer", StandardXWertNummer))
+        ' Each print position comes from the registry. The Standard constant applies when the
+        ' value name is missing, and GetValue returns Nothing when the key itself does not exist.
+        txtYWertNummer.Text = FormatiereBetrag(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "YNummer", StandardYWertNummer))
+        txtBreiteNummer.Text = FormatiereBetrag(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "BNummer", StandardBreiteNummer))
+        txtHoeheNummer.Text = FormatiereBetrag(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "HNummer", StandardHoeheNummer))
+        txtXWertAdresse.Text = FormatiereBetrag(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "XAdresse", StandardXWertAdresse))
+        txtYWertAdresse.Text = FormatiereBetrag(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "YAdresse", StandardYWertAdresse))
+        txtBreiteAdresse.Text = FormatiereBetrag(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "BAdresse", StandardBreiteAdresse))
+        txtHoeheAdresse.Text = FormatiereBetrag(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "HAdresse", StandardHoeheAdresse))
+        txtXWertAbsender.Text = FormatiereBetrag(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "XAbsender", StandardXWertAbsender))
+        txtYWertAbsender.Text = FormatiereBetrag(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "YAbsender", StandardYWertAbsender))
+        txtBreiteAbsender.Text = FormatiereBetrag(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "BAbsender", StandardBreiteAbsender))
+        txtHoeheAbsender.Text = FormatiereBetrag(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "HAbsender", StandardHoeheAbsender))
+
+        ' Vorbereitung zur Datenübernahme  >>> erst prüfen, dann vorbelegen
+        If CuFASVerfahren.Amtsdaten.Schiedsperson.Anrede = PersonAnrede.Frau Then
+            ' Only the Frau case is set here; for any other salutation the radio button checked in
+            ' the designer stays in effect.
+            radioSchiedsfrau.Checked = True
+        End If
+        If CuFASVerfahren.Amtsdaten.Schiedsperson.Mediator = True Then
+            checkMediator.Checked = True
+        Else
+            checkMediator.Checked = False
+        End If
+        txtSchiedsmannVorname.Text = CuFASVerfahren.Amtsdaten.Schiedsperson.Vorname
+        txtSchiedsmannName.Text = CuFASVerfahren.Amtsdaten.Schiedsperson.Name
+        txtSchiedsmannStrasse.Text = CuFASVerfahren.Amtsdaten.Schiedsperson.Adresse.Strasse
+        txtSchiedsmannZusatz.Text = CuFASVerfahren.Amtsdaten.Schiedsperson.Adresse.Adresszusatz
+        txtSchiedsmannPLZ.Text = CuFASVerfahren.Amtsdaten.Schiedsperson.Adresse.PLZ
+        txtSchiedsmannOrt.Text = CuFASVerfahren.Amtsdaten.Schiedsperson.Adresse.Ort
+        txtSchiedsmannTelefon.Text = CuFASVerfahren.Amtsdaten.Schiedsperson.Rufnummern.Telefon
+        txtSchiedsmannTelefax.Text = CuFASVerfahren.Amtsdaten.Schiedsperson.Rufnummern.Telefax
+        txtSchiedsmannEmail.Text = CuFASVerfahren.Amtsdaten.Schiedsperson.Rufnummern.EMail
+        ' The same two text boxes hold either account number and bank code or IBAN and BIC. A
+        ' non-empty account number selects the account mode, where the asterisk marks bank name
+        ' and bank code as required; otherwise IBAN and BIC are shown and only the labels change.
+        If Not CuFASVerfahren.Amtsdaten.Schiedsperson.Bankverbindung.Konto = "" Then
+            txtSchiedsmannKonto.Text = CuFASVerfahren.Amtsdaten.Schiedsperson.Bankverbindung.Konto
+            radioKontonummer.Checked = True
+            txtSchiedsmannBLZ.Text = CuFASVerfahren.Amtsdaten.Schiedsperson.Bankverbindung.BLZ
+            lblAmtsdaten11.Text = "Geldinstitut*"
+            lblAmtsdaten12.Text = "Bankleitzahl*"
+        Else
+            txtSchiedsmannKonto.Text = CuFASVerfahren.Amtsdaten.Schiedsperson.Bankverbindung.IBAN
+            radioIBAN.Checked = True
+            txtSchiedsmannBLZ.Text = CuFASVerfahren.Amtsdaten.Schiedsperson.Bankverbindung.BIC
+            lblAmtsdaten11.Text = "Geldinstitut"
+            lblAmtsdaten12.Text = "BIC"
+        End If
+        txtSchiedsmannBank.Text = CuFASVerfahren.Amtsdaten.Schiedsperson.Bankverbindung.Bank
+        ' With any other room value neither radio button is set here, so the designer default
+        ' stays checked.
+        If CuFASVerfahren.Amtsdaten.Verhandlungsort.Raum = CuFASDokumentAmtsdatenVerhandlungsortRaum.Amtsraum Then
+            radioVerhandlungsortRaum2.Checked = True
+        ElseIf CuFASVerfahren.Amtsdaten.Verhandlungsort.Raum = CuFASDokumentAmtsdatenVerhandlungsortRaum.Büro Then
+            radioVerhandlungsortRaum3.Checked = True
+        End If
+        ' A separate venue address counts as given when any one of its five fields is non-empty;
+        ' only then are its text boxes filled, otherwise they keep their designer contents.
+        If CuFASVerfahren.Amtsdaten.Verhandlungsort.Name <> "" _
+         Or CuFASVerfahren.Amtsdaten.Verhandlungsort.Adresse.Strasse <> "" _
+         Or CuFASVerfahren.Amtsdaten.Verhandlungsort.Adresse.Adresszusatz <> "" _
+         Or CuFASVerfahren.Amtsdaten.Verhandlungsort.Adresse.PLZ <> "" _
+         Or CuFASVerfahren.Amtsdaten.Verhandlungsort.Adresse.Ort <> "" Then
+            radioVerhandlungsortAdresse2.Checked = True
+            txtVerhandlungsortName.Text = CuFASVerfahren.Amtsdaten.Verhandlungsort.Name
+            txtVerhandlungsortStrasse.Text = CuFASVerfahren.Amtsdaten.Verhandlungsort.Adresse.Strasse
+            txtVerhandlungsortZusatz.Text = CuFASVerfahren.Amtsdaten.Verhandlungsort.Adresse.Adresszusatz
+            txtVerhandlungsortPLZ.Text = CuFASVerfahren.Amtsdaten.Verhandlungsort.Adresse.PLZ
+            txtVerhandlungsortOrt.Text = CuFASVerfahren.Amtsdaten.Verhandlungsort.Adresse.Ort
+        End If
+        txtStadtName.Text = CuFASVerfahren.Amtsdaten.Kommune.Name
+        txtStadtStrasse.Text = CuFASVerfahren.Amtsdaten.Kommune.Adresse.Strasse
+        txtStadtZusatz.Text = CuFASVerfahren.Amtsdaten.Kommune.Adresse.Adresszusatz
+        txtStadtPLZ.Text = CuFASVerfahren.Amtsdaten.Kommune.Adresse.PLZ
+        txtStadtOrt.Text = CuFASVerfahren.Amtsdaten.Kommune.Adresse.Ort
+        txtGerichtName.Text = CuFASVerfahren.Amtsdaten.Gericht.Name
+        txtGerichtStrasse.Text = CuFASVerfahren.Amtsdaten.Gericht.Adresse.Strasse
+        txtGerichtZusatz.Text = CuFASVerfahren.Amtsdaten.Gericht.Adresse.Adresszusatz
+        txtGerichtPLZ.Text = CuFASVerfahren.Amtsdaten.Gericht.Adresse.PLZ
+        txtGerichtOrt.Text = CuFASVerfahren.Amtsdaten.Gericht.Adresse.Ort
+
+        txtOhneVergleich.Text = FormatiereBetrag(CuFASVerfahren.Verfahren.Finanzen.ohneVergleich)
+        txtMitVergleich.Text = FormatiereBetrag(CuFASVerfahren.Verfahren.Finanzen.mitVergleich)
+        ' CInt rounds to the nearest even number on .5, so 2.5 shows as 2 and 3.5 as 4.
+        txtSeiten.Text = CInt(CuFASVerfahren.Verfahren.Finanzen.proFormular2abSeite)
+        txtProFormular1.Text = FormatiereBetrag(CuFASVerfahren.Verfahren.Finanzen.proFormular1)
+        txtProFormular2.Text = FormatiereBetrag(CuFASVerfahren.Verfahren.Finanzen.proFormular2)
+        txtProPZU.Text = FormatiereBetrag(CuFASVerfahren.Verfahren.Finanzen.proPZU)
+        ' Unlike the other fees, the advance comes from the registry and not from the opened file.
+        txtVorschuss.Text = FormatiereBetrag(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "StandardVorschuss", StandardVorschuss))
+
+        ' Einstellungen (Arbeitsbereich)
+        If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "Grussformel", "1") = "0" Then
+            ' Registry flags are stored as strings. Only "0" counts as off, so a missing value
+            ' (default "1") or any other text selects the second option.
+            radioHochachtungsvoll.Checked = True
+        Else
+            radioGruesse.Checked = True
+        End If
+        If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "Wappen", "1") = "0" Then
+            checkWappen.Checked = False
+        Else
+            checkWappen.Checked = True
+        End If
+        txtPfad.Text = CufasArbeitsordner()
+        ' Unlike the font size below, this conversion is not wrapped in Try.
+        ZahlDateien.Value = CInt(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "AnzahlLetzteDateien", "4"))
+        Try
+            ' An unreadable value, or one that NumericUpDown rejects as out of range, falls back
+            ' to 1.
+            ZahlZoom.Value = CSng(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "SchriftGroesse", "1"))
+        Catch
+            ZahlZoom.Value = 1
+        End Try
+        ' Only these exact strings map to a zoom step; the default "0" and any other value show
+        ' the whole page.
+        Select Case My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "VorschauZoom", "0")
+            Case "0.5"
+                comboZoom.Text = "50%"
+            Case "1"
+                comboZoom.Text = "100%"
+            Case "1.5"
+                comboZoom.Text = "150%"
+            Case "2"
+                comboZoom.Text = "200%"
+            Case "3"
+                comboZoom.Text = "300%"
+            Case Else
+                comboZoom.Text = "Ganze Seite"
+        End Select
+
+        ' Einstellungen (Bausteine)
+        If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "AkustischeSignale", "1") = "0" Then
+            ' These checkboxes are only ever cleared here, so their checked state when the value
+            ' is not "0" comes from the designer.
+            checkAudio.Checked = False
+        End If
+        If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "TypoAnf", "1") = "0" Then
+            checkTypo.Checked = False
+        End If
+        If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "Lizenzauswahl", "1") = "0" Then
+            checkLizenzAuswahl.Checked = False
+        End If
+        ' Choosing a licence at startup only makes sense with at least two licences; with zero or
+        ' one the checkbox is disabled but keeps its stored value.
+        If Not listLizenzen.Items.Count > 1 Then checkLizenzAuswahl.Enabled = False
+
+        ErstelleBausteinListe()
+    End Sub
+
+    Private Sub tabEinstellungen_Deselecting(ByVal sender As Object, ByVal e As System.Windows.Forms.TabControlCancelEventArgs) Handles tabEinstellungen.Deselecting
+        ' Pages 1 and 2 hold the amount and position fields, so their numbers are reformatted
+        ' whenever the user leaves one of them.
+        If e.TabPageIndex = 1 Or e.TabPageIndex = 2 Then FormatiereZahlen()
+    End Sub
+
+    Private Sub tabEinstellungen_SelectedIndexChanged (ByVal sender As Object,ByVal e As System.EventArgs) Handles tabEinstellungen.SelectedIndexChanged
+        ' Roten Warnhinweis anpassen
+        mblnSeiteAufgerufen(tabEinstellungen.SelectedIndex) = True
+        ' Pages 1 (office data) and 2 (fees and form printing) show values taken from the opened
+        ' file, so the warning is shown only there.
+        If gblnAbweichung And Not gblnSperren Then  ' nicht, wenn erst eine falsche oder keine Lizenz akzeptiert werden muss bzw. es keine eigene Lizenz gibt. Dann muss der Warnhinweis ständig angezeigt werden, neue Warnung unnötig.
+            Select Case tabEinstellungen.SelectedIndex
+                Case 0 : lblWarnung.Visible = False
+                Case 1 : lblWarnung.Visible = True
+                Case 2 : lblWarnung.Visible = True
+                Case 3 : lblWarnung.Visible = False
+                Case 4 : lblWarnung.Visible = False
+            End Select
+        End If
+    End Sub
+
+    Private Sub Me_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown ' Kommt ohne KeyPreview aus (erst seit VS2005)
+        ' bei F1 Direkt-Hilfe
+        If e.Control = False And e.KeyCode = Keys.F1 Then
+            ' Plain F1 opens help where it was last; Ctrl+F1 also jumps to the page for the
+            ' current tab.
+            Hilfe.Show()
+        ElseIf e.Control = True And e.KeyCode = Keys.F1 Then
+            Hilfe.Show()
+            ' The cases follow the tab order: licences, office data, fees and form printing, text
+            ' modules, further options. Reordering the tabs requires changing this list.
+            Select Case tabEinstellungen.SelectedIndex
+                Case 0 : Hilfe.SynchronisiereMenue("003__Arbeitsbereich\003__Programmeinstellungen\002__Seite »Lizenzen«.html")
+                Case 1 : Hilfe.SynchronisiereMenue("003__Arbeitsbereich\003__Programmeinstellungen\003__Seite »Amtsdaten«.html")
+                Case 2 : Hilfe.SynchronisiereMenue("003__Arbeitsbereich\003__Programmeinstellungen\004__Seite »Verfahrenskosten () Formulardruck«.html")
+                Case 3 : Hilfe.SynchronisiereMenue("003__Arbeitsbereich\003__Programmeinstellungen\005__Seite »Textbausteine«.html")
+                Case 4 : Hilfe.SynchronisiereMenue("003__Arbeitsbereich\003__Programmeinstellungen\006__Seite »weitere Optionen«.html")
+            End Select
+        End If
+    End Sub
+
+    Private Sub buttonAbbrechen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonAbbrechen.Click
+        ' Runs on cancel as well, before the dialog closes.
+        Hauptfenster.FuelleBausteineListen()  ' könnten sich geändert haben
+        Me.Close()
+        Me.Dispose()
+    End Sub
+
+End Class

@@ -1,0 +1,63 @@
+Partial Class Einstellungen
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtOhneVergleich As System.Windows.Forms.TextBox
+    Friend WithEvents lblGebuehren10 As System.Windows.Forms.Label
+    Friend WithEvents lblGebuehren6 As System.Windows.Forms.Label
+    Friend WithEvents lblGebuehren9 As System.Windows.Forms.Label
+    Friend WithEvents lblGebuehren4 As System.Windows.Forms.Label
+    Friend WithEvents lblGebuehren5 As System.Windows.Forms.Label
+    Friend WithEvents lblGebuehren3 As System.Windows.Forms.Label
+    Friend WithEvents lblGebuehren2 As System.Windows.Forms.Label
+    Friend WithEvents lblGebuehren1 As System.Windows.Forms.Label
+    Friend WithEvents tabEinstellungenSeite5 As System.Windows.Forms.TabPage
+    Friend WithEvents boxPfade As System.Windows.Forms.GroupBox
+    Friend WithEvents buttonPfad As System.Windows.Forms.Button
+    Friend WithEvents txtPfad As System.Windows.Forms.TextBox
+    Friend WithEvents lblPfad As System.Windows.Forms.Label
+    Friend WithEvents lblAmtsdaten24 As System.Windows.Forms.Label
+    Friend WithEvents txtGerichtStrasse As System.Windows.Forms.TextBox
+    Friend WithEvents buttonKoordinatenStandard As System.Windows.Forms.Button
+    Friend WithEvents lblWarnung As System.Windows.Forms.Label
+    Friend WithEvents DialogOrdnerAuswahl As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents BausteineListe As CuFAS2.InfoList
+    Friend WithEvents DialogDateiOeffnen As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents buttonGebuehrenStandard As System.Windows.Forms.Button
+    Friend WithEvents txtSeiten As System.Windows.Forms.TextBox
+    Friend WithEvents txtProFormular2 As System.Windows.Forms.TextBox
+    Friend WithEvents lblGebuehren8 As System.Windows.Forms.Label
+    Friend WithEvents lblGebuehren7 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents picCuFASLizenz As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolTipEinstellungen As System.Windows.Forms.ToolTip
+    Friend WithEvents boxDruckoptionen As System.Windows.Forms.GroupBox
+    Friend WithEvents boxLetzteDateien As System.Windows.Forms.GroupBox
+    Friend WithEvents buttonListeLoeschen As System.Windows.Forms.Button
+    Friend WithEvents ZahlDateien As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lblDateien2 As System.Windows.Forms.Label
+    Friend WithEvents txtAmtsgericht As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoeheAbsender As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoeheAdresse As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoeheNummer As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents txtBreiteAbsender As System.Windows.Forms.TextBox
+    Friend WithEvents txtBreiteAdresse As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents txtBreiteNummer As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents picPZU As System.Windows.Forms.PictureBox
+    Friend WithEvents ZahlZoom As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lblZoom As System.Windows.Forms.Label
+    Friend WithEvents boxVerschiedenes As System.Windows.Forms.GroupBox
+    Friend WithEvents checkAudio As System.Windows.Forms.CheckBox
+    Friend WithEvents checkTypo As System.Windows.Forms.CheckBox
+    Friend WithEvents lblVorschauZoom As System.Windows.Forms.Label
+
+End Class

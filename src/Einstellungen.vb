@@ -1,0 +1,19 @@
+Imports System.XML
+Imports System.Security
+Imports Microsoft.Win32
+
+
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class Einstellungen
+    Inherits System.Windows.Forms.Form
+
+    'Wird vom Windows Form-Designer benötigt.
+    Private components As System.ComponentModel.IContainer
+
+    ' Array zur Kontrolle aller Seiten
+
+    ' Variable, um ungültige Eingaben abzufangen
+
+    ' Dateiliste Lizenzen
+
+End Class

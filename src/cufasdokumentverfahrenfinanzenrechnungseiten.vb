@@ -1,0 +1,17 @@
+<System.CodeDom.Compiler.GeneratedCodeAttribute("xsd", "2.0.50727.42"), _
+System.SerializableAttribute(), _
+System.Diagnostics.DebuggerStepThroughAttribute(), _
+System.ComponentModel.DesignerCategoryAttribute("code"), _
+System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=True)> _
+Partial Public Class CuFASDokumentVerfahrenFinanzenRechnungSeiten
+
+    ''' <summary>
+    ''' Starts as "" so the attribute is always written, because a Nothing value would be left out.
+    ''' </summary>
+    <System.Xml.Serialization.XmlAttributeAttribute()> _
+    Public Property Bemerkung() As String = ""
+
+    <System.Xml.Serialization.XmlTextAttribute()> _
+    Public Property Value() As Long
+
+End Class
