@@ -59,6 +59,77 @@ Partial Module AllgemeineFunktionen
     Public AnwendungsdatenPfad As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\CuFAS2"
 #End Region
 
+#Region " Rückgabetypen und Aufzählungen "
+    Public Enum AnredeFormulierung
+        Normal
+        Satzanfang
+        Empfaenger
+        von
+        vonOhneVon
+        Keine
+        GarKeine
+    End Enum
+
+    Public Enum Partei
+        Antragspartei
+        Gegenpartei
+    End Enum
+
+    Public Enum IDBereich
+        Personen
+        RechnungenOG
+        Termine
+        Zahlungen
+        Drucke
+    End Enum
+
+    Public Enum DatumsElemente
+        Wochentag
+        Monat
+    End Enum
+
+    ''' <summary>
+    ''' Die Partei, in deren Liste eine Person steht: als Liste, als Typ und als Text.
+    ''' </summary>
+    Public Class ParteiRueckgabe
+        Public AlsListe As List(Of CuFASDokumentVerfahrenPerson)
+        Public AlsTyp As Partei
+        Public AlsText As String
+    End Class
+
+    Public Structure FehlerRueckgabe
+        Public Fehlertext1 As String
+        Public Fehlertext2 As String
+    End Structure
+
+    ''' <summary>
+    ''' Knopf ist der gedrückte Knopf des Infofensters (ab 1), Optionsfeld der Zustand des
+    ''' Optionsfeldes beim Schließen.
+    ''' </summary>
+    Public Structure InfoRueckgabe
+        Public Knopf As Integer
+        Public Optionsfeld As Boolean
+    End Structure
+
+    ''' <summary>
+    ''' Eine Verfahrensdatei im Jahresbericht mit ihren Zählern.
+    ''' </summary>
+    Public Class BerichtElement
+        Public Pfad As String
+        Public Lizenz As String
+        Public Zivil As Integer
+        Public ZivilBeideErschienen As Integer
+        Public ZivilEineErschienen As Integer
+        Public ZivilVergleich As Integer
+        Public ZivilNichtDurchgefuehrt As Integer
+        Public Straf As Integer
+        Public StrafBeideErschienen As Integer
+        Public StrafVergleich As Integer
+        Public StrafOrdnungsgeld As Integer
+        Public Gebuehren As Decimal
+    End Class
+#End Region
+
     Public Sub Programmstart()
         'Kontrollfunktion
         'Old Registry prüfen und übernehmen
@@ -225,6 +296,175 @@ Partial Module AllgemeineFunktionen
 
 
 
+
+    ''' <summary>
+    ''' Öffnet eine Verfahrensdatei (.cufx oder alte .cuf). Mit Dialog = True wird die Datei zuerst
+    ''' erfragt. Bei einem Fehler bleibt das offene Verfahren erhalten.
+    ''' </summary>
+    Public Function XMLDateiLesen(ByVal Dialog As Boolean, Optional ByVal Datei As String = "") As Boolean
+        Dim ErsteZeile As String = ""
+        If Dialog Then
+            Using Auswahl As New OpenFileDialog
+                Auswahl.Title = "Verfahrensdatei öffnen"
+                Auswahl.Filter = "CuFAS-Verfahrensdateien (*.cufx)|*.cufx|Alte CuFAS-Verfahrensdateien (*.cuf)|*.cuf"
+                Auswahl.InitialDirectory = CufasArbeitsordner()
+                If Auswahl.ShowDialog() <> DialogResult.OK Then Return False
+                Datei = Auswahl.FileName
+            End Using
+        End If
+        Try
+            Using Leser As New StreamReader(Datei)
+                ErsteZeile = Leser.ReadLine()
+            End Using
+            If ErsteZeile.StartsWith("CuFAS-NRW-Datei") Or ErsteZeile.StartsWith("CuFAS-Datei/1.1") Then
+                ' Die Konvertierung meldet ihre Fehler selbst.
+                If Not LadeAlteCUFDatei(Datei) Then Return False
+            ElseIf ErsteZeile = "<?xml version=""1.0"" encoding=""utf-8""?>" Then
+                Dim NeuesDokument As CuFASDokument
+                Using Leser As New StreamReader(Datei)
+                    NeuesDokument = CType(New XmlSerializer(GetType(CuFASDokument)).Deserialize(Leser), CuFASDokument)
+                End Using
+                CuFASVerfahren = NeuesDokument
+                gstrOffeneDatei = Datei
+                gblnAbweichung = False
+                ' Eine Datei aus einem fremden Bezirk wird nur gelesen.
+                gblnSperren = (CuFASVerfahren.Amtsdaten.Bezirk <> AktiveLizenz.Bezirk)
+            Else
+                Throw New InvalidDataException
+            End If
+        Catch
+            With Infofenster
+                .WindowType = Infofenster.Fenstertyp.Fehler
+                .AddInfoItem("Fehler beim Öffnen der Verfahrensdatei", _
+                                "Die CuFAS-Verfahrensdatei »" & Path.GetFileName(Datei) & "« konnte nicht gelesen werden. Dies kann mehrere Ursachen haben:" & _
+                                vbNewLine & _
+                                vbNewLine & _
+                                "1. Die Datei befindet sich nicht (mehr) am angegebenen Ort." & vbNewLine & _
+                                "2. Die Datei wurde manuell verändert." & vbNewLine & _
+                                "3. Es handelt sich nicht um eine mit CuFAS NRW 2 erstellte CuFAS-Verfahrensdatei (.cufx).", "", "")
+                .checkInfoOption.Visible = False
+                .ConfigureButtons("OK", "", "")
+                .ShowDialog()
+            End With
+            Return False
+        End Try
+        LetzteDateienListe(Datei)
+        Hauptfenster.AktualisiereSeiten()
+        Return True
+    End Function
+
+#End Region
+
+#Region " Lizenzen "
+    ''' <summary>
+    ''' Die installierten Lizenzdateien: mit Dateinamen = True ihre Namen, sonst ihre Bezirke, in
+    ''' derselben Reihenfolge.
+    ''' </summary>
+    Public Function ErstelleLizenzListe(ByVal Dateinamen As Boolean) As List(Of String)
+        Dim Liste As New List(Of String)
+        If Directory.Exists(AnwendungsdatenPfad) Then
+            Dim LizDateien() As String = Directory.GetFiles(AnwendungsdatenPfad, "cufas2-Lizenz*.lizenz")
+            Array.Sort(LizDateien)
+            For Each LizDatei As String In LizDateien
+                If Dateinamen Then
+                    Liste.Add(Path.GetFileName(LizDatei))
+                Else
+                    Liste.Add(ErmittleLizenzInhalt(LizDatei).Bezirk)
+                End If
+            Next
+        End If
+        Return Liste
+    End Function
+
+    ''' <summary>
+    ''' Diesem Programm liegt kein Schlüssel bei, mit dem sich eine Lizenz prüfen ließe: Jede
+    ''' Lizenzdatei gilt als ungültig, das Ergebnis ist der Platzhalter ohne Lizenz (Bezirk "N/A").
+    ''' </summary>
+    Public Function ErmittleLizenzInhalt(ByVal Pfad As String) As Lizenz
+        Dim Inhalt As New Lizenz
+        Inhalt.Bezirk = "N/A"
+        Return Inhalt
+    End Function
+#End Region
+
+#Region " Textbausteine "
+    ''' <summary>
+    ''' Liest die Textbausteine des Benutzers (bausteine.xml im Anwendungsdatenverzeichnis).
+    ''' </summary>
+    Public Sub XMLTextbausteineLesen()
+        If Not BausteineDatei() Then Exit Sub
+        Try
+            Using Leser As New StreamReader(AnwendungsdatenPfad & "\bausteine.xml")
+                Textbausteine = CType(New XmlSerializer(GetType(CuFASTextbausteine)).Deserialize(Leser), CuFASTextbausteine)
+            End Using
+        Catch
+            Textbausteine = New CuFASTextbausteine
+            With Infofenster
+                .WindowType = Infofenster.Fenstertyp.Fehler
+                .AddInfoItem("Textbausteine-Datei fehlerhaft", "Die Textbausteine-Datei »" & AnwendungsdatenPfad & "\bausteine.xml« konnte nicht gelesen werden. Momentan stehen Ihnen keine Textbausteine zur Verfügung.", "", "")
+                .checkInfoOption.Visible = False
+                .ConfigureButtons("OK", "", "")
+                .ShowDialog()
+            End With
+        End Try
+    End Sub
+#End Region
+
+#Region " Personen und Formate "
+    ''' <summary>
+    ''' Die Partei, in deren Liste die Person steht; nicht gefunden: die Gegenpartei.
+    ''' </summary>
+    Public Function InWelcherPartei(ByVal PersonID As String) As ParteiRueckgabe
+        Dim Ergebnis As New ParteiRueckgabe
+        If CuFASVerfahren.Verfahren.Antragspartei.Exists(Function(p) p.IDPerson = PersonID) Then
+            Ergebnis.AlsListe = CuFASVerfahren.Verfahren.Antragspartei
+            Ergebnis.AlsTyp = Partei.Antragspartei
+            Ergebnis.AlsText = "Antragspartei"
+        Else
+            Ergebnis.AlsListe = CuFASVerfahren.Verfahren.Gegenpartei
+            Ergebnis.AlsTyp = Partei.Gegenpartei
+            Ergebnis.AlsText = "Gegenpartei"
+        End If
+        Return Ergebnis
+    End Function
+
+    ''' <summary>
+    ''' Die gesetzlichen Vertreter der Person aus ihrer Partei.
+    ''' </summary>
+    Public Function HatVertreter(ByVal PersonID As String) As List(Of CuFASDokumentVerfahrenPerson)
+        Return InWelcherPartei(PersonID).AlsListe.FindAll(Function(p) p.Typ = PersonTyp.GesetzlicherVertreter And p.BezugZuPersonID = PersonID)
+    End Function
+
+    Public Function ErmittlePerson(ByVal PersonID As String) As CuFASDokumentVerfahrenPerson
+        Return InWelcherPartei(PersonID).AlsListe.Find(Function(p) p.IDPerson = PersonID)
+    End Function
+
+    ''' <summary>
+    ''' Wochentag: 0 = Sonntag wie DayOfWeek; Monat: 1 bis 12.
+    ''' </summary>
+    Public Function DeutschesDatum(ByVal Element As DatumsElemente, ByVal Wert As Integer) As String
+        If Element = DatumsElemente.Wochentag Then
+            Return {"Sonntag", "Montag", "Dienstag", "Mittwoch", "Donnerstag", "Freitag", "Samstag"}(Wert)
+        Else
+            Return {"Januar", "Februar", "März", "April", "Mai", "Juni", "Juli", "August", "September", "Oktober", "November", "Dezember"}(Wert - 1)
+        End If
+    End Function
+
+    ''' <summary>
+    ''' Hundertstel Zoll in Millimeter.
+    ''' </summary>
+    Public Function InMM(ByVal Wert As Single) As Single
+        Return Wert * 25.4F / 100
+    End Function
+
+    ''' <summary>
+    ''' Zweistellige Jahreszahl vierstellig: bis 29 im 21., ab 30 im 20. Jahrhundert.
+    ''' </summary>
+    Public Function LangesJahr(ByVal Jahr As String) As Integer
+        Dim Wert As Integer = CInt(Jahr)
+        If Jahr.Trim.Length > 2 Then Return Wert
+        If Wert < 30 Then Return 2000 + Wert Else Return 1900 + Wert
+    End Function
 
 #End Region
 

@@ -10,6 +10,16 @@ Module DruckFunktionen
         RechtsUnten
     End Enum
     ''' <summary>
+    ''' Gemessene Größe eines Textkastens in Millimetern und wie viel Text hineinpasst.
+    ''' </summary>
+    Structure KastenRueckgabe
+        Dim KastenBreite As Single
+        Dim KastenHoehe As Single
+        Dim ZeichenInKasten As Integer
+        Dim ZeilenInKasten As Integer
+        Dim NeueSeite As Boolean
+    End Structure
+    ''' <summary>
     ''' Measures how much of Text fits into Breite × Hoehe millimetres, breaking at words and
     ''' keeping only whole lines. It sets gr.PageUnit to millimetres as a side effect, so later
     ''' drawing on gr is in millimetres too. ZeichenInKasten below the text length means the text
@@ -158,7 +168,7 @@ Module DruckFunktionen
             .PageUnit = GraphicsUnit.Millimeter
             ' Wappen
             If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "Wappen", "1") <> "0" Then
-                .DrawImage(My.Resources.wappen_nrw, 12, 12, 18.5, 19.4)
+                .DrawImage(My.Resources.wappen_nrw, 12.0!, 12.0!, 18.5!, 19.4!)
                 XVersatzSchiedsamt = 34 ' Wappen
             End If
             ' Schiedsamt

@@ -16,4 +16,15 @@ Partial Public Class Einstellungen
 
     ' Dateiliste Lizenzen
 
+    ''' <summary>
+    ''' Füllt die Liste der Textbausteine aus Textbausteine, ohne Auswahl.
+    ''' </summary>
+    Private Sub ErstelleBausteinListe()
+        BausteineListe.Items.Clear()
+        For Each Baustein As CuFASTextbausteineBaustein In Textbausteine.Baustein
+            BausteineListe.Items.Add(Baustein.Value)
+        Next
+        BausteineListe.SelectedIndex = -1
+    End Sub
+
 End Class

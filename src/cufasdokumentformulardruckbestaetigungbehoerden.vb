@@ -1,0 +1,17 @@
+Imports System.Xml.Serialization
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("xsd", "2.0.50727.42"), _
+System.SerializableAttribute(), _
+System.Diagnostics.DebuggerStepThroughAttribute(), _
+System.ComponentModel.DesignerCategoryAttribute("code"), _
+System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=True)> _
+Partial Public Class CuFASDokumentFormulardruckBestaetigungBehoerden
+    Inherits Druck
+
+    ''' <summary>
+    ''' The person (IDPerson) the confirmation is about.
+    ''' </summary>
+    <System.Xml.Serialization.XmlAttributeAttribute(DataType:="IDREF")> _
+    Public Property BetreffendePersonID() As String
+
+End Class

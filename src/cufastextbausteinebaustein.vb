@@ -1,0 +1,14 @@
+<System.CodeDom.Compiler.GeneratedCodeAttribute("xsd", "2.0.50727.42"), _
+System.SerializableAttribute(), _
+System.Diagnostics.DebuggerStepThroughAttribute(), _
+System.ComponentModel.DesignerCategoryAttribute("code"), _
+System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=True)> _
+Partial Public Class CuFASTextbausteineBaustein
+
+    ''' <summary>
+    ''' The text of the module is the element's text content.
+    ''' </summary>
+    <System.Xml.Serialization.XmlTextAttribute()> _
+    Public Property Value() As String = ""
+
+End Class
