@@ -1,0 +1,115 @@
+Imports System.Xml.Serialization
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Programmstart bis zum Hauptfenster und das Öffnen von Verfahrensdateien.
+''' </summary>
+Public Class StartUndDateiTests
+
+    Private Shared Function Fenster() As CuFAS2.My.MyProject.MyForms
+        Return CuFAS2.My.MyProject.Forms
+    End Function
+
+    Private Shared Sub EntferneLizenzen()
+        If Directory.Exists(AnwendungsdatenPfad) Then
+            For Each Datei In Directory.GetFiles(AnwendungsdatenPfad, "*.lizenz")
+                File.Delete(Datei)
+            Next
+        End If
+    End Sub
+
+    Private Shared Function SpeichereVerfahren(Dokument As CuFASDokument) As String
+        Dim Pfad As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".cufx")
+        Using Schreiber As New StreamWriter(Pfad, False, New Text.UTF8Encoding(False))
+            Call New XmlSerializer(GetType(CuFASDokument)).Serialize(Schreiber, Dokument)
+        End Using
+        Return Pfad
+    End Function
+
+    <Fact>
+    Public Sub StartOhneLizenzZeigtAssistentenDannHauptfenster()
+        EntferneLizenzen()
+        File.WriteAllText(Path.Combine(AnwendungsdatenPfad.Replace("\", "/"), "cufas2-Lizenz-selbstgemacht.lizenz"), "Bezirk=Musterstadt")
+        Using Schliesser As New Dialoge
+            Dim Start As CuFAS2.Splash = Fenster.Splash
+            Start.Show()
+            Assert.True(Dialoge.Warte(Function() Fenster.Hauptfenster.Visible))
+            ' Eine Lizenzdatei ohne gültige Prüfung lizenziert nicht: der Start-Assistent erscheint.
+            Assert.Contains("Einstellungen", Schliesser.Geschlossen)
+            Assert.Equal("N/A", AktiveLizenz.Bezirk)
+            Assert.Equal("N/A", CuFASVerfahren.Amtsdaten.Bezirk)
+            Assert.NotEmpty(Textbausteine.Baustein)
+            Assert.False(Start.Visible)
+            Fenster.Hauptfenster.Close()
+            Assert.True(Start.IsDisposed)
+        End Using
+        EntferneLizenzen()
+    End Sub
+
+    <Fact>
+    Public Sub CufxOeffnenZeigtDatenUndMerktDatei()
+        NeuesVerfahren()
+        CuFASVerfahren.Verfahren.Geschaeftsnummer = "7/2026"
+        CuFASVerfahren.Amtsdaten.Bezirk = AktiveLizenz.Bezirk
+        Dim Pfad As String = SpeichereVerfahren(CuFASVerfahren)
+        NeuesVerfahren()
+
+        Assert.True(XMLDateiLesen(False, Pfad))
+        Assert.Equal("7/2026", CuFASVerfahren.Verfahren.Geschaeftsnummer)
+        Assert.Equal("7/2026", Fenster.Hauptfenster.HauptSeite1.txtGeschaeftsnummer.Text)
+        Assert.Equal(Pfad, gstrOffeneDatei)
+        Assert.False(gblnSperren)
+        Assert.Equal(Pfad, My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "LetzteDatei1", ""))
+        Assert.Equal("&1 " & KuerzePfad(Pfad, 45), Fenster.Hauptfenster.MenuDatei.DropDownItems(6).Text)
+        File.Delete(Pfad)
+    End Sub
+
+    <Fact>
+    Public Sub FremderBezirkSperrtVerfahren()
+        NeuesVerfahren()
+        CuFASVerfahren.Amtsdaten.Bezirk = "Anderswo"
+        Dim Pfad As String = SpeichereVerfahren(CuFASVerfahren)
+        Assert.True(XMLDateiLesen(False, Pfad))
+        Assert.True(gblnSperren)
+        File.Delete(Pfad)
+    End Sub
+
+    <Fact>
+    Public Sub BeschaedigteDateiWirdGemeldetUndVerfahrenBleibt()
+        NeuesVerfahren()
+        CuFASVerfahren.Verfahren.Geschaeftsnummer = "offen"
+        Dim Pfad As String = Path.GetTempFileName()
+        File.WriteAllText(Pfad, "<?xml version=""1.0"" encoding=""utf-8""?>" & vbCrLf & "<CuFASDokument><Verfahren>")
+        Using Schliesser As New Dialoge
+            Assert.False(XMLDateiLesen(False, Pfad))
+            Assert.Equal({"Infofenster"}, Schliesser.Geschlossen)
+        End Using
+        Assert.Equal("offen", CuFASVerfahren.Verfahren.Geschaeftsnummer)
+        File.Delete(Pfad)
+    End Sub
+
+    <Fact>
+    Public Sub AlteCufDateiWirdKonvertiert()
+        Dim Zeilen(299) As String
+        For i = 0 To 299 : Zeilen(i) = "0" : Next
+        Zeilen(0) = "CuFAS-NRW-Datei"
+        Zeilen(239) = "03.04.98"
+        Zeilen(243) = "17.04.98"
+        Zeilen(244) = "18:00"
+        For Each i In {195, 207, 220, 232} : Zeilen(i) = "unbekannt" : Next
+        Zeilen(240) = "Lärm"
+        Dim Pfad As String = Path.GetTempFileName()
+        File.WriteAllLines(Pfad, Zeilen, Text.Encoding.Default)
+        NeuesVerfahren()
+        Using Schliesser As New Dialoge
+            Assert.True(XMLDateiLesen(False, Pfad))
+            ' Der Hinweis auf die Konvertierung erscheint.
+            Assert.Equal({"Infofenster"}, Schliesser.Geschlossen)
+        End Using
+        Assert.Equal(New Date(1998, 4, 3), CuFASVerfahren.Verfahren.Antrag.Datum)
+        Assert.Equal("", gstrOffeneDatei)
+        File.Delete(Pfad)
+    End Sub
+
+End Class
