@@ -7,8 +7,11 @@ Public Class Dialoge
 
     Public ReadOnly Geschlossen As New List(Of String)
     Private WithEvents Uhr As New Timer With {.Interval = 100}
+    Private Vorher As Action(Of Form)
 
-    Public Sub New()
+    ''' <param name="Vorher">Läuft mit jedem Fenster, bevor es geschlossen wird.</param>
+    Public Sub New(Optional Vorher As Action(Of Form) = Nothing)
+        Me.Vorher = Vorher
         Uhr.Start()
     End Sub
 
@@ -16,6 +19,7 @@ Public Class Dialoge
         For Each Fenster As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Fenster.Modal And Fenster.Visible Then
                 Geschlossen.Add(Fenster.Name)
+                If Vorher IsNot Nothing Then Vorher(Fenster)
                 Dim Knopf As Control = Fenster.Controls.Find("button1", True).FirstOrDefault()
                 If Fenster.AcceptButton IsNot Nothing Then
                     Fenster.AcceptButton.PerformClick()

@@ -112,4 +112,20 @@ Public Class StartUndDateiTests
         File.Delete(Pfad)
     End Sub
 
+    <Fact>
+    Public Sub NotizenWerdenImEditorBearbeitet()
+        NeuesVerfahren()
+        CuFASVerfahren.Verfahren.Notizen = "alt"
+        Dim Gezeigt As String = Nothing
+        Using Schliesser As New Dialoge(Sub(Editor)
+                                            Gezeigt = CType(Editor, CuFAS2.Editor).txtEditor.Text
+                                            CType(Editor, CuFAS2.Editor).txtEditor.Text = "neu"
+                                        End Sub)
+            Fenster.Hauptfenster.MenuExtrasNotizen.PerformClick()
+            Assert.Equal({"Editor"}, Schliesser.Geschlossen)
+        End Using
+        Assert.Equal("alt", Gezeigt)
+        Assert.Equal("neu", CuFASVerfahren.Verfahren.Notizen)
+    End Sub
+
 End Class
