@@ -30,6 +30,7 @@ Public Class StartUndDateiTests
     <Fact>
     Public Sub StartOhneLizenzZeigtAssistentenDannHauptfenster()
         EntferneLizenzen()
+        Directory.CreateDirectory(AnwendungsdatenPfad.Replace("\", "/"))
         File.WriteAllText(Path.Combine(AnwendungsdatenPfad.Replace("\", "/"), "cufas2-Lizenz-selbstgemacht.lizenz"), "Bezirk=Musterstadt")
         Using Schliesser As New Dialoge
             Dim Start As CuFAS2.Splash = Fenster.Splash
@@ -126,6 +127,32 @@ Public Class StartUndDateiTests
         End Using
         Assert.Equal("alt", Gezeigt)
         Assert.Equal("neu", CuFASVerfahren.Verfahren.Notizen)
+    End Sub
+
+    <Fact>
+    Public Sub MehrereLizenzenFuehrenZurAuswahl()
+        EntferneLizenzen()
+        Directory.CreateDirectory(AnwendungsdatenPfad.Replace("\", "/"))
+        For Each Name In {"cufas2-Lizenz-a.lizenz", "cufas2-Lizenz-b.lizenz"}
+            File.WriteAllText(Path.Combine(AnwendungsdatenPfad.Replace("\", "/"), Name), "")
+        Next
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "Lizenzauswahl", "1")
+        Using Schliesser As New Dialoge
+            Programmstart()
+            Assert.Equal({"Lizenzauswahl", "Einstellungen"}, Schliesser.Geschlossen)
+        End Using
+        Assert.Equal("cufas2-Lizenz-a.lizenz", My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "LetzteLizenz", ""))
+        Assert.Equal("N/A", AktiveLizenz.Bezirk)
+        EntferneLizenzen()
+    End Sub
+
+    <Fact>
+    Public Sub HilfeZeigtDieVerlangteSeite()
+        Fenster.Hilfe.Show()
+        Fenster.Hilfe.SynchronisiereMenue("003__Arbeitsbereich\003__Programmeinstellungen\002__Seite »Lizenzen«.html")
+        Assert.Equal("Seite »Lizenzen«", Fenster.Hilfe.treeMenue.SelectedNode.Text)
+        Assert.Contains("Lizenz", Fenster.Hilfe.txtSeite.Text)
+        Fenster.Hilfe.Close()
     End Sub
 
 End Class
