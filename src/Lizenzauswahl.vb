@@ -21,14 +21,14 @@ Public Class Lizenzauswahl
         ' Zuletzt benutzte Lizenz vorwählen, sonst die erste
         If listLizenzen.Items.Count > 0 Then listLizenzen.SelectedIndex = 0
         For Zaehler = 0 To LizenzDateien.Count - 1
-            If LizenzDateien(Zaehler) = LetzteLizenz And Zaehler < listLizenzen.Items.Count Then
+            If LizenzDateien(Zaehler) = LetzteLizenz Then
                 listLizenzen.SelectedIndex = Zaehler
             End If
         Next
     End Sub
 
     Private Sub buttonOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonOK.Click
-        If listLizenzen.SelectedIndex < 0 Or listLizenzen.SelectedIndex >= LizenzDateien.Count Then Exit Sub
+        If listLizenzen.SelectedIndex < 0 Then Exit Sub
 
         Dim Datei As String = LizenzDateien(listLizenzen.SelectedIndex)
         AktiveLizenz = ErmittleLizenzInhalt(AnwendungsdatenPfad & "\" & Datei)

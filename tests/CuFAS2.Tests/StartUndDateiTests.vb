@@ -11,12 +11,14 @@ Public Class StartUndDateiTests
         Return CuFAS2.My.MyProject.Forms
     End Function
 
+    ''' <summary>
+    ''' Leert das Anwendungsdatenverzeichnis von Lizenzdateien und legt es an, falls es fehlt.
+    ''' </summary>
     Private Shared Sub EntferneLizenzen()
-        If Directory.Exists(AnwendungsdatenPfad) Then
-            For Each Datei In Directory.GetFiles(AnwendungsdatenPfad, "*.lizenz")
-                File.Delete(Datei)
-            Next
-        End If
+        Directory.CreateDirectory(AnwendungsdatenPfad.Replace("\", "/"))
+        For Each Datei In Directory.GetFiles(AnwendungsdatenPfad, "*.lizenz")
+            File.Delete(Datei)
+        Next
     End Sub
 
     Private Shared Function SpeichereVerfahren(Dokument As CuFASDokument) As String
@@ -30,7 +32,6 @@ Public Class StartUndDateiTests
     <Fact>
     Public Sub StartOhneLizenzZeigtAssistentenDannHauptfenster()
         EntferneLizenzen()
-        Directory.CreateDirectory(AnwendungsdatenPfad.Replace("\", "/"))
         File.WriteAllText(Path.Combine(AnwendungsdatenPfad.Replace("\", "/"), "cufas2-Lizenz-selbstgemacht.lizenz"), "Bezirk=Musterstadt")
         Using Schliesser As New Dialoge
             Dim Start As CuFAS2.Splash = Fenster.Splash
@@ -132,7 +133,6 @@ Public Class StartUndDateiTests
     <Fact>
     Public Sub MehrereLizenzenFuehrenZurAuswahl()
         EntferneLizenzen()
-        Directory.CreateDirectory(AnwendungsdatenPfad.Replace("\", "/"))
         For Each Name In {"cufas2-Lizenz-a.lizenz", "cufas2-Lizenz-b.lizenz"}
             File.WriteAllText(Path.Combine(AnwendungsdatenPfad.Replace("\", "/"), Name), "")
         Next
