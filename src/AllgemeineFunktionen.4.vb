@@ -289,5 +289,38 @@ Partial Module AllgemeineFunktionen
 
 #End Region
 
+#Region "Geschützte Verfahrensdateien"
+
+    ''' <summary>
+    ''' Erste Zeile einer geschützten Verfahrensdatei. Die zweite Zeile ist Base64 aus 16 Byte Salz
+    ''' und der mit AES verschlüsselten Verfahrensdatei; Schlüssel und IV leitet Rfc2898DeriveBytes
+    ''' aus Passwort und Salz ab.
+    ''' </summary>
+    Public Const KennungGeschuetzt As String = "CuFAS2-Verfahrensdatei/geschuetzt"
+
+    ''' <summary>
+    ''' Entschlüsselt eine geschützte Verfahrensdatei nach Ziel. False bei falschem Passwort oder
+    ''' beschädigten Daten; dann wird Ziel nicht beschrieben.
+    ''' </summary>
+    Public Function EntschluesseleDatei(ByVal Quelle As String, ByVal Ziel As String, ByVal Passwort As String) As Boolean
+        Try
+            Dim Zeilen() As String = IO.File.ReadAllLines(Quelle)
+            Dim Daten() As Byte = Convert.FromBase64String(Zeilen(1))
+            Dim Ableitung As New Rfc2898DeriveBytes(Passwort, Daten.Take(16).ToArray(), 10000)
+            Dim Klartext() As Byte
+            Using Verfahren As Aes = Aes.Create()
+                Klartext = Verfahren.CreateDecryptor(Ableitung.GetBytes(32), Ableitung.GetBytes(16)).TransformFinalBlock(Daten, 16, Daten.Length - 16)
+            End Using
+            ' Ein falsches Passwort ergibt keinen Klartext, der mit der XML-Deklaration beginnt.
+            If Zeilen(0) <> KennungGeschuetzt Or Not Text.Encoding.UTF8.GetString(Klartext).StartsWith("<?xml version=""1.0"" encoding=""utf-8""?>") Then Return False
+            IO.File.WriteAllBytes(Ziel, Klartext)
+            Return True
+        Catch
+            Return False
+        End Try
+    End Function
+
+#End Region
+
 
 End Module

@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Xml
 Imports System.Xml.XPath
 Imports System.Xml.Serialization
 Imports Microsoft.Win32
@@ -298,11 +299,14 @@ Partial Module AllgemeineFunktionen
 
 
     ''' <summary>
-    ''' Öffnet eine Verfahrensdatei (.cufx oder alte .cuf). Mit Dialog = True wird die Datei zuerst
-    ''' erfragt. Bei einem Fehler bleibt das offene Verfahren erhalten.
+    ''' Öffnet eine Verfahrensdatei (.cufx, geschützte .cufx oder alte .cuf). Mit Dialog = True wird
+    ''' die Datei zuerst erfragt. Bei einem Fehler bleibt das offene Verfahren erhalten.
     ''' </summary>
     Public Function XMLDateiLesen(ByVal Dialog As Boolean, Optional ByVal Datei As String = "") As Boolean
         Dim ErsteZeile As String = ""
+        Dim Klartext As String = ""                                     'Die lesbare Fassung: die Datei selbst oder ihre entschlüsselte Kopie
+        Dim Geschuetzt As Boolean = False
+        Dim Passwort As String = ""
         If Dialog Then
             Using Auswahl As New OpenFileDialog
                 Auswahl.Title = "Verfahrensdatei öffnen"
@@ -319,9 +323,37 @@ Partial Module AllgemeineFunktionen
             If ErsteZeile.StartsWith("CuFAS-NRW-Datei") Or ErsteZeile.StartsWith("CuFAS-Datei/1.1") Then
                 ' Die Konvertierung meldet ihre Fehler selbst.
                 If Not LadeAlteCUFDatei(Datei) Then Return False
-            ElseIf ErsteZeile = "<?xml version=""1.0"" encoding=""utf-8""?>" Then
+            Else
+                Klartext = Datei
+                If ErsteZeile <> "" And ErsteZeile <> "<?xml version=""1.0"" encoding=""utf-8""?>" Then
+                    ' Geschützte Datei: Passwort erfragen, bei leerer Eingabe auf Wunsch erneut
+                    Do While Passwort = ""
+                        Using Abfrage As New Entschluesseln
+                            Abfrage.lblPasswort.Text = "Bitte geben Sie das entsprechende Passwort ein, um die verschlüsselte Verfahrensdatei »" & Path.GetFileName(Datei) & "« zu öffnen."
+                            Abfrage.ShowDialog()
+                            Passwort = Abfrage.txtPasswort.Text
+                        End Using
+                        If Passwort = "" Then
+                            With Infofenster
+                                .WindowType = Infofenster.Fenstertyp.Fehler
+                                .AddInfoItem("Kein Passwort eingegeben", "Um eine verschlüsselte " & _
+                                             "Verfahrensdatei öffnen zu können, ist die Eingabe " & _
+                                             "des entsprechenden Passwortes erforderlich." & _
+                                             vbNewLine & vbNewLine & "Möchten Sie die Eingabe wiederholen?", "", "")
+                                .checkInfoOption.Visible = False
+                                .ConfigureButtons("Ja", "Nein", "")
+                                .ShowDialog()
+                                If .UserReturns.Knopf <> 1 Then Return False
+                            End With
+                        End If
+                    Loop
+                    Klartext = My.Computer.FileSystem.GetTempFileName
+                    Geschuetzt = True
+                    If Not EntschluesseleDatei(Datei, Klartext, Passwort) Then Throw New InvalidDataException
+                End If
+                If ErweitertesValidieren(Klartext) = -1 Then Throw New InvalidDataException
                 Dim NeuesDokument As CuFASDokument
-                Using Leser As New StreamReader(Datei)
+                Using Leser As New StreamReader(Klartext)
                     NeuesDokument = CType(New XmlSerializer(GetType(CuFASDokument)).Deserialize(Leser), CuFASDokument)
                 End Using
                 CuFASVerfahren = NeuesDokument
@@ -329,8 +361,6 @@ Partial Module AllgemeineFunktionen
                 gblnAbweichung = False
                 ' Eine Datei aus einem fremden Bezirk wird nur gelesen.
                 gblnSperren = (CuFASVerfahren.Amtsdaten.Bezirk <> AktiveLizenz.Bezirk)
-            Else
-                Throw New InvalidDataException
             End If
         Catch
             With Infofenster
@@ -341,16 +371,86 @@ Partial Module AllgemeineFunktionen
                                 vbNewLine & _
                                 "1. Die Datei befindet sich nicht (mehr) am angegebenen Ort." & vbNewLine & _
                                 "2. Die Datei wurde manuell verändert." & vbNewLine & _
-                                "3. Es handelt sich nicht um eine mit CuFAS NRW 2 erstellte CuFAS-Verfahrensdatei (.cufx).", "", "")
+                                "3. Es handelt sich nicht um eine mit CuFAS NRW 2 erstellte CuFAS-Verfahrensdatei (.cufx)." & _
+                                If(Geschuetzt, vbNewLine & "4. Die Datei ist verschlüsselt, und Sie haben ein falsches Passwort eingegeben.", ""), "", "")
+                .checkInfoOption.Visible = False
+                .ConfigureButtons("OK", "", "")
+                .ShowDialog()
+            End With
+            Return False
+        Finally
+            If Geschuetzt Then File.Delete(Klartext)
+        End Try
+        LetzteDateienListe(Datei)
+        Hauptfenster.AktualisiereSeiten()
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Speichert das offene Verfahren als .cufx (UTF-8 ohne BOM). Mit Dialog = True oder ohne
+    ''' offene Datei wird der Dateiname erfragt. Ein Verfahren einer fremden Lizenz wird nicht
+    ''' gespeichert.
+    ''' </summary>
+    Public Function XMLDateiSchreiben(ByVal Dialog As Boolean) As Boolean
+        Dim Datei As String = gstrOffeneDatei
+        If gblnSperren Then
+            With Infofenster
+                .WindowType = Infofenster.Fenstertyp.Fehler
+                .AddInfoItem("Speichern ist nicht möglich", "Die geöffnete Verfahrensdatei wurde mit einer fremden Lizenz erstellt. Speichern ist nicht möglich.", "", "")
+                .checkInfoOption.Visible = False
+                .ConfigureButtons("OK", "", "")
+                .ShowDialog()
+            End With
+            Return False
+        End If
+        If Dialog Or Datei = "" Then
+            Using Auswahl As New SaveFileDialog
+                Auswahl.Title = "Verfahrensdatei speichern"
+                Auswahl.Filter = "CuFAS-Verfahrensdateien (*.cufx)|*.cufx"
+                Auswahl.InitialDirectory = CufasArbeitsordner()
+                If Auswahl.ShowDialog() <> DialogResult.OK Then Return False
+                Datei = Auswahl.FileName
+            End Using
+        End If
+        CuFASVerfahren.ZuletztBearbeitet = Format(Date.Now, "dd.MM.yyyy HH:mm:ss")
+        CuFASVerfahren.Version += 1
+        Try
+            Using Schreiber As New StreamWriter(Datei, False, New Text.UTF8Encoding(False))
+                Call New XmlSerializer(GetType(CuFASDokument)).Serialize(Schreiber, CuFASVerfahren)
+            End Using
+        Catch
+            With Infofenster
+                .WindowType = Infofenster.Fenstertyp.Fehler
+                .AddInfoItem("Fehler beim Speichern der Verfahrensdatei", "Die CuFAS-Verfahrensdatei »" & Path.GetFileName(Datei) & "« konnte nicht gespeichert werden. Prüfen Sie, ob der Ort beschreibbar ist und kein anderes Programm auf die Datei zugreift.", "", "")
                 .checkInfoOption.Visible = False
                 .ConfigureButtons("OK", "", "")
                 .ShowDialog()
             End With
             Return False
         End Try
+        gstrOffeneDatei = Datei
         LetzteDateienListe(Datei)
-        Hauptfenster.AktualisiereSeiten()
+        Hauptfenster.Text = "CuFAS - " & Path.GetFileName(Datei)
         Return True
+    End Function
+
+    ''' <summary>
+    ''' Prüft eine unverschlüsselte Verfahrensdatei gegen das Schema aus der Ressource
+    ''' CuFAS_Verfahren: -1 bei einer ungültigen oder unlesbaren Datei, sonst 0.
+    ''' </summary>
+    Public Function ErweitertesValidieren(ByVal Datei As String) As Integer
+        Dim Pruefung As New XmlReaderSettings
+        Pruefung.ValidationType = ValidationType.Schema
+        Pruefung.Schemas.Add(Nothing, XmlReader.Create(New StringReader(My.Resources.CuFAS_Verfahren)))
+        Try
+            Using Leser As XmlReader = XmlReader.Create(Datei, Pruefung)
+                While Leser.Read()
+                End While
+            End Using
+            Return 0
+        Catch
+            Return -1
+        End Try
     End Function
 
 #End Region

@@ -60,11 +60,9 @@ Partial Class Hauptfenster
         Me.MenuDateiOeffnen.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.O), System.Windows.Forms.Keys)
         Me.MenuDateiOeffnen.Text = "Ö&ffnen..."
         Me.MenuDateiSep1.Name = "MenuDateiSep1"
-        Me.MenuDateiSpeichern.Enabled = False
         Me.MenuDateiSpeichern.Name = "MenuDateiSpeichern"
         Me.MenuDateiSpeichern.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
         Me.MenuDateiSpeichern.Text = "&Speichern"
-        Me.MenuDateiSpeichernUnter.Enabled = False
         Me.MenuDateiSpeichernUnter.Name = "MenuDateiSpeichernUnter"
         Me.MenuDateiSpeichernUnter.Text = "Speichern &unter..."
         Me.MenuDateiSep2.Name = "MenuDateiSep2"

@@ -46,6 +46,14 @@ Public Class Hauptfenster
         XMLDateiLesen(True)
     End Sub
 
+    Private Sub MenuDateiSpeichern_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuDateiSpeichern.Click
+        XMLDateiSchreiben(False)
+    End Sub
+
+    Private Sub MenuDateiSpeichernUnter_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuDateiSpeichernUnter.Click
+        XMLDateiSchreiben(True)
+    End Sub
+
     Private Sub MenuDateiBeenden_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuDateiBeenden.Click
         Me.Close()
     End Sub

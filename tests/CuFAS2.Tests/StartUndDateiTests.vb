@@ -1,3 +1,4 @@
+Imports System.Security.Cryptography
 Imports System.Xml.Serialization
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
@@ -26,6 +27,18 @@ Public Class StartUndDateiTests
         Using Schreiber As New StreamWriter(Pfad, False, New Text.UTF8Encoding(False))
             Call New XmlSerializer(GetType(CuFASDokument)).Serialize(Schreiber, Dokument)
         End Using
+        Return Pfad
+    End Function
+
+    ''' <summary>
+    ''' Schützt eine Verfahrensdatei mit dem Passwort: Kennung, dann Base64 aus Salz und AES-Daten.
+    ''' </summary>
+    Private Shared Function Verschluessele(Pfad As String, Passwort As String) As String
+        Dim Salz(15) As Byte
+        Dim Ableitung As New Rfc2898DeriveBytes(Passwort, Salz, 10000)
+        Dim Klartext() As Byte = File.ReadAllBytes(Pfad)
+        Dim Geheim() As Byte = Aes.Create().CreateEncryptor(Ableitung.GetBytes(32), Ableitung.GetBytes(16)).TransformFinalBlock(Klartext, 0, Klartext.Length)
+        File.WriteAllLines(Pfad, {KennungGeschuetzt, Convert.ToBase64String(Salz.Concat(Geheim).ToArray())})
         Return Pfad
     End Function
 
@@ -74,6 +87,11 @@ Public Class StartUndDateiTests
         Dim Pfad As String = SpeichereVerfahren(CuFASVerfahren)
         Assert.True(XMLDateiLesen(False, Pfad))
         Assert.True(gblnSperren)
+        Using Schliesser As New Dialoge
+            Assert.False(XMLDateiSchreiben(False))
+            Assert.Equal({"Infofenster"}, Schliesser.Geschlossen)
+        End Using
+        Assert.Equal(0, CuFASVerfahren.Version)
         File.Delete(Pfad)
     End Sub
 
@@ -82,12 +100,50 @@ Public Class StartUndDateiTests
         NeuesVerfahren()
         CuFASVerfahren.Verfahren.Geschaeftsnummer = "offen"
         Dim Pfad As String = Path.GetTempFileName()
-        File.WriteAllText(Pfad, "<?xml version=""1.0"" encoding=""utf-8""?>" & vbCrLf & "<CuFASDokument><Verfahren>")
+        File.WriteAllText(Pfad, "<?xml version=""1.0"" encoding=""utf-8""?>" & vbCrLf & "<CuFASDokument><Fremd /></CuFASDokument>")
         Using Schliesser As New Dialoge
             Assert.False(XMLDateiLesen(False, Pfad))
             Assert.Equal({"Infofenster"}, Schliesser.Geschlossen)
         End Using
         Assert.Equal("offen", CuFASVerfahren.Verfahren.Geschaeftsnummer)
+        File.Delete(Pfad)
+    End Sub
+
+    <Fact>
+    Public Sub SpeichernUndWiederOeffnenZaehltVersion()
+        NeuesVerfahren()
+        CuFASVerfahren.Verfahren.Geschaeftsnummer = "8/2026"
+        gstrOffeneDatei = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".cufx")
+        Dim Pfad As String = gstrOffeneDatei
+        Assert.True(XMLDateiSchreiben(False))
+        Assert.Equal(Pfad, My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "LetzteDatei1", ""))
+        Assert.Equal("<?xml version=""1.0"" encoding=""utf-8""?>", Text.Encoding.ASCII.GetString(File.ReadAllBytes(Pfad), 0, 38))
+        Assert.True(XMLDateiSchreiben(False))
+        NeuesVerfahren()
+        Assert.True(XMLDateiLesen(False, Pfad))
+        Assert.Equal("8/2026", CuFASVerfahren.Verfahren.Geschaeftsnummer)
+        Assert.Equal(2, CuFASVerfahren.Version)
+        File.Delete(Pfad)
+    End Sub
+
+    <Fact>
+    Public Sub GeschuetzteDateiBrauchtPasswort()
+        NeuesVerfahren()
+        CuFASVerfahren.Verfahren.Geschaeftsnummer = "9/2026"
+        Dim Pfad As String = Verschluessele(SpeichereVerfahren(CuFASVerfahren), "geheim7")
+        NeuesVerfahren()
+        Dim Eingaben As New Queue(Of String)({"falsch", "", "geheim7"})
+        Using Schliesser As New Dialoge(Sub(Fenster)
+                                            If TypeOf Fenster Is CuFAS2.Entschluesseln Then CType(Fenster, CuFAS2.Entschluesseln).txtPasswort.Text = Eingaben.Dequeue()
+                                        End Sub)
+            Assert.False(XMLDateiLesen(False, Pfad))
+            Assert.Null(CuFASVerfahren.Verfahren.Geschaeftsnummer)
+            ' Nach leerer Eingabe fragt das Programm, ob erneut eingegeben werden soll (»Ja«).
+            Assert.True(XMLDateiLesen(False, Pfad))
+            Assert.Equal({"Entschluesseln", "Infofenster", "Entschluesseln", "Infofenster", "Entschluesseln"}, Schliesser.Geschlossen)
+        End Using
+        Assert.Equal("9/2026", CuFASVerfahren.Verfahren.Geschaeftsnummer)
+        Assert.Equal(Pfad, gstrOffeneDatei)
         File.Delete(Pfad)
     End Sub
 
