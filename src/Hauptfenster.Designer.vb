@@ -34,10 +34,13 @@ Partial Class Hauptfenster
         Me.HauptSeite1 = New CuFAS2.Seite1()
         Me.tabSeite5 = New System.Windows.Forms.TabPage()
         Me.HauptSeite5 = New CuFAS2.Seite5()
+        Me.tabSeite7 = New System.Windows.Forms.TabPage()
+        Me.HauptSeite7 = New CuFAS2.Seite7()
         Me.MenuHaupt.SuspendLayout()
         Me.tabHaupt.SuspendLayout()
         Me.tabSeite1.SuspendLayout()
         Me.tabSeite5.SuspendLayout()
+        Me.tabSeite7.SuspendLayout()
         Me.SuspendLayout()
         '
         'MenuHaupt
@@ -96,6 +99,7 @@ Partial Class Hauptfenster
         '
         Me.tabHaupt.Controls.Add(Me.tabSeite1)
         Me.tabHaupt.Controls.Add(Me.tabSeite5)
+        Me.tabHaupt.Controls.Add(Me.tabSeite7)
         Me.tabHaupt.Dock = System.Windows.Forms.DockStyle.Fill
         Me.tabHaupt.Location = New System.Drawing.Point(0, 24)
         Me.tabHaupt.Name = "tabHaupt"
@@ -119,6 +123,14 @@ Partial Class Hauptfenster
         Me.HauptSeite5.Dock = System.Windows.Forms.DockStyle.Fill
         Me.HauptSeite5.Name = "HauptSeite5"
         '
+        'tabSeite7
+        '
+        Me.tabSeite7.Controls.Add(Me.HauptSeite7)
+        Me.tabSeite7.Name = "tabSeite7"
+        Me.tabSeite7.Text = "Finanzen"
+        Me.HauptSeite7.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.HauptSeite7.Name = "HauptSeite7"
+        '
         'Hauptfenster
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -134,6 +146,7 @@ Partial Class Hauptfenster
         Me.MenuHaupt.PerformLayout()
         Me.tabSeite1.ResumeLayout(False)
         Me.tabSeite5.ResumeLayout(False)
+        Me.tabSeite7.ResumeLayout(False)
         Me.tabHaupt.ResumeLayout(False)
         Me.ResumeLayout(False)
         Me.PerformLayout()
@@ -159,4 +172,6 @@ Partial Class Hauptfenster
     Friend WithEvents HauptSeite1 As CuFAS2.Seite1
     Friend WithEvents tabSeite5 As System.Windows.Forms.TabPage
     Friend WithEvents HauptSeite5 As CuFAS2.Seite5
+    Friend WithEvents tabSeite7 As System.Windows.Forms.TabPage
+    Friend WithEvents HauptSeite7 As CuFAS2.Seite7
 End Class

@@ -14,13 +14,44 @@ Public Class Hauptfenster
         End If
         HauptSeite1.Verfahrensstart()
         HauptSeite5.Verfahrensstart()
+        HauptSeite7.Verfahrensstart()
     End Sub
 
     ''' <summary>
-    ''' Liest die Textbausteine neu ein, die Programmeinstellungen können sie geändert haben.
+    ''' Liest die Textbausteine neu ein, die Programmeinstellungen können sie geändert haben, und
+    ''' bietet sie in den Bemerkungen der Kostenrechnung neu an.
     ''' </summary>
     Public Sub FuelleBausteineListen()
         XMLTextbausteineLesen()
+        Bemerkungen.FuelleBausteine()
+    End Sub
+
+    ''' <summary>
+    ''' Schreibt die Vermerke des Protokolls neu, deren AutoText gesetzt ist: Vermerk1 aus dem
+    ''' Erscheinen der Parteien, Vermerk2 aus den nicht aufgehobenen Ordnungsgeldern.
+    ''' </summary>
+    Public Sub AutoTextBemerkungen()
+        With CuFASVerfahren.Verfahren.Protokoll
+            If .Vermerk1.AutoText Then
+                If .istErschienenAntrag And .istErschienenGegner Then
+                    .Vermerk1.Value = "Beide Parteien sind zur Schlichtungsverhandlung erschienen."
+                ElseIf .istErschienenAntrag Then
+                    .Vermerk1.Value = "Nur die antragstellende Partei ist zur Schlichtungsverhandlung erschienen."
+                ElseIf .istErschienenGegner Then
+                    .Vermerk1.Value = "Nur die Gegenpartei ist zur Schlichtungsverhandlung erschienen."
+                Else
+                    .Vermerk1.Value = "Keine der Parteien ist zur Schlichtungsverhandlung erschienen."
+                End If
+            End If
+            If .Vermerk2.AutoText Then
+                .Vermerk2.Value = ""
+                For Each Ordnungsgeld In CuFASVerfahren.Verfahren.Finanzen.Ordnungsgeld.FindAll(Function(o) Not o.Aufgehoben)
+                    .Vermerk2.Value = Trim(.Vermerk2.Value & " Gegen " & FormulierePerson(Ordnungsgeld.SchuldnerID, AllgemeineFunktionen.AnredeFormulierung.Empfaenger) & _
+                        If(Ordnungsgeld.Grund = CuFASDokumentVerfahrenFinanzenOrdnungsgeldGrund.NichtErschienen, " wurde wegen Nichterscheinens", " wurde wegen vorzeitigen Verlassens der Schlichtungsverhandlung") & _
+                        " ein Ordnungsgeld in Höhe von " & FormatiereBetrag(Ordnungsgeld.Value) & " EUR festgesetzt.")
+                Next
+            End If
+        End With
     End Sub
 
     Public Sub MenuDateiLetzte_Click(ByVal sender As Object, ByVal e As EventArgs)

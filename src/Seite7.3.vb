@@ -203,4 +203,132 @@ Partial Public Class Seite7
         ToolTipKosten2.SetToolTip(comboZusRechnungen, comboZusRechnungen.Text)
     End Sub
 
+    ''' <summary>
+    ''' Baut Listen und Summen der Seite neu auf; nach jedem neuen oder geöffneten Verfahren und
+    ''' nach jeder Änderung. Ordnungsgelder gibt es nur im Strafrecht.
+    ''' </summary>
+    Public Sub Verfahrensstart()
+        panelOrdnungsgelder.Visible = (AllgemeineFunktionen.CuFASVerfahren.Verfahren.Rechtsform = CuFASDokumentVerfahrenRechtsform.Strafrecht)
+        ErstelleListeZahlungen()
+        ErstelleListeOrdnungsgelder()
+        ErstelleListeRechnungen()
+        ErstelleHauptrechnung(True)
+    End Sub
+
+    Public Sub ErstelleListeZahlungen()
+        comboZahlungen.Items.Clear()
+        ZahlungListe.Clear()
+        ZahlungListe.AddRange(AllgemeineFunktionen.CuFASVerfahren.Verfahren.Finanzen.Zahlung)
+        ZahlungListe.Sort(AddressOf Praedikate.SortiereZahlungen)
+        For Each Zahlung In ZahlungListe
+            comboZahlungen.Items.Add(Format(Zahlung.Datum, "dd.MM.yyyy") & " | " & AllgemeineFunktionen.FormatiereBetrag(Zahlung.Value) & " EUR | " & _
+                                     AllgemeineFunktionen.FormulierePerson(Zahlung.ZahlerID, AllgemeineFunktionen.AnredeFormulierung.Keine))
+        Next
+        ' Wie bei den Ordnungsgeldern ist der letzte Eintrag gewählt.
+        If comboZahlungen.Items.Count > 0 Then comboZahlungen.SelectedIndex = comboZahlungen.Items.Count - 1
+        buttonZahlungBearbeiten.Enabled = (comboZahlungen.Items.Count > 0)
+        buttonKostenButton2.Enabled = (comboZahlungen.Items.Count > 0)
+        ToolTipKosten2.SetToolTip(comboZahlungen, comboZahlungen.Text)
+    End Sub
+
+    Private Function Hauptrechnung() As CuFASDokumentVerfahrenFinanzenRechnung
+        Praedikate.FindString = "r0"
+        Return AllgemeineFunktionen.CuFASVerfahren.Verfahren.Finanzen.Rechnung.Find(AddressOf Praedikate.SucheRechnungID)
+    End Function
+
+    ''' <summary>
+    ''' Preis der Seiten Nummer Ab + 1 bis Ab + Anzahl, gestuft wie in ErstelleListeRechnungen: bis
+    ''' einschließlich proFormular2abSeite je proFormular1, danach je proFormular2.
+    ''' </summary>
+    Private Function Seitenpreis(ByVal Ab As Long, ByVal Anzahl As Long) As Decimal
+        With AllgemeineFunktionen.CuFASVerfahren.Verfahren.Finanzen
+            Dim ErsteStufe As Long = Math.Max(0, Math.Min(Anzahl, .proFormular2abSeite - Ab))
+            Return ErsteStufe * .proFormular1 + (Anzahl - ErsteStufe) * .proFormular2
+        End With
+    End Function
+
+    ''' <summary>
+    ''' Zeigt die Haupt-Kostenrechnung r0 und ihre Abrechnung; mit Felder = True auch die
+    ''' Eingabefelder aus r0.
+    ''' </summary>
+    Public Sub ErstelleHauptrechnung(Optional ByVal Felder As Boolean = False)
+        Dim r0 As CuFASDokumentVerfahrenFinanzenRechnung = Hauptrechnung()
+        Dim Formulare As Long = 0
+        Dim Gebuehr, Gesamt, Vorschuss, ZahlungAntrag, ZahlungGegner, Betrag As Decimal
+
+        ' Formulardrucke zählen in r0, wenn sie in die Kostenrechnung sollen und keiner anderen
+        ' Rechnung zugeordnet sind.
+        With AllgemeineFunktionen.CuFASVerfahren.Formulardruck
+            For Each Liste As IEnumerable(Of Druck) In New IEnumerable(Of Druck)() { _
+                .Antrag.FindAll(Function(d) d.inKostenrechnungID = "" Or d.inKostenrechnungID = "r0"), _
+                .Protokoll.FindAll(Function(d) d.inKostenrechnungID = "" Or d.inKostenrechnungID = "r0"), _
+                .ErfolglosSuehne.FindAll(Function(d) d.inKostenrechnungID = "" Or d.inKostenrechnungID = "r0"), _
+                .DatenschutzInfo.FindAll(Function(d) d.inKostenrechnungID = "" Or d.inKostenrechnungID = "r0"), _
+                .Ladung, .VorschussForderung, .Quittung, .Kostenrechnung, .BescheidOrdnungsgeld, .Terminverlegung, _
+                .BestaetigungBehoerden, .PZU, .BestaetigungEmpfang}
+                For Each Eintrag As Druck In Liste
+                    If Eintrag.inKostenrechnung Then Formulare += Eintrag.Seiten
+                Next
+            Next
+        End With
+
+        With AllgemeineFunktionen.CuFASVerfahren.Verfahren.Finanzen
+            If AllgemeineFunktionen.CuFASVerfahren.Verfahren.Protokoll.Ergebnis = CuFASDokumentVerfahrenProtokollErgebnis.Vergleich Then
+                Gebuehr = .mitVergleich
+            Else
+                Gebuehr = .ohneVergleich
+            End If
+            Gesamt = Gebuehr + r0.Gebuehr.Value + Seitenpreis(0, Formulare) + Seitenpreis(Formulare, r0.Seiten.Value) + _
+                AllgemeineFunktionen.CuFASVerfahren.Formulardruck.PZU.Count * .proPZU + _
+                r0.Porto.Value + r0.Dolmetscher.Value + r0.TelefonFahrt.Value + r0.Sonstiges.Value
+
+            ' Zahlt die Schiedsperson (p0), ist es eine Rückzahlung an die Partei des Empfängers.
+            For Each Zahlung In .Zahlung.FindAll(Function(z) z.RechnungID = "r0")
+                Betrag = If(Zahlung.ZahlerID = "p0", -Zahlung.Value, Zahlung.Value)
+                If AllgemeineFunktionen.InWelcherPartei(If(Zahlung.ZahlerID = "p0", Zahlung.EmpfaengerID, Zahlung.ZahlerID)).AlsTyp = AllgemeineFunktionen.Partei.Gegenpartei Then
+                    ZahlungGegner += Betrag
+                ElseIf Zahlung.ZahlungTyp = CuFASDokumentVerfahrenFinanzenZahlungZahlungTyp.Vorschuss Then
+                    Vorschuss += Betrag
+                Else
+                    ZahlungAntrag += Betrag
+                End If
+            Next
+        End With
+
+        If Felder Then
+            Fuellen = True
+            txtKostenGebuehr2.Text = AllgemeineFunktionen.FormatiereBetrag(r0.Gebuehr.Value)
+            txtKostenBriefeSeiten.Text = r0.Seiten.Value
+            txtKostenPorto.Text = AllgemeineFunktionen.FormatiereBetrag(r0.Porto.Value)
+            txtKostenDolmetscher.Text = AllgemeineFunktionen.FormatiereBetrag(r0.Dolmetscher.Value)
+            txtKostenTelefon.Text = AllgemeineFunktionen.FormatiereBetrag(r0.TelefonFahrt.Value)
+            txtKostenSonst.Text = AllgemeineFunktionen.FormatiereBetrag(r0.Sonstiges.Value)
+            txtAnteilGegner.Text = AllgemeineFunktionen.FormatiereBetrag(r0.GegnerAnteil)
+            Fuellen = False
+        End If
+        txtKostenGebuehr.Text = AllgemeineFunktionen.FormatiereBetrag(Gebuehr)
+        txtKostenFormulareSeiten.Text = Formulare
+        txtKostenFormulare.Text = AllgemeineFunktionen.FormatiereBetrag(Seitenpreis(0, Formulare))
+        txtKostenBriefe.Text = AllgemeineFunktionen.FormatiereBetrag(Seitenpreis(Formulare, r0.Seiten.Value))
+        txtKostenPZU.Text = AllgemeineFunktionen.FormatiereBetrag(AllgemeineFunktionen.CuFASVerfahren.Formulardruck.PZU.Count * AllgemeineFunktionen.CuFASVerfahren.Verfahren.Finanzen.proPZU)
+        txtKostenGesamt.Text = AllgemeineFunktionen.FormatiereBetrag(Gesamt)
+        txtAnteilAntrag.Text = AllgemeineFunktionen.FormatiereBetrag(Gesamt - r0.GegnerAnteil)
+        txtVorschussAntrag.Text = AllgemeineFunktionen.FormatiereBetrag(Vorschuss)
+        txtZahlungAntrag.Text = AllgemeineFunktionen.FormatiereBetrag(ZahlungAntrag)
+        txtZahlungGegner.Text = AllgemeineFunktionen.FormatiereBetrag(ZahlungGegner)
+        ZeigeStatus(Gesamt - r0.GegnerAnteil - Vorschuss - ZahlungAntrag, txtForderungAntrag, picBeglichenAntrag1, picBeglichenAntrag2, picBeglichenAntrag3)
+        ZeigeStatus(r0.GegnerAnteil - ZahlungGegner, txtForderungGegner, picBeglichenGegner1, picBeglichenGegner2, picBeglichenGegner3)
+    End Sub
+
+    ''' <summary>
+    ''' Was eine Partei noch zahlen muss (negativ: was sie zurückerhält), und das passende Bild:
+    ''' beglichen, Rückerstattung offen oder noch nicht beglichen.
+    ''' </summary>
+    Private Sub ZeigeStatus(ByVal Forderung As Decimal, ByVal Feld As TextBox, ByVal Beglichen As PictureBox, ByVal Erstattung As PictureBox, ByVal Offen As PictureBox)
+        Feld.Text = AllgemeineFunktionen.FormatiereBetrag(Forderung)
+        Beglichen.Visible = (Forderung = 0)
+        Erstattung.Visible = (Forderung < 0)
+        Offen.Visible = (Forderung > 0)
+    End Sub
+
 End Class
