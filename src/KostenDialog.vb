@@ -10,6 +10,7 @@ Public Class KostenDialog
     Private Zeilen As Integer
 
     Public Sub New()
+        Name = [GetType]().Name
         Font = New Font("Microsoft Sans Serif", 9.75!)
         FormBorderStyle = FormBorderStyle.FixedDialog
         MaximizeBox = False
