@@ -92,63 +92,49 @@ Partial Public Class Seite7
     End Sub
 
     ''' <summary>
-    ''' Neue Zahlung, zunächst ein Vorschuss von p1 an die Schiedsperson auf die Haupt-Kostenrechnung.
+    ''' Gemeinsamer Ablauf der Knöpfe für Zahlungen, Ordnungsgelder und zusätzliche Rechnungen:
+    ''' Neu legt den neuen Eintrag an, wenn sein Dialog mit »OK« schließt, Entfernen löscht den
+    ''' gewählten, Bearbeiten zeigt ihn im Dialog. Danach wird die Seite neu aufgebaut.
     ''' </summary>
-    Private Sub buttonKostenButton1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles buttonKostenButton1.Click
-        Dim Zahlung As New CuFASDokumentVerfahrenFinanzenZahlung With {.Datum = Date.Today, .ZahlerID = "p1", .EmpfaengerID = "p0", .RechnungID = "r0"}
-        If Not ZahlungBearbeiten.Bearbeite(Zahlung) Then Exit Sub
-        Zahlung.IDZahlung = NeueID(IDBereich.Zahlungen, CuFASVerfahren)
-        CuFASVerfahren.Verfahren.Finanzen.Zahlung.Add(Zahlung)
+    Private Sub Eintrag_Click(Of T)(ByVal Knopf As Object, ByVal Neu As Button, ByVal Entfernen As Button, ByVal Liste As List(Of T), _
+                                    ByVal Gewaehlt As T, ByVal NeuerEintrag As T, ByVal Bearbeite As Func(Of T, Boolean))
+        If Knopf Is Entfernen Then
+            Liste.Remove(Gewaehlt)
+        ElseIf Knopf Is Neu Then
+            If Not Bearbeite(NeuerEintrag) Then Exit Sub
+            Liste.Add(NeuerEintrag)
+        ElseIf Not Bearbeite(Gewaehlt) Then
+            Exit Sub
+        End If
         Verfahrensstart()
-    End Sub
-
-    Private Sub buttonKostenButton2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles buttonKostenButton2.Click
-        CuFASVerfahren.Verfahren.Finanzen.Zahlung.Remove(ZahlungListe(comboZahlungen.SelectedIndex))
-        Verfahrensstart()
-    End Sub
-
-    Private Sub buttonZahlungBearbeiten_Click(ByVal sender As Object, ByVal e As EventArgs) Handles buttonZahlungBearbeiten.Click
-        If ZahlungBearbeiten.Bearbeite(ZahlungListe(comboZahlungen.SelectedIndex)) Then Verfahrensstart()
     End Sub
 
     ''' <summary>
-    ''' Neues Ordnungsgeld, zunächst gegen p2 zum Termin des Protokolls.
+    ''' Eine neue Zahlung ist zunächst ein Vorschuss von p1 an die Schiedsperson auf die
+    ''' Haupt-Kostenrechnung.
     ''' </summary>
-    Private Sub buttonKostenButton3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles buttonKostenButton3.Click
-        Dim Ordnungsgeld As New CuFASDokumentVerfahrenFinanzenOrdnungsgeld With {.Datum = Date.Today, .SchuldnerID = "p2", .TerminID = CuFASVerfahren.Verfahren.Protokoll.TerminID}
-        If Not OrdnungsgeldBearbeiten.Bearbeite(Ordnungsgeld) Then Exit Sub
-        Ordnungsgeld.IDOrdnungsgeld = NeueID(IDBereich.RechnungenOG, CuFASVerfahren)
-        CuFASVerfahren.Verfahren.Finanzen.Ordnungsgeld.Add(Ordnungsgeld)
-        Verfahrensstart()
-    End Sub
-
-    Private Sub buttonKostenButton4_Click(ByVal sender As Object, ByVal e As EventArgs) Handles buttonKostenButton4.Click
-        CuFASVerfahren.Verfahren.Finanzen.Ordnungsgeld.Remove(OrdnungsgeldListe(comboOrdnungsgelder.SelectedIndex))
-        Verfahrensstart()
-    End Sub
-
-    Private Sub buttonOrdnungsgeldBearbeiten_Click(ByVal sender As Object, ByVal e As EventArgs) Handles buttonOrdnungsgeldBearbeiten.Click
-        If OrdnungsgeldBearbeiten.Bearbeite(OrdnungsgeldListe(comboOrdnungsgelder.SelectedIndex)) Then Verfahrensstart()
+    Private Sub Zahlung_Click(ByVal sender As Object, ByVal e As EventArgs) Handles buttonKostenButton1.Click, buttonKostenButton2.Click, buttonZahlungBearbeiten.Click
+        Eintrag_Click(sender, buttonKostenButton1, buttonKostenButton2, CuFASVerfahren.Verfahren.Finanzen.Zahlung, ZahlungListe.ElementAtOrDefault(comboZahlungen.SelectedIndex), _
+                      New CuFASDokumentVerfahrenFinanzenZahlung With {.IDZahlung = NeueID(IDBereich.Zahlungen, CuFASVerfahren), .Datum = Date.Today, .ZahlerID = "p1", .EmpfaengerID = "p0", .RechnungID = "r0"}, _
+                      Function(Zahlung) ZahlungBearbeiten.Bearbeite(Zahlung))
     End Sub
 
     ''' <summary>
-    ''' Neue zusätzliche Kostenrechnung, zunächst an p1.
+    ''' Ein neues Ordnungsgeld richtet sich zunächst gegen p2 zum Termin des Protokolls.
     ''' </summary>
-    Private Sub buttonKostenButton5_Click(ByVal sender As Object, ByVal e As EventArgs) Handles buttonKostenButton5.Click
-        Dim Rechnung As New CuFASDokumentVerfahrenFinanzenRechnung With {.Datum = Date.Today, .SchuldnerID = "p1"}
-        If Not RechnungBearbeiten.Bearbeite(Rechnung) Then Exit Sub
-        Rechnung.IDRechnung = NeueID(IDBereich.RechnungenOG, CuFASVerfahren)
-        CuFASVerfahren.Verfahren.Finanzen.Rechnung.Add(Rechnung)
-        Verfahrensstart()
+    Private Sub Ordnungsgeld_Click(ByVal sender As Object, ByVal e As EventArgs) Handles buttonKostenButton3.Click, buttonKostenButton4.Click, buttonOrdnungsgeldBearbeiten.Click
+        Eintrag_Click(sender, buttonKostenButton3, buttonKostenButton4, CuFASVerfahren.Verfahren.Finanzen.Ordnungsgeld, OrdnungsgeldListe.ElementAtOrDefault(comboOrdnungsgelder.SelectedIndex), _
+                      New CuFASDokumentVerfahrenFinanzenOrdnungsgeld With {.IDOrdnungsgeld = NeueID(IDBereich.RechnungenOG, CuFASVerfahren), .Datum = Date.Today, .SchuldnerID = "p2", .TerminID = CuFASVerfahren.Verfahren.Protokoll.TerminID}, _
+                      Function(Ordnungsgeld) OrdnungsgeldBearbeiten.Bearbeite(Ordnungsgeld))
     End Sub
 
-    Private Sub buttonKostenButton6_Click(ByVal sender As Object, ByVal e As EventArgs) Handles buttonKostenButton6.Click
-        CuFASVerfahren.Verfahren.Finanzen.Rechnung.Remove(RechnungListe(comboZusRechnungen.SelectedIndex))
-        Verfahrensstart()
-    End Sub
-
-    Private Sub buttonZusRechnungBearbeiten_Click(ByVal sender As Object, ByVal e As EventArgs) Handles buttonZusRechnungBearbeiten.Click
-        If RechnungBearbeiten.Bearbeite(RechnungListe(comboZusRechnungen.SelectedIndex)) Then Verfahrensstart()
+    ''' <summary>
+    ''' Eine neue zusätzliche Kostenrechnung geht zunächst an p1.
+    ''' </summary>
+    Private Sub Rechnung_Click(ByVal sender As Object, ByVal e As EventArgs) Handles buttonKostenButton5.Click, buttonKostenButton6.Click, buttonZusRechnungBearbeiten.Click
+        Eintrag_Click(sender, buttonKostenButton5, buttonKostenButton6, CuFASVerfahren.Verfahren.Finanzen.Rechnung, RechnungListe.ElementAtOrDefault(comboZusRechnungen.SelectedIndex), _
+                      New CuFASDokumentVerfahrenFinanzenRechnung With {.IDRechnung = NeueID(IDBereich.RechnungenOG, CuFASVerfahren), .Datum = Date.Today, .SchuldnerID = "p1"}, _
+                      Function(Rechnung) RechnungBearbeiten.Bearbeite(Rechnung))
     End Sub
 
 #End Region
