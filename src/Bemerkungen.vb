@@ -12,7 +12,7 @@ Public Class Bemerkungen
     Friend txtTelefonFahrt As TextBox = Zeile("Telefon- und Fahrtkosten", New TextBox)
     Friend txtSonstiges As TextBox = Zeile("Sonstige Kosten", New TextBox)
     Friend comboBausteine As ComboBox = Auswahlfeld("Textbaustein")
-    Friend WithEvents buttonEinfuegen As Button = Zeile("", New Button With {.Text = "In die gewählte Bemerkung einfügen"})
+    Friend WithEvents buttonEinfuegen As Button = Zeile("", New Button With {.Text = "Einfügen", .Height = 27})
     ' Das Bemerkungsfeld, das zuletzt den Fokus hatte; dorthin wird ein Textbaustein eingefügt.
     Private Ziel As TextBox = txtGebuehr
 
@@ -32,7 +32,7 @@ Public Class Bemerkungen
         For Each Baustein In Textbausteine.Baustein
             comboBausteine.Items.Add(Baustein.Value)
         Next
-        comboBausteine.SelectedIndex = comboBausteine.Items.IndexOf(TempBemerkungen)
+        comboBausteine.SelectedItem = TempBemerkungen
     End Sub
 
     ''' <summary>
