@@ -16,6 +16,10 @@ Partial Public Class Seite7
     Public OrdnungsgeldListe As New List(Of CuFASDokumentVerfahrenFinanzenOrdnungsgeld)
     Public RechnungListe As New List(Of CuFASDokumentVerfahrenFinanzenRechnung)
 
+    ' Solange die Eingabefelder aus r0 gefüllt werden (auch beim Aufbau der Seite), schreiben sie
+    ' nicht nach r0 zurück.
+    Private Fuellen As Boolean = True
+
 #End Region
 
     Public Sub New()
@@ -32,5 +36,107 @@ Partial Public Class Seite7
         End If
         MyBase.Dispose(disposing)
     End Sub
+
+#Region "Ereignisse"
+
+    Private Sub Seite7_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        panSeite7Split.Panel1.BackColor = ProfessionalColors.ToolStripGradientMiddle
+        panSeite7Split.Panel2.BackColor = ProfessionalColors.ToolStripGradientBegin
+    End Sub
+
+    ''' <summary>
+    ''' Betragsfelder nehmen Ziffern und ein Komma an, die Gebührenanpassung auch ein Minus, die
+    ''' Seitenzahl nur Ziffern.
+    ''' </summary>
+    Private Sub Betrag_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles txtAnteilGegner.KeyPress, _
+        txtKostenBriefeSeiten.KeyPress, txtKostenDolmetscher.KeyPress, txtKostenGebuehr.KeyPress, txtKostenPorto.KeyPress, _
+        txtKostenSonst.KeyPress, txtKostenTelefon.KeyPress, txtKostenGebuehr2.KeyPress
+        e.Handled = Not NurNummern(Asc(e.KeyChar), sender IsNot txtKostenBriefeSeiten, sender Is txtKostenGebuehr2)
+    End Sub
+
+    ''' <summary>
+    ''' Die Eingaben gehen sofort in r0, die Summen folgen.
+    ''' </summary>
+    Private Sub Kosten_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtAnteilGegner.TextChanged, _
+        txtKostenBriefeSeiten.TextChanged, txtKostenDolmetscher.TextChanged, txtKostenPorto.TextChanged, _
+        txtKostenSonst.TextChanged, txtKostenTelefon.TextChanged, txtKostenGebuehr2.TextChanged
+        If Fuellen Then Exit Sub
+        With Hauptrechnung()
+            .Gebuehr.Value = WandleBetragZurueck(txtKostenGebuehr2.Text)
+            .Seiten.Value = GibNummer(txtKostenBriefeSeiten.Text, True)
+            .Porto.Value = WandleBetragZurueck(txtKostenPorto.Text)
+            .Dolmetscher.Value = WandleBetragZurueck(txtKostenDolmetscher.Text)
+            .TelefonFahrt.Value = WandleBetragZurueck(txtKostenTelefon.Text)
+            .Sonstiges.Value = WandleBetragZurueck(txtKostenSonst.Text)
+            .GegnerAnteil = WandleBetragZurueck(txtAnteilGegner.Text)
+        End With
+        ErstelleHauptrechnung()
+    End Sub
+
+    ''' <summary>
+    ''' Beim Verlassen eines Eingabefelds werden die Eingaben formatiert neu angezeigt.
+    ''' </summary>
+    Private Sub Kosten_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles txtAnteilGegner.Leave, _
+        txtKostenBriefeSeiten.Leave, txtKostenDolmetscher.Leave, txtKostenPorto.Leave, _
+        txtKostenSonst.Leave, txtKostenTelefon.Leave, txtKostenGebuehr2.Leave
+        ErstelleHauptrechnung(True)
+    End Sub
+
+    Private Sub Liste_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles comboZahlungen.SelectedIndexChanged, _
+        comboOrdnungsgelder.SelectedIndexChanged, comboZusRechnungen.SelectedIndexChanged
+        ToolTipKosten2.SetToolTip(sender, sender.Text)
+    End Sub
+
+    Private Sub buttonKostenBemerkungen_Click(ByVal sender As Object, ByVal e As EventArgs) Handles buttonKostenBemerkungen.Click
+        Bemerkungen.Bearbeite(Hauptrechnung())
+    End Sub
+
+    ''' <summary>
+    ''' Gemeinsamer Ablauf der Knöpfe für Zahlungen, Ordnungsgelder und zusätzliche Rechnungen:
+    ''' Neu legt den neuen Eintrag an, wenn sein Dialog mit »OK« schließt, Entfernen löscht den
+    ''' gewählten, Bearbeiten zeigt ihn im Dialog. Danach wird die Seite neu aufgebaut.
+    ''' </summary>
+    Private Sub Eintrag_Click(Of T)(ByVal Knopf As Object, ByVal Neu As Button, ByVal Entfernen As Button, ByVal Liste As List(Of T), _
+                                    ByVal Gewaehlt As T, ByVal NeuerEintrag As T, ByVal Bearbeite As Func(Of T, Boolean))
+        If Knopf Is Entfernen Then
+            Liste.Remove(Gewaehlt)
+        ElseIf Knopf Is Neu Then
+            If Not Bearbeite(NeuerEintrag) Then Exit Sub
+            Liste.Add(NeuerEintrag)
+        ElseIf Not Bearbeite(Gewaehlt) Then
+            Exit Sub
+        End If
+        Verfahrensstart()
+    End Sub
+
+    ''' <summary>
+    ''' Eine neue Zahlung ist zunächst ein Vorschuss von p1 an die Schiedsperson auf die
+    ''' Haupt-Kostenrechnung.
+    ''' </summary>
+    Private Sub Zahlung_Click(ByVal sender As Object, ByVal e As EventArgs) Handles buttonKostenButton1.Click, buttonKostenButton2.Click, buttonZahlungBearbeiten.Click
+        Eintrag_Click(sender, buttonKostenButton1, buttonKostenButton2, CuFASVerfahren.Verfahren.Finanzen.Zahlung, ZahlungListe.ElementAtOrDefault(comboZahlungen.SelectedIndex), _
+                      New CuFASDokumentVerfahrenFinanzenZahlung With {.IDZahlung = NeueID(IDBereich.Zahlungen, CuFASVerfahren), .Datum = Date.Today, .ZahlerID = "p1", .EmpfaengerID = "p0", .RechnungID = "r0"}, _
+                      Function(Zahlung) ZahlungBearbeiten.Bearbeite(Zahlung))
+    End Sub
+
+    ''' <summary>
+    ''' Ein neues Ordnungsgeld richtet sich zunächst gegen p2 zum Termin des Protokolls.
+    ''' </summary>
+    Private Sub Ordnungsgeld_Click(ByVal sender As Object, ByVal e As EventArgs) Handles buttonKostenButton3.Click, buttonKostenButton4.Click, buttonOrdnungsgeldBearbeiten.Click
+        Eintrag_Click(sender, buttonKostenButton3, buttonKostenButton4, CuFASVerfahren.Verfahren.Finanzen.Ordnungsgeld, OrdnungsgeldListe.ElementAtOrDefault(comboOrdnungsgelder.SelectedIndex), _
+                      New CuFASDokumentVerfahrenFinanzenOrdnungsgeld With {.IDOrdnungsgeld = NeueID(IDBereich.RechnungenOG, CuFASVerfahren), .Datum = Date.Today, .SchuldnerID = "p2", .TerminID = CuFASVerfahren.Verfahren.Protokoll.TerminID}, _
+                      Function(Ordnungsgeld) OrdnungsgeldBearbeiten.Bearbeite(Ordnungsgeld))
+    End Sub
+
+    ''' <summary>
+    ''' Eine neue zusätzliche Kostenrechnung geht zunächst an p1.
+    ''' </summary>
+    Private Sub Rechnung_Click(ByVal sender As Object, ByVal e As EventArgs) Handles buttonKostenButton5.Click, buttonKostenButton6.Click, buttonZusRechnungBearbeiten.Click
+        Eintrag_Click(sender, buttonKostenButton5, buttonKostenButton6, CuFASVerfahren.Verfahren.Finanzen.Rechnung, RechnungListe.ElementAtOrDefault(comboZusRechnungen.SelectedIndex), _
+                      New CuFASDokumentVerfahrenFinanzenRechnung With {.IDRechnung = NeueID(IDBereich.RechnungenOG, CuFASVerfahren), .Datum = Date.Today, .SchuldnerID = "p1"}, _
+                      Function(Rechnung) RechnungBearbeiten.Bearbeite(Rechnung))
+    End Sub
+
+#End Region
 
 End Class
