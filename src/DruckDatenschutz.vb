@@ -1,0 +1,106 @@
+Imports System.Drawing.Printing
+
+''' <summary>
+''' Druckdialog für das Datenschutz-Informationsblatt: wie die Schiedsperson die Daten der
+''' Beteiligten verarbeitet. Infodruck zeichnet das Blatt auch in den Druckauftrag von DruckLadung.
+''' </summary>
+Public Class DruckDatenschutz
+
+    Private startX As Single
+    Private startY As Single
+    Private DruckZeit As Date
+    Private SeitenGesamt As Integer
+
+    Private Sub DruckDatenschutz_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        FuelleDrucker(comboDrucker, Druckjob, buttonDrucken, buttonVorschau)
+        ToolTipDruck.SetToolTip(comboDrucker, comboDrucker.Text)
+        comboRechnung.Items.Add("Haupt-Kostenrechnung")
+        comboRechnung.SelectedIndex = 0
+    End Sub
+
+    Private Sub comboDrucker_SelectedIndexChanged(sender As Object, e As EventArgs) Handles comboDrucker.SelectedIndexChanged
+        DruckerBereit(Druckjob, comboDrucker.Text)
+        ToolTipDruck.SetToolTip(comboDrucker, comboDrucker.Text)
+    End Sub
+
+    Private Sub buttonAbbrechen_Click(sender As Object, e As EventArgs) Handles buttonAbbrechen.Click
+        Me.Close()
+        Me.Dispose()
+    End Sub
+
+    Private Sub buttonDrucken_Click(sender As Object, e As EventArgs) Handles buttonDrucken.Click
+        Drucke(Me, Druckjob, AngabenKontrolle(False), startX, startY)
+    End Sub
+
+    Private Sub buttonVorschau_Click(sender As Object, e As EventArgs) Handles buttonVorschau.Click
+        ZeigeVorschau(Me, Druckjob, AngabenKontrolle(True))
+    End Sub
+
+    Private Sub Einrichten_Click(sender As Object, e As EventArgs) Handles Einrichten.Click
+        DruckerEinrichten.ShowDialog()
+        comboDrucker.Text = Druckjob.PrinterSettings.PrinterName
+    End Sub
+
+    Private Sub Druckjob_BeginPrint(sender As Object, e As PrintEventArgs) Handles Druckjob.BeginPrint
+        DruckZeit = DruckBeginn(Me, e, startX, startY)
+        SeitenGesamt = 0
+    End Sub
+
+    Private Sub Druckjob_PrintPage(sender As Object, e As PrintPageEventArgs) Handles Druckjob.PrintPage
+        SeitenGesamt += 1
+        Infodruck(e, startX, startY)
+    End Sub
+
+    Private Sub Druckjob_EndPrint(sender As Object, e As PrintEventArgs) Handles Druckjob.EndPrint
+        If e.PrintAction = PrintAction.PrintToPrinter Then DruckSpeichern()
+        DruckEnde(Me, Druckjob, e, SeitenGesamt)
+    End Sub
+
+    Sub DruckSpeichern()
+        CuFASVerfahren.Formulardruck.DatenschutzInfo.Add(New CuFASDokumentFormulardruckDatenschutzInfo)
+        With CuFASVerfahren.Formulardruck.DatenschutzInfo(CuFASVerfahren.Formulardruck.DatenschutzInfo.Count - 1)
+            .IDDruck = NeueID(IDBereich.Drucke, CuFASVerfahren)
+            .DatumUhrzeitDruck = DruckZeit
+            .Seiten = SeitenGesamt
+            .inKostenrechnung = checkRechnung.Checked
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' True, wenn Angaben fehlen und der Benutzer sie jetzt ergänzen will.
+    ''' </summary>
+    Private Function AngabenKontrolle(Optional Vorschau As Boolean = False) As Boolean
+        Dim FehlendeAngaben As New List(Of FehlerRueckgabe)
+
+        ' Kopfzeile, Aktenzeichen und die Stadt-/Gemeindeverwaltung im Text
+        FehlendeAngaben = KontrolleAufFehler(FehlendeAngaben, FehlerTest.Amtsdaten, "", 0)
+        FehlendeAngaben = KontrolleAufFehler(FehlendeAngaben, FehlerTest.VerfahrensNummern, "", 0)
+        FehlendeAngaben = KontrolleAufFehler(FehlendeAngaben, FehlerTest.Kommune, "", 0)
+
+        Return AngabenErgaenzen(FehlendeAngaben, Vorschau, checkRechnung)
+    End Function
+
+    ''' <summary>
+    ''' Zeichnet das Blatt, eine Seite, in einen beliebigen Druckauftrag; X und Y sind die harten
+    ''' Ränder in mm. Es braucht weder Load noch einen Eintrag und lässt e.HasMorePages unberührt.
+    ''' </summary>
+    Public Sub Infodruck(e As PrintPageEventArgs, X As Single, Y As Single)
+        Dim Anfang As Single = Seitenanfang(e.Graphics, X, Y, True, "Datenschutz-Information", "nach Art. 13 und 14 DSGVO")
+        Dim Schiedsperson As String = "Schiedsmann"
+        If CuFASVerfahren.Amtsdaten.Schiedsperson.Anrede = PersonAnrede.Frau Then Schiedsperson = "Schiedsfrau"
+
+        With CuFASVerfahren.Amtsdaten.Schiedsperson
+            TextKasten(e.Graphics,
+                "Als " & Schiedsperson & " verarbeite ich personenbezogene Daten der Beteiligten, um das Schlichtungs- oder Sühneverfahren durchzuführen. Darüber informiere ich Sie mit diesem Blatt." & vbCrLf & vbCrLf &
+                "Verantwortlich: " & Trim(.Vorname & " " & .Name) & ", " & .Adresse.Strasse & ", " & .Adresse.PLZ & " " & .Adresse.Ort & ", Tel. " & .Rufnummern.Telefon & "." & vbCrLf & vbCrLf &
+                "Fragen zum Datenschutz: Das Schiedsamt gehört zur Stadt-/Gemeindeverwaltung. Deren Datenschutzbeauftragte erreichen Sie unter: " & DruckFormAnschrift() & "." & vbCrLf & vbCrLf &
+                "Zweck und Rechtsgrundlage: Ihre Daten werden nur für das Verfahren verarbeitet, an dem Sie beteiligt sind (Art. 6 Abs. 1 Buchst. c und e DSGVO in Verbindung mit dem Schiedsamtsgesetz NRW)." & vbCrLf & vbCrLf &
+                "Welche Daten: Namen, Anschriften und Kontaktdaten der Beteiligten, die Angaben zur Sache, die Termine, das Protokoll und die Kosten des Verfahrens." & vbCrLf & vbCrLf &
+                "Empfänger: Die Beteiligten des Verfahrens erhalten die Daten, soweit sie sie für das Verfahren brauchen. Gerichte und Behörden erhalten sie nur, wenn das Gesetz es vorsieht." & vbCrLf & vbCrLf &
+                "Speicherdauer: Akten, Protokollbuch und Kassenbuch bewahre ich so lange auf, wie es die Vorschriften für das Schiedsamt verlangen. Danach werden die Daten gelöscht." & vbCrLf & vbCrLf &
+                "Ihre Rechte: Sie können Auskunft über Ihre Daten verlangen, ihre Berichtigung oder Löschung und die Einschränkung der Verarbeitung, soweit das Gesetz es zulässt, und der Verarbeitung widersprechen. Beschweren können Sie sich bei der Landesbeauftragten für Datenschutz und Informationsfreiheit Nordrhein-Westfalen.",
+                New Font("Arial", 10), Anfang, 277 - Anfang, 277 - Anfang)
+        End With
+    End Sub
+
+End Class
