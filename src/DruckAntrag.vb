@@ -53,7 +53,7 @@ Public Class DruckAntrag
     End Sub
 
     Private Sub Druckjob_BeginPrint(sender As Object, e As PrintEventArgs) Handles Druckjob.BeginPrint
-        DruckZeit = DruckBeginn(Me, e, startX, startY)
+        DruckZeit = DruckBeginn(Me, Druckjob, startX, startY)
         SeitenGesamt = 0
         DruckeAbschrift = checkAbschrift.Checked
     End Sub
@@ -64,8 +64,8 @@ Public Class DruckAntrag
     End Sub
 
     Private Sub Druckjob_EndPrint(sender As Object, e As PrintEventArgs) Handles Druckjob.EndPrint
-        If e.PrintAction = PrintAction.PrintToPrinter Then DruckSpeichern()
-        DruckEnde(Me, Druckjob, e, SeitenGesamt)
+        If Not Druckjob.PrintController.IsPreview Then DruckSpeichern()
+        DruckEnde(Me, Druckjob, SeitenGesamt)
     End Sub
 
     Sub DruckSpeichern()

@@ -31,11 +31,12 @@ Module DruckFunktionen
         StrFormat.Trimming = StringTrimming.Word
         StrFormat.FormatFlags = StringFormatFlags.LineLimit
         gr.PageUnit = GraphicsUnit.Millimeter
+        Dim k As Single = TextFaktor(gr)
         Dim Zeichenpassen As Integer
         Dim Zeilenpassen As Integer
-        Dim textSize As SizeF = gr.MeasureString(Text, Schrift, New SizeF(Breite, Hoehe), StrFormat, Zeichenpassen, Zeilenpassen)
-        Ausgabe.KastenBreite = textSize.Width
-        Ausgabe.KastenHoehe = textSize.Height
+        Dim textSize As SizeF = gr.MeasureString(Text, Schrift, New SizeF(Breite * k, Hoehe * k), StrFormat, Zeichenpassen, Zeilenpassen)
+        Ausgabe.KastenBreite = textSize.Width / k
+        Ausgabe.KastenHoehe = textSize.Height / k
         Ausgabe.ZeichenInKasten = Zeichenpassen
         Ausgabe.ZeilenInKasten = Zeilenpassen
         Return Ausgabe
@@ -72,6 +73,8 @@ Module DruckFunktionen
                 StrFormat.LineAlignment = StringAlignment.Far
             End If
             gr.PageUnit = GraphicsUnit.Millimeter
+            Dim k As Single = TextFaktor(gr)
+            If k <> 1 Then StrFormat.FormatFlags = StrFormat.FormatFlags Or StringFormatFlags.NoClip
             Ausgabe = BerechneTextKasten(gr, Text, Schrift, Breite, Hoehe)
             ' If not every character fits the requested height, or the height is zero or negative,
             ' the text is measured again against AltHoehe and NeueSeite is set. MeasureString with
@@ -87,10 +90,10 @@ Module DruckFunktionen
                 ' high. With LineLimit only the lines that fit are drawn, and when not even one
                 ' line fits, nothing is drawn.
                 If Ausgabe.ZeichenInKasten <> 0 Then
-                    gr.DrawString(Text, Schrift, Brushes.Black, New RectangleF(XWert, YWert, Breite, AltHoehe), StrFormat)
+                    gr.DrawString(Text, Schrift, Brushes.Black, New RectangleF(XWert * k, YWert * k, Breite * k, AltHoehe * k), StrFormat)
                 End If
             Else
-                gr.DrawString(Text, Schrift, Brushes.Black, New RectangleF(XWert, YWert, Breite, Hoehe), StrFormat)
+                gr.DrawString(Text, Schrift, Brushes.Black, New RectangleF(XWert * k, YWert * k, Breite * k, Hoehe * k), StrFormat)
             End If
             Return Ausgabe
         End If
@@ -98,6 +101,23 @@ Module DruckFunktionen
     #End Region
 
     #Region "Formularteile"
+    ''' <summary>
+    ''' Unter Mono setzt libgdiplus Text ohne die Seiteneinheit: Position, Rahmen und Maße des
+    ''' Textes gelten dort in Gerätepixeln, nur die Verschiebung der Welttransformation in
+    ''' Millimetern. Der Faktor rechnet Millimeter in diese Pixel um; unter .NET und außerhalb von
+    ''' Millimetern ist er 1.
+    ''' </summary>
+    Function TextFaktor(ByVal gr As System.Drawing.Graphics) As Single
+        If Type.GetType("Mono.Runtime") Is Nothing Or gr.PageUnit <> GraphicsUnit.Millimeter Then Return 1
+        Return gr.DpiX / 25.4F
+    End Function
+    ''' <summary>
+    ''' DrawString an einem Punkt der Seite, auch unter Mono an der richtigen Stelle.
+    ''' </summary>
+    Sub Schreibe(ByVal gr As System.Drawing.Graphics, ByVal Text As String, ByVal Schrift As Font, ByVal Pinsel As Brush, ByVal X As Single, ByVal Y As Single)
+        Dim k As Single = TextFaktor(gr)
+        gr.DrawString(Text, Schrift, Pinsel, X * k, Y * k)
+    End Sub
     ''' <summary>
     ''' Prints the footer signature line. On portrait pages it is rotated by -90° and placed 9.5 mm
     ''' from the left and 270 mm down, minus the offsets, so it reads upwards along the left margin.
@@ -112,10 +132,10 @@ Module DruckFunktionen
                 .ResetTransform()
                 .TranslateTransform(9.5 - XVersatz, 270 - YVersatz)
                 .RotateTransform(-90)
-                .DrawString("Formular erstellt mit CuFAS NRW | www.formularhilfe.example", New Font("Arial", 5), Brushes.Black, 0, 0)
+                Schreibe(gr, "Formular erstellt mit CuFAS NRW | www.formularhilfe.example", New Font("Arial", 5), Brushes.Black, 0, 0)
                 .ResetTransform()
             Else
-                .DrawString("Formular erstellt mit CuFAS NRW | www.formularhilfe.example", New Font("Arial", 5), Brushes.Black, 22, 5)
+                Schreibe(gr, "Formular erstellt mit CuFAS NRW | www.formularhilfe.example", New Font("Arial", 5), Brushes.Black, 22, 5)
             End If
         End With
     End Sub
@@ -141,7 +161,7 @@ Module DruckFunktionen
                 .ResetTransform()
                 .TranslateTransform(XStempel - XVersatz, YStempel - YVersatz)
                 .RotateTransform(-30)
-                .DrawString("Nicht lizenzierte Testversion", New Font("Arial", 36, FontStyle.Bold), Brushes.LightGray, 0, 0)
+                Schreibe(gr, "Nicht lizenzierte Testversion", New Font("Arial", 36, FontStyle.Bold), Brushes.LightGray, 0, 0)
                 .ResetTransform()
                 ' This leaves a translation of (-XVersatz, -YVersatz) active on gr, so everything
                 ' drawn afterwards on the page is shifted by the offsets. Only this branch touches
@@ -172,7 +192,7 @@ Module DruckFunktionen
                 XVersatzSchiedsamt = 34 ' Wappen
             End If
             ' Schiedsamt
-            .DrawString("Schiedsamt " & AktiveLizenz.Bezirk, SchriftSchiedsamt, Brushes.Black, XVersatzSchiedsamt, 12)
+            Schreibe(gr, "Schiedsamt " & AktiveLizenz.Bezirk, SchriftSchiedsamt, Brushes.Black, XVersatzSchiedsamt, 12)
             ' Personalien der SchP
             If CuFASVerfahren.Amtsdaten.Schiedsperson.Vorname <> "" Then
                 TempText = CuFASVerfahren.Amtsdaten.Schiedsperson.Vorname & " " & CuFASVerfahren.Amtsdaten.Schiedsperson.Name & vbNewLine
@@ -193,7 +213,7 @@ Module DruckFunktionen
                     TempText &= vbNewLine & "Mediator"
                 End If
             End If
-            .DrawString(TempText, SchriftPdS, Brushes.Black, XVersatzSchiedsamt, 18)
+            Schreibe(gr, TempText, SchriftPdS, Brushes.Black, XVersatzSchiedsamt, 18)
 
             TempText = CuFASVerfahren.Amtsdaten.Schiedsperson.Adresse.Strasse & vbNewLine
             If CuFASVerfahren.Amtsdaten.Schiedsperson.Adresse.Adresszusatz <> "" Then
@@ -273,15 +293,15 @@ Module DruckFunktionen
                 ' The 5 mm band drawn above takes 36 to 41 mm of the address field. Adressfeld
                 ' must then be called with MitPZUVermerk, so the address starts at 41 and stays
                 ' clear of it.
-                .DrawString("Gegen Postzustellungsurkunde", Schrift, Brushes.Black, 20, 37)
+                Schreibe(gr, "Gegen Postzustellungsurkunde", Schrift, Brushes.Black, 20, 37)
             End If
             ' Texte für GN und VN
-            .DrawString("Geschäftsnummer:", Schrift, Brushes.Black, 105, 67.5)
+            Schreibe(gr, "Geschäftsnummer:", Schrift, Brushes.Black, 105, 67.5)
             ' Labels sit at 67.5 and 71.5 mm inside the box from 66 to 76. Values start at 130 mm,
             ' 25 mm right of the labels.
-            .DrawString(CuFASVerfahren.Verfahren.Geschaeftsnummer, Schrift, Brushes.Black, 130, 67.5)
-            .DrawString("Vorblattnummer:", Schrift, Brushes.Black, 105, 71.5)
-            .DrawString(CuFASVerfahren.Verfahren.Vorblattnummer, Schrift, Brushes.Black, 130, 71.5)
+            Schreibe(gr, CuFASVerfahren.Verfahren.Geschaeftsnummer, Schrift, Brushes.Black, 130, 67.5)
+            Schreibe(gr, "Vorblattnummer:", Schrift, Brushes.Black, 105, 71.5)
+            Schreibe(gr, CuFASVerfahren.Verfahren.Vorblattnummer, Schrift, Brushes.Black, 130, 71.5)
         End With
     End Sub
     ''' <summary>
@@ -315,9 +335,9 @@ Module DruckFunktionen
             If ProtoNr And ProtoSeite Then
                 ' Both protocol lines share the upper 10 mm cell, at +1.5 and +5.5. ProtoSeite
                 ' without ProtoNr prints nothing in that cell.
-                .DrawString("Protokollnummer:", Schrift, Brushes.Black, 15, ObereKante + 1.5)
-                .DrawString(CuFASVerfahren.Verfahren.Protokollnummer, Schrift, Brushes.Black, 40, ObereKante + 1.5)
-                .DrawString("Protkollbuchseite:", Schrift, Brushes.Black, 15, ObereKante + 5.5)
+                Schreibe(gr, "Protokollnummer:", Schrift, Brushes.Black, 15, ObereKante + 1.5)
+                Schreibe(gr, CuFASVerfahren.Verfahren.Protokollnummer, Schrift, Brushes.Black, 40, ObereKante + 1.5)
+                Schreibe(gr, "Protkollbuchseite:", Schrift, Brushes.Black, 15, ObereKante + 5.5)
                 Dim AusgangsWert As Integer
                 Try
                     ' Protokollseite is free text. If CInt cannot convert it, for example when it
@@ -327,17 +347,17 @@ Module DruckFunktionen
                 Catch
                     AusgangsWert = 1
                 End Try
-                ' DrawString is given a number here, which is converted to text.
-                .DrawString(AusgangsWert + ProtoSeitePlus, Schrift, Brushes.Black, 40, ObereKante + 5.5)
+                ' Schreibe is given a number here, which is converted to text.
+                Schreibe(gr, AusgangsWert + ProtoSeitePlus, Schrift, Brushes.Black, 40, ObereKante + 5.5)
             ElseIf ProtoNr And Not ProtoSeite Then
                 ' A protocol number on its own is set lower in the same cell, at +5.5.
-                .DrawString("Protokollnummer:", Schrift, Brushes.Black, 15, ObereKante + 5.5)
-                .DrawString(CuFASVerfahren.Verfahren.Protokollnummer, Schrift, Brushes.Black, 40, ObereKante + 5.5)
+                Schreibe(gr, "Protokollnummer:", Schrift, Brushes.Black, 15, ObereKante + 5.5)
+                Schreibe(gr, CuFASVerfahren.Verfahren.Protokollnummer, Schrift, Brushes.Black, 40, ObereKante + 5.5)
             End If
-            .DrawString("Geschäftsnummer:", Schrift, Brushes.Black, 15, ObereKante + 11.5)
-            .DrawString(CuFASVerfahren.Verfahren.Geschaeftsnummer, Schrift, Brushes.Black, 40, ObereKante + 11.5)
-            .DrawString("Vorblattnummer:", Schrift, Brushes.Black, 15, ObereKante + 15.5)
-            .DrawString(CuFASVerfahren.Verfahren.Vorblattnummer, Schrift, Brushes.Black, 40, ObereKante + 15.5)
+            Schreibe(gr, "Geschäftsnummer:", Schrift, Brushes.Black, 15, ObereKante + 11.5)
+            Schreibe(gr, CuFASVerfahren.Verfahren.Geschaeftsnummer, Schrift, Brushes.Black, 40, ObereKante + 11.5)
+            Schreibe(gr, "Vorblattnummer:", Schrift, Brushes.Black, 15, ObereKante + 15.5)
+            Schreibe(gr, CuFASVerfahren.Verfahren.Vorblattnummer, Schrift, Brushes.Black, 40, ObereKante + 15.5)
         End With
     End Sub
     ''' <summary>
@@ -364,7 +384,7 @@ Module DruckFunktionen
                     TempName = "Unterschrift Schiedsmann"
                 End If
             End If
-            .DrawString(TempName, Schrift, Brushes.Black, 15, ObereKante + 17)
+            Schreibe(gr, TempName, Schrift, Brushes.Black, 15, ObereKante + 17)
             If Grussformel Then
                 ' Registry setting "Grussformel", default "1". Only "1" gives "Mit freundlichen
                 ' Grüßen"; any other stored value gives "Hochachtungsvoll".
@@ -373,9 +393,9 @@ Module DruckFunktionen
                 Else
                     TempName = "Hochachtungsvoll"
                 End If
-                .DrawString(TempName, SchriftGruss, Brushes.Black, 15, ObereKante - 5)
+                Schreibe(gr, TempName, SchriftGruss, Brushes.Black, 15, ObereKante - 5)
             End If
-            If Datum <> "" Then gr.DrawString(Datum, SchriftEinrueckung, Brushes.Black, 15, ObereKante + 2.5)
+            If Datum <> "" Then Schreibe(gr, Datum, SchriftEinrueckung, Brushes.Black, 15, ObereKante + 2.5)
         End With
     End Sub
     ''' <summary>

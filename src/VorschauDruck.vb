@@ -137,10 +137,11 @@ Module DruckDialoge
 
     ''' <summary>
     ''' Die Vorschau zeichnet ab der Papierecke, nur der echte Druck behält die harten Ränder.
-    ''' Gibt die Druckzeit in ganzen Sekunden zurück.
+    ''' Gibt die Druckzeit in ganzen Sekunden zurück. Ob Vorschau, sagt der Druckcontroller, denn
+    ''' Mono füllt e.PrintAction nicht.
     ''' </summary>
-    Function DruckBeginn(ByVal Dialog As Form, ByVal e As PrintEventArgs, ByRef startX As Single, ByRef startY As Single) As Date
-        If e.PrintAction <> PrintAction.PrintToPrinter Then startX = 0 : startY = 0
+    Function DruckBeginn(ByVal Dialog As Form, ByVal Druckjob As PrintDocument, ByRef startX As Single, ByRef startY As Single) As Date
+        If Druckjob.PrintController.IsPreview Then startX = 0 : startY = 0
         Dialog.Cursor = Cursors.WaitCursor
         Return New Date(Date.Now.Year, Date.Now.Month, Date.Now.Day, Date.Now.Hour, Date.Now.Minute, Date.Now.Second)
     End Function
@@ -150,16 +151,16 @@ Module DruckDialoge
     ''' Drucker, baut die Seiten des Hauptfensters neu auf und schließt den Dialog; nach der
     ''' Vorschau trägt es die Seitenzahl ein.
     ''' </summary>
-    Sub DruckEnde(ByVal Dialog As Form, ByVal Druckjob As PrintDocument, ByVal e As PrintEventArgs, ByVal Seiten As Integer)
+    Sub DruckEnde(ByVal Dialog As Form, ByVal Druckjob As PrintDocument, ByVal Seiten As Integer)
         Dialog.Cursor = Cursors.Default
-        If e.PrintAction = PrintAction.PrintToPrinter Then
+        If Druckjob.PrintController.IsPreview Then
+            VorschauDruck.lblSeite.Text = "Seite " & VorschauDruck.VorschauElement.StartPage + 1 & "/" & Seiten
+            VorschauDruck.AnzahlSeiten = Seiten
+        Else
             AktuellerDrucker = Druckjob.PrinterSettings.PrinterName
             Hauptfenster.AktualisiereSeiten()
             Dialog.Close()
             Dialog.Dispose()
-        ElseIf e.PrintAction = PrintAction.PrintToPreview Then
-            VorschauDruck.lblSeite.Text = "Seite " & VorschauDruck.VorschauElement.StartPage + 1 & "/" & Seiten
-            VorschauDruck.AnzahlSeiten = Seiten
         End If
     End Sub
 
