@@ -103,12 +103,14 @@ Module DruckFunktionen
     #Region "Formularteile"
     ''' <summary>
     ''' Unter Mono setzt libgdiplus Text ohne die Seiteneinheit: Position, Rahmen und Maße des
-    ''' Textes gelten dort in Gerätepixeln, nur die Verschiebung der Welttransformation in
-    ''' Millimetern. Der Faktor rechnet Millimeter in diese Pixel um; unter .NET und außerhalb von
+    ''' Textes gelten dort in Geräteeinheiten, nur die Verschiebung der Welttransformation in
+    ''' Millimetern. Der Faktor rechnet Millimeter in diese Einheiten um: Punkt auf der
+    ''' Druckerseite (sie hat keinen sichtbaren Bereich), sonst Pixel. Unter .NET und außerhalb von
     ''' Millimetern ist er 1.
     ''' </summary>
     Function TextFaktor(ByVal gr As System.Drawing.Graphics) As Single
         If Type.GetType("Mono.Runtime") Is Nothing Or gr.PageUnit <> GraphicsUnit.Millimeter Then Return 1
+        If gr.VisibleClipBounds.IsEmpty Then Return 72 / 25.4F
         Return gr.DpiX / 25.4F
     End Function
     ''' <summary>

@@ -51,13 +51,13 @@ Module DruckDialoge
         For Each Drucker As String In PrinterSettings.InstalledPrinters
             comboDrucker.Items.Add(Drucker)
         Next
-        If comboDrucker.Items.Contains(AktuellerDrucker) Then
-            comboDrucker.Text = AktuellerDrucker
-        ElseIf comboDrucker.Items.Count > 0 Then
-            comboDrucker.Text = Druckjob.PrinterSettings.PrinterName
-        Else
+        If comboDrucker.Items.Count = 0 Then
             buttonDrucken.Enabled = False
             buttonVorschau.Enabled = False
+        ElseIf AktuellerDrucker <> "" AndAlso comboDrucker.Items.Contains(AktuellerDrucker) Then
+            comboDrucker.Text = AktuellerDrucker
+        Else
+            comboDrucker.Text = Druckjob.PrinterSettings.PrinterName
         End If
     End Sub
 

@@ -38,6 +38,7 @@ Public Class DruckTests
             Dialog.Show()
             ' Ohne diesen Durchlauf kehrt ein gleich folgendes ShowDialog unter Mono sofort zurück.
             Application.DoEvents()
+            Assert.Equal("PDF", Dialog.Controls.Find("comboDrucker", True).Single().Text)
             Druckjob.PrintController = Controller
             buttonDrucken.PerformClick()
         End Using
