@@ -110,6 +110,8 @@ Module DruckDialoge
     Sub Drucke(ByVal Dialog As Form, ByVal Druckjob As PrintDocument, ByVal Ergaenzen As Boolean, ByRef startX As Single, ByRef startY As Single)
         If Not Ergaenzen Then
             If Not DruckerBereit(Druckjob, Druckjob.PrinterSettings.PrinterName) Then Exit Sub
+            ' Mono lässt nach einer Vorschau deren Controller am Druckauftrag.
+            If Druckjob.PrintController.IsPreview Then Druckjob.PrintController = New StandardPrintController
             startX = InMM(Druckjob.DefaultPageSettings.HardMarginX)
             startY = InMM(Druckjob.DefaultPageSettings.HardMarginY)
             Druckjob.PrinterSettings.Copies = 1S

@@ -25,7 +25,7 @@ Public Class DruckTests
     ''' Lädt das Beispielverfahren; mit langem Antragstext läuft der Antrag über zwei Seiten.
     ''' </summary>
     Private Shared Sub LadeBeispiel(Optional LangerAntrag As Boolean = False)
-        Assert.True(XMLDateiLesen(False, Path.Combine(AppContext.BaseDirectory, "../../../../../beispiel.cufx")))
+        Assert.True(XMLDateiLesen(False, Path.GetFullPath(Path.Combine(AppContext.BaseDirectory, "../../../../../beispiel.cufx"))))
         If LangerAntrag Then CuFASVerfahren.Verfahren.Antrag.Text = String.Join(" ", Enumerable.Repeat("Die Hecke ist zu hoch.", 400))
     End Sub
 
@@ -120,20 +120,29 @@ Public Class DruckTests
     End Sub
 
     <Fact>
-    Public Sub VorschauOeffnetMitZoomUndBlaettert()
+    Public Sub VorschauBlaettertUndDanachWirdGedruckt()
         LadeBeispiel(True)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "VorschauZoom", "1.5")
+        Dim Dialog As CuFAS2.DruckAntrag = Fenster.DruckAntrag
         Dim Vorschau As CuFAS2.VorschauDruck = Fenster.VorschauDruck
-        Vorschau.VorschauElement.Document = Fenster.DruckAntrag.Druckjob
-        Vorschau.Show()
-        Assert.True(Dialoge.Warte(Function() Vorschau.lblSeite.Text = "Seite 1/2"))
-        Assert.Equal(1.5, Vorschau.VorschauElement.Zoom)
-        Vorschau.buttonVor.PerformClick()
-        Vorschau.buttonVor.PerformClick()
-        Assert.Equal("Seite 2/2", Vorschau.lblSeite.Text)
-        Vorschau.buttonZurueck.PerformClick()
-        Assert.Equal("Seite 1/2", Vorschau.lblSeite.Text)
-        Vorschau.Close()
+        Using Schliesser As New Dialoge
+            Dialog.Show()
+            Vorschau.VorschauElement.Document = Dialog.Druckjob
+            Vorschau.Show()
+            Assert.True(Dialoge.Warte(Function() Vorschau.lblSeite.Text = "Seite 1/2"))
+            Assert.Equal(1.5, Vorschau.VorschauElement.Zoom)
+            Vorschau.buttonVor.PerformClick()
+            Vorschau.buttonVor.PerformClick()
+            Assert.Equal("Seite 2/2", Vorschau.lblSeite.Text)
+            Vorschau.buttonZurueck.PerformClick()
+            Assert.Equal("Seite 1/2", Vorschau.lblSeite.Text)
+            Vorschau.Close()
+            ' Nach der Vorschau druckt »Drucken« auf dem Drucker und trägt den Druck ein.
+            Dialog.buttonDrucken.PerformClick()
+            Assert.Empty(Schliesser.Geschlossen)
+        End Using
+        ' Die Druckerseite setzt unter Mono weniger Zeilen als die Vorschau.
+        Assert.True(CuFASVerfahren.Formulardruck.Antrag.Single().Seiten >= 2)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "VorschauZoom", "0")
     End Sub
 
