@@ -11,10 +11,6 @@ Public Class DruckAntrag
     ''' jedem Aufruf von Antragsdruck.
     ''' </summary>
     Public DruckeAbschrift As Boolean = False
-    Private startX As Single
-    Private startY As Single
-    Private DruckZeit As Date
-    Private SeitenGesamt As Integer
     ''' <summary>
     ''' Stand von Antragsdruck zwischen zwei Seiten: Seite des Antrags, nächster Textblock, nicht
     ''' gedruckter Rest dieses Blocks und das laufende Y in mm. Nach der letzten Seite stehen sie
@@ -22,53 +18,24 @@ Public Class DruckAntrag
     ''' </summary>
     Private Seite As Integer = 0, Zaehler As Integer = 0, RestText As String = "", LaufendesY As Single
 
-    Private Sub DruckAntrag_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        FuelleDrucker(comboDrucker, Druckjob, buttonDrucken, buttonVorschau)
-        ToolTipDruck.SetToolTip(comboDrucker, comboDrucker.Text)
-        comboRechnung.Items.Add("Haupt-Kostenrechnung")
-        comboRechnung.SelectedIndex = 0
-    End Sub
+    ''' <summary>
+    ''' Kopfzeile und Aktenzeichen, Beteiligte, Klagegrund und Antragstext.
+    ''' </summary>
+    Friend Overrides Function FehlendeAngaben() As List(Of FehlerRueckgabe)
+        Dim Fehlende As New List(Of FehlerRueckgabe)
+        Fehlende = KontrolleAufFehler(Fehlende, FehlerTest.Amtsdaten, "", 0)
+        Fehlende = KontrolleAufFehler(Fehlende, FehlerTest.VerfahrensNummern, "", 0)
+        Fehlende = KontrolleAufFehler(Fehlende, FehlerTest.Antragspartei, "", 0)
+        Fehlende = KontrolleAufFehler(Fehlende, FehlerTest.Gegenpartei, "", 0)
+        Return KontrolleAufFehler(Fehlende, FehlerTest.Antrag, "", 0)
+    End Function
 
-    Private Sub comboDrucker_SelectedIndexChanged(sender As Object, e As EventArgs) Handles comboDrucker.SelectedIndexChanged
-        DruckerBereit(Druckjob, comboDrucker.Text)
-        ToolTipDruck.SetToolTip(comboDrucker, comboDrucker.Text)
-    End Sub
-
-    Private Sub buttonAbbrechen_Click(sender As Object, e As EventArgs) Handles buttonAbbrechen.Click
-        Me.Close()
-        Me.Dispose()
-    End Sub
-
-    Private Sub buttonDrucken_Click(sender As Object, e As EventArgs) Handles buttonDrucken.Click
-        Drucke(Me, Druckjob, AngabenKontrolle(False), startX, startY)
-    End Sub
-
-    Private Sub buttonVorschau_Click(sender As Object, e As EventArgs) Handles buttonVorschau.Click
-        ZeigeVorschau(Me, Druckjob, AngabenKontrolle(True))
-    End Sub
-
-    Private Sub Einrichten_Click(sender As Object, e As EventArgs) Handles Einrichten.Click
-        DruckerEinrichten.ShowDialog()
-        comboDrucker.Text = Druckjob.PrinterSettings.PrinterName
-    End Sub
-
-    Private Sub Druckjob_BeginPrint(sender As Object, e As PrintEventArgs) Handles Druckjob.BeginPrint
-        DruckZeit = DruckBeginn(Me, Druckjob, startX, startY)
-        SeitenGesamt = 0
+    Protected Overrides Sub DruckeSeite(e As PrintPageEventArgs)
         DruckeAbschrift = checkAbschrift.Checked
-    End Sub
-
-    Private Sub Druckjob_PrintPage(sender As Object, e As PrintPageEventArgs) Handles Druckjob.PrintPage
-        SeitenGesamt += 1
         Antragsdruck(e, startX, startY)
     End Sub
 
-    Private Sub Druckjob_EndPrint(sender As Object, e As PrintEventArgs) Handles Druckjob.EndPrint
-        If Not Druckjob.PrintController.IsPreview Then DruckSpeichern()
-        DruckEnde(Me, Druckjob, SeitenGesamt)
-    End Sub
-
-    Sub DruckSpeichern()
+    Protected Overrides Sub DruckSpeichern()
         CuFASVerfahren.Formulardruck.Antrag.Add(New CuFASDokumentFormulardruckAntrag)
         With CuFASVerfahren.Formulardruck.Antrag(CuFASVerfahren.Formulardruck.Antrag.Count - 1)
             .IDDruck = NeueID(IDBereich.Drucke, CuFASVerfahren)
@@ -78,23 +45,6 @@ Public Class DruckAntrag
             .Abschrift = checkAbschrift.Checked
         End With
     End Sub
-
-    ''' <summary>
-    ''' True, wenn Angaben fehlen und der Benutzer sie jetzt ergänzen will.
-    ''' </summary>
-    Private Function AngabenKontrolle(Optional Vorschau As Boolean = False) As Boolean
-        Dim FehlendeAngaben As New List(Of FehlerRueckgabe)
-
-        ' Kopfzeile und Aktenzeichen
-        FehlendeAngaben = KontrolleAufFehler(FehlendeAngaben, FehlerTest.Amtsdaten, "", 0)
-        FehlendeAngaben = KontrolleAufFehler(FehlendeAngaben, FehlerTest.VerfahrensNummern, "", 0)
-        ' Beteiligte, Klagegrund und Antragstext
-        FehlendeAngaben = KontrolleAufFehler(FehlendeAngaben, FehlerTest.Antragspartei, "", 0)
-        FehlendeAngaben = KontrolleAufFehler(FehlendeAngaben, FehlerTest.Gegenpartei, "", 0)
-        FehlendeAngaben = KontrolleAufFehler(FehlendeAngaben, FehlerTest.Antrag, "", 0)
-
-        Return AngabenErgaenzen(FehlendeAngaben, Vorschau, checkRechnung)
-    End Function
 
     ''' <summary>
     ''' Zeichnet die nächste Seite des Antrags in einen beliebigen Druckauftrag; X und Y sind die

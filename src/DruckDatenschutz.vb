@@ -6,57 +6,21 @@ Imports System.Drawing.Printing
 ''' </summary>
 Public Class DruckDatenschutz
 
-    Private startX As Single
-    Private startY As Single
-    Private DruckZeit As Date
-    Private SeitenGesamt As Integer
+    ''' <summary>
+    ''' Kopfzeile, Aktenzeichen und die Stadt-/Gemeindeverwaltung im Text.
+    ''' </summary>
+    Friend Overrides Function FehlendeAngaben() As List(Of FehlerRueckgabe)
+        Dim Fehlende As New List(Of FehlerRueckgabe)
+        Fehlende = KontrolleAufFehler(Fehlende, FehlerTest.Amtsdaten, "", 0)
+        Fehlende = KontrolleAufFehler(Fehlende, FehlerTest.VerfahrensNummern, "", 0)
+        Return KontrolleAufFehler(Fehlende, FehlerTest.Kommune, "", 0)
+    End Function
 
-    Private Sub DruckDatenschutz_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        FuelleDrucker(comboDrucker, Druckjob, buttonDrucken, buttonVorschau)
-        ToolTipDruck.SetToolTip(comboDrucker, comboDrucker.Text)
-        comboRechnung.Items.Add("Haupt-Kostenrechnung")
-        comboRechnung.SelectedIndex = 0
-    End Sub
-
-    Private Sub comboDrucker_SelectedIndexChanged(sender As Object, e As EventArgs) Handles comboDrucker.SelectedIndexChanged
-        DruckerBereit(Druckjob, comboDrucker.Text)
-        ToolTipDruck.SetToolTip(comboDrucker, comboDrucker.Text)
-    End Sub
-
-    Private Sub buttonAbbrechen_Click(sender As Object, e As EventArgs) Handles buttonAbbrechen.Click
-        Me.Close()
-        Me.Dispose()
-    End Sub
-
-    Private Sub buttonDrucken_Click(sender As Object, e As EventArgs) Handles buttonDrucken.Click
-        Drucke(Me, Druckjob, AngabenKontrolle(False), startX, startY)
-    End Sub
-
-    Private Sub buttonVorschau_Click(sender As Object, e As EventArgs) Handles buttonVorschau.Click
-        ZeigeVorschau(Me, Druckjob, AngabenKontrolle(True))
-    End Sub
-
-    Private Sub Einrichten_Click(sender As Object, e As EventArgs) Handles Einrichten.Click
-        DruckerEinrichten.ShowDialog()
-        comboDrucker.Text = Druckjob.PrinterSettings.PrinterName
-    End Sub
-
-    Private Sub Druckjob_BeginPrint(sender As Object, e As PrintEventArgs) Handles Druckjob.BeginPrint
-        DruckZeit = DruckBeginn(Me, Druckjob, startX, startY)
-        SeitenGesamt = 0
-    End Sub
-
-    Private Sub Druckjob_PrintPage(sender As Object, e As PrintPageEventArgs) Handles Druckjob.PrintPage
-        SeitenGesamt += 1
+    Protected Overrides Sub DruckeSeite(e As PrintPageEventArgs)
         Infodruck(e, startX, startY)
     End Sub
 
-    Private Sub Druckjob_EndPrint(sender As Object, e As PrintEventArgs) Handles Druckjob.EndPrint
-        If Not Druckjob.PrintController.IsPreview Then DruckSpeichern()
-        DruckEnde(Me, Druckjob, SeitenGesamt)
-    End Sub
-
-    Sub DruckSpeichern()
+    Protected Overrides Sub DruckSpeichern()
         CuFASVerfahren.Formulardruck.DatenschutzInfo.Add(New CuFASDokumentFormulardruckDatenschutzInfo)
         With CuFASVerfahren.Formulardruck.DatenschutzInfo(CuFASVerfahren.Formulardruck.DatenschutzInfo.Count - 1)
             .IDDruck = NeueID(IDBereich.Drucke, CuFASVerfahren)
@@ -65,20 +29,6 @@ Public Class DruckDatenschutz
             .inKostenrechnung = checkRechnung.Checked
         End With
     End Sub
-
-    ''' <summary>
-    ''' True, wenn Angaben fehlen und der Benutzer sie jetzt ergänzen will.
-    ''' </summary>
-    Private Function AngabenKontrolle(Optional Vorschau As Boolean = False) As Boolean
-        Dim FehlendeAngaben As New List(Of FehlerRueckgabe)
-
-        ' Kopfzeile, Aktenzeichen und die Stadt-/Gemeindeverwaltung im Text
-        FehlendeAngaben = KontrolleAufFehler(FehlendeAngaben, FehlerTest.Amtsdaten, "", 0)
-        FehlendeAngaben = KontrolleAufFehler(FehlendeAngaben, FehlerTest.VerfahrensNummern, "", 0)
-        FehlendeAngaben = KontrolleAufFehler(FehlendeAngaben, FehlerTest.Kommune, "", 0)
-
-        Return AngabenErgaenzen(FehlendeAngaben, Vorschau, checkRechnung)
-    End Function
 
     ''' <summary>
     ''' Zeichnet das Blatt, eine Seite, in einen beliebigen Druckauftrag; X und Y sind die harten

@@ -32,15 +32,15 @@ Public Class DruckTests
     ''' <summary>
     ''' Öffnet den Dialog, druckt mit »Drucken« und gibt die gedruckten Seiten zurück.
     ''' </summary>
-    Private Shared Function Drucke(Dialog As Form, Druckjob As PrintDocument, buttonDrucken As Button, Optional Vorher As Action(Of Form) = Nothing) As Integer
+    Private Shared Function Drucke(Dialog As CuFAS2.DruckDialog, Optional Vorher As Action(Of Form) = Nothing) As Integer
         Dim Controller As New Papier
         Using Schliesser As New Dialoge(Vorher)
             Dialog.Show()
             ' Ohne diesen Durchlauf kehrt ein gleich folgendes ShowDialog unter Mono sofort zurück.
             Application.DoEvents()
-            Assert.Equal("PDF", Dialog.Controls.Find("comboDrucker", True).Single().Text)
-            Druckjob.PrintController = Controller
-            buttonDrucken.PerformClick()
+            Assert.Equal("PDF", Dialog.comboDrucker.Text)
+            Dialog.Druckjob.PrintController = Controller
+            Dialog.buttonDrucken.PerformClick()
         End Using
         Assert.True(Dialog.IsDisposed)
         Return Controller.GetPreviewPageInfo().Length
@@ -51,7 +51,7 @@ Public Class DruckTests
         LadeBeispiel(True)
         Dim Dialog As CuFAS2.DruckAntrag = Fenster.DruckAntrag
         Dialog.checkAbschrift.Checked = True
-        Assert.Equal(2, Drucke(Dialog, Dialog.Druckjob, Dialog.buttonDrucken))
+        Assert.Equal(2, Drucke(Dialog))
         With CuFASVerfahren.Formulardruck.Antrag.Single()
             Assert.Equal(2, .Seiten)
             Assert.True(.Abschrift)
@@ -68,7 +68,7 @@ Public Class DruckTests
         Dim Meldung As String = ""
         Dim Dialog As CuFAS2.DruckDatenschutz = Fenster.DruckDatenschutz
         ' »Druckvorgang fortsetzen« ohne Druckkosten in der Rechnung
-        Assert.Equal(1, Drucke(Dialog, Dialog.Druckjob, Dialog.buttonDrucken,
+        Assert.Equal(1, Drucke(Dialog,
                                Sub(Info)
                                    Meldung = CType(Info, CuFAS2.Infofenster).txtMeldung.Text
                                    CType(Info, CuFAS2.Infofenster).checkInfoOption.Checked = False
@@ -87,7 +87,7 @@ Public Class DruckTests
         Dim Meldung As String = ""
         Dim Dialog As CuFAS2.DruckAntrag = Fenster.DruckAntrag
         ' Das Infofenster schließt mit »Angaben jetzt ergänzen«.
-        Assert.Equal(0, Drucke(Dialog, Dialog.Druckjob, Dialog.buttonDrucken, Sub(Info) Meldung = CType(Info, CuFAS2.Infofenster).txtMeldung.Text))
+        Assert.Equal(0, Drucke(Dialog, Sub(Info) Meldung = CType(Info, CuFAS2.Infofenster).txtMeldung.Text))
         Assert.Contains("»Geschäftsnummer«", Meldung)
         Assert.Contains("»Klagegrund/-gründe«", Meldung)
         Assert.Empty(CuFASVerfahren.Formulardruck.Antrag)
