@@ -235,6 +235,140 @@ Partial Public Class Einstellungen
         End If
     End Sub
 
+    ''' <summary>
+    ''' Schreibt alle angezeigten Werte unter den Namen, unter denen Einstellungen_Load,
+    ''' AmtsdatenInVerfahren und GebuehrenInVerfahren sie lesen; Schalter als "0"/"1".
+    ''' </summary>
+    Private Sub buttonOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonOK.Click
+        Const KE As String = "HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen"
+        Const KA As String = "HKEY_CURRENT_USER\Software\CuFAS2\Amtsdaten"
+        FormatiereZahlen()
+        If EingabeFehler() Then Exit Sub
+
+        ' Dasselbe Textfeldpaar hält Kontonummer und BLZ oder IBAN und BIC; gespeichert wird nur
+        ' die gewählte Art, die andere leer (Load wählt die Art nach der Kontonummer).
+        Dim Konto As Boolean = radioKontonummer.Checked
+        ' Verhandlungsort an der Adresse der Schiedsperson: die fünf Felder bleiben leer.
+        Dim Ort As Boolean = radioVerhandlungsortAdresse2.Checked
+        With My.Computer.Registry
+            .SetValue(KE, "XNummer", txtXWertNummer.Text)
+            .SetValue(KE, "YNummer", txtYWertNummer.Text)
+            .SetValue(KE, "BNummer", txtBreiteNummer.Text)
+            .SetValue(KE, "HNummer", txtHoeheNummer.Text)
+            .SetValue(KE, "XAdresse", txtXWertAdresse.Text)
+            .SetValue(KE, "YAdresse", txtYWertAdresse.Text)
+            .SetValue(KE, "BAdresse", txtBreiteAdresse.Text)
+            .SetValue(KE, "HAdresse", txtHoeheAdresse.Text)
+            .SetValue(KE, "XAbsender", txtXWertAbsender.Text)
+            .SetValue(KE, "YAbsender", txtYWertAbsender.Text)
+            .SetValue(KE, "BAbsender", txtBreiteAbsender.Text)
+            .SetValue(KE, "HAbsender", txtHoeheAbsender.Text)
+
+            .SetValue(KA, "SchiedspersonAnrede", CStr(IIf(radioSchiedsfrau.Checked, CInt(PersonAnrede.Frau), CInt(PersonAnrede.Herr))))
+            .SetValue(KA, "SchiedspersonMediator", IIf(checkMediator.Checked, "1", "0"))
+            .SetValue(KA, "SchiedspersonVorname", txtSchiedsmannVorname.Text)
+            .SetValue(KA, "SchiedspersonName", txtSchiedsmannName.Text)
+            .SetValue(KA, "SchiedspersonStrasse", txtSchiedsmannStrasse.Text)
+            .SetValue(KA, "SchiedspersonAdresszusatz", txtSchiedsmannZusatz.Text)
+            .SetValue(KA, "SchiedspersonPLZ", txtSchiedsmannPLZ.Text)
+            .SetValue(KA, "SchiedspersonOrt", txtSchiedsmannOrt.Text)
+            .SetValue(KA, "SchiedspersonTelefon", txtSchiedsmannTelefon.Text)
+            .SetValue(KA, "SchiedspersonTelefax", txtSchiedsmannTelefax.Text)
+            .SetValue(KA, "SchiedspersonEMail", txtSchiedsmannEmail.Text)
+            .SetValue(KA, "SchiedspersonKonto", IIf(Konto, txtSchiedsmannKonto.Text, ""))
+            .SetValue(KA, "SchiedspersonBLZ", IIf(Konto, txtSchiedsmannBLZ.Text, ""))
+            .SetValue(KA, "SchiedspersonIBAN", IIf(Konto, "", txtSchiedsmannKonto.Text))
+            .SetValue(KA, "SchiedspersonBIC", IIf(Konto, "", txtSchiedsmannBLZ.Text))
+            .SetValue(KA, "SchiedspersonBank", txtSchiedsmannBank.Text)
+            If radioVerhandlungsortRaum2.Checked Then
+                .SetValue(KA, "VerhandlungsortRaum", CStr(CInt(CuFASDokumentAmtsdatenVerhandlungsortRaum.Amtsraum)))
+            ElseIf radioVerhandlungsortRaum3.Checked Then
+                .SetValue(KA, "VerhandlungsortRaum", CStr(CInt(CuFASDokumentAmtsdatenVerhandlungsortRaum.Büro)))
+            Else
+                .SetValue(KA, "VerhandlungsortRaum", CStr(CInt(CuFASDokumentAmtsdatenVerhandlungsortRaum.Wohnung)))
+            End If
+            .SetValue(KA, "VerhandlungsortName", IIf(Ort, txtVerhandlungsortName.Text, ""))
+            .SetValue(KA, "VerhandlungsortStrasse", IIf(Ort, txtVerhandlungsortStrasse.Text, ""))
+            .SetValue(KA, "VerhandlungsortAdresszusatz", IIf(Ort, txtVerhandlungsortZusatz.Text, ""))
+            .SetValue(KA, "VerhandlungsortPLZ", IIf(Ort, txtVerhandlungsortPLZ.Text, ""))
+            .SetValue(KA, "VerhandlungsortOrt", IIf(Ort, txtVerhandlungsortOrt.Text, ""))
+            .SetValue(KA, "KommuneName", txtStadtName.Text)
+            .SetValue(KA, "KommuneStrasse", txtStadtStrasse.Text)
+            .SetValue(KA, "KommuneAdresszusatz", txtStadtZusatz.Text)
+            .SetValue(KA, "KommunePLZ", txtStadtPLZ.Text)
+            .SetValue(KA, "KommuneOrt", txtStadtOrt.Text)
+            .SetValue(KA, "GerichtName", txtGerichtName.Text)
+            .SetValue(KA, "GerichtStrasse", txtGerichtStrasse.Text)
+            .SetValue(KA, "GerichtAdresszusatz", txtGerichtZusatz.Text)
+            .SetValue(KA, "GerichtPLZ", txtGerichtPLZ.Text)
+            .SetValue(KA, "GerichtOrt", txtGerichtOrt.Text)
+
+            .SetValue(KE, "GebuehrenOhneVergleich", txtOhneVergleich.Text)
+            .SetValue(KE, "GebuehrenMitVergleich", txtMitVergleich.Text)
+            .SetValue(KE, "GebuehrenProFormular2AbSeite", txtSeiten.Text)
+            .SetValue(KE, "GebuehrenProFormular1", txtProFormular1.Text)
+            .SetValue(KE, "GebuehrenProFormular2", txtProFormular2.Text)
+            .SetValue(KE, "GebuehrenProPZU", txtProPZU.Text)
+            .SetValue(KE, "StandardVorschuss", txtVorschuss.Text)
+
+            .SetValue(KE, "Grussformel", IIf(radioGruesse.Checked, "1", "0"))
+            .SetValue(KE, "Wappen", IIf(checkWappen.Checked, "1", "0"))
+            .SetValue(KE, "Arbeitsordner", txtPfad.Text)
+            .SetValue(KE, "AnzahlLetzteDateien", CStr(ZahlDateien.Value))
+            .SetValue(KE, "SchriftGroesse", CStr(ZahlZoom.Value))
+            ' Gleiche Reihenfolge wie die Einträge von comboZoom, mit Punkt als Dezimalzeichen.
+            .SetValue(KE, "VorschauZoom", {"0", "0.5", "1", "1.5", "2", "3"}(comboZoom.SelectedIndex))
+            .SetValue(KE, "AkustischeSignale", IIf(checkAudio.Checked, "1", "0"))
+            .SetValue(KE, "TypoAnf", IIf(checkTypo.Checked, "1", "0"))
+            .SetValue(KE, "Lizenzauswahl", IIf(checkLizenzAuswahl.Checked, "1", "0"))
+        End With
+
+        ' Das offene Verfahren übernimmt Amtsdaten und Gebühren, das Menü die neue Dateianzahl.
+        AmtsdatenInVerfahren()
+        GebuehrenInVerfahren()
+        LetzteDateienListe()
+        Hauptfenster.FuelleBausteineListen()
+        Me.Close()
+        Me.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Kontonummer mit Bankleitzahl (Geldinstitut und BLZ Pflicht) oder IBAN mit BIC, wie Load
+    ''' die Beschriftungen setzt.
+    ''' </summary>
+    Private Sub radioKonto_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radioIBAN.CheckedChanged, radioKontonummer.CheckedChanged
+        If radioKontonummer.Checked Then
+            lblAmtsdaten11.Text = "Geldinstitut*"
+            lblAmtsdaten12.Text = "Bankleitzahl*"
+        Else
+            lblAmtsdaten11.Text = "Geldinstitut"
+            lblAmtsdaten12.Text = "BIC"
+        End If
+    End Sub
+
+    Private Sub radioVerhandlungsort_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radioVerhandlungsortAdresse1.CheckedChanged, radioVerhandlungsortAdresse2.CheckedChanged
+        ' Nur eine andere Adresse braucht eigene Felder.
+        panelVerhandlungsort.Enabled = radioVerhandlungsortAdresse2.Checked
+    End Sub
+
+    Private Sub buttonPfad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonPfad.Click
+        DialogOrdnerAuswahl.SelectedPath = txtPfad.Text
+        If DialogOrdnerAuswahl.ShowDialog() = DialogResult.OK Then txtPfad.Text = DialogOrdnerAuswahl.SelectedPath
+    End Sub
+
+    Private Sub buttonListeLoeschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonListeLoeschen.Click
+        LetzteDateienListe(, True)
+    End Sub
+
+    Private Sub lblHilfeLink_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblHilfeLink.LinkClicked
+        Hilfe.Show()
+        Hilfe.SynchronisiereMenue("003__Arbeitsbereich\003__Programmeinstellungen\002__Seite »Lizenzen«.html")
+    End Sub
+
+    Private Sub lblWeblink_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblWeblink.LinkClicked
+        Process.Start("http://" & lblWeblink.Text)
+    End Sub
+
     Private Sub buttonAbbrechen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonAbbrechen.Click
         ' Runs on cancel as well, before the dialog closes.
         Hauptfenster.FuelleBausteineListen()  ' könnten sich geändert haben

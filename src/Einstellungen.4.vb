@@ -36,6 +36,77 @@ Partial Public Class Einstellungen
         txtYWertAbsender.Text = FormatiereBetrag(txtYWertAbsender.Text, True, False)
     End Function
 
+    ''' <summary>
+    ''' Beträge und Maße: nur Ziffern und Komma.
+    ''' </summary>
+    Private Sub Betrag_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtOhneVergleich.KeyPress, txtMitVergleich.KeyPress, txtProFormular1.KeyPress, txtProFormular2.KeyPress, txtProPZU.KeyPress, txtVorschuss.KeyPress, _
+        txtXWertNummer.KeyPress, txtYWertNummer.KeyPress, txtBreiteNummer.KeyPress, txtHoeheNummer.KeyPress, txtXWertAdresse.KeyPress, txtYWertAdresse.KeyPress, txtBreiteAdresse.KeyPress, txtHoeheAdresse.KeyPress, _
+        txtXWertAbsender.KeyPress, txtYWertAbsender.KeyPress, txtBreiteAbsender.KeyPress, txtHoeheAbsender.KeyPress
+        TasteUnzulaessig = Not NurNummern(Asc(e.KeyChar))
+        e.Handled = TasteUnzulaessig
+    End Sub
+
+    ''' <summary>
+    ''' Postleitzahlen und Seitenzahl: nur Ziffern, ohne Komma.
+    ''' </summary>
+    Private Sub Nummer_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSchiedsmannPLZ.KeyPress, txtVerhandlungsortPLZ.KeyPress, txtStadtPLZ.KeyPress, txtGerichtPLZ.KeyPress, txtSeiten.KeyPress
+        TasteUnzulaessig = Not NurNummern(Asc(e.KeyChar), False)
+        e.Handled = TasteUnzulaessig
+    End Sub
+
+    Private Sub buttonGebuehrenStandard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonGebuehrenStandard.Click
+        txtOhneVergleich.Text = StandardOhneVergleich
+        txtMitVergleich.Text = StandardMitVergleich
+        txtSeiten.Text = StandardSeiten
+        txtProFormular1.Text = StandardProFormular1
+        txtProFormular2.Text = StandardProFormular2
+        txtProPZU.Text = StandardProPZU
+        txtVorschuss.Text = StandardVorschuss
+    End Sub
+
+    Private Sub buttonKoordinatenStandard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonKoordinatenStandard.Click
+        txtXWertNummer.Text = StandardXWertNummer
+        txtYWertNummer.Text = StandardYWertNummer
+        txtBreiteNummer.Text = StandardBreiteNummer
+        txtHoeheNummer.Text = StandardHoeheNummer
+        txtXWertAdresse.Text = StandardXWertAdresse
+        txtYWertAdresse.Text = StandardYWertAdresse
+        txtBreiteAdresse.Text = StandardBreiteAdresse
+        txtHoeheAdresse.Text = StandardHoeheAdresse
+        txtXWertAbsender.Text = StandardXWertAbsender
+        txtYWertAbsender.Text = StandardYWertAbsender
+        txtBreiteAbsender.Text = StandardBreiteAbsender
+        txtHoeheAbsender.Text = StandardHoeheAbsender
+    End Sub
+
+    ''' <summary>
+    ''' Zeigt den Inhalt der markierten Lizenzdatei.
+    ''' </summary>
+    Private Sub listLizenzen_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles listLizenzen.SelectedIndexChanged
+        ' Beim Leeren der Liste ist nichts markiert.
+        If listLizenzen.SelectedIndex < 0 Then Exit Sub
+        Dim Inhalt As Lizenz = ErmittleLizenzInhalt(AnwendungsdatenPfad & "\" & LizenzDateienListe(listLizenzen.SelectedIndex))
+        lblErstellt.Text = Inhalt.Erstellt
+        lblLizenzID.Text = Inhalt.LizenzID
+        lblBezirk.Text = Inhalt.Bezirk
+        lblKommune.Text = Inhalt.Kommune
+        lblAmtsgericht.Text = Inhalt.Amtsgericht
+    End Sub
+
+    ''' <summary>
+    ''' Kopiert eine gewählte *.liz-Datei als cufas2-Lizenz-....lizenz ins Anwendungsdatenverzeichnis.
+    ''' </summary>
+    Private Sub buttonLizenzInstallieren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonLizenzInstallieren.Click
+        If DialogDateiOeffnen.ShowDialog() <> DialogResult.OK Then Exit Sub
+        IO.File.Copy(DialogDateiOeffnen.FileName, AnwendungsdatenPfad & "\cufas2-Lizenz-" & IO.Path.GetFileNameWithoutExtension(DialogDateiOeffnen.FileName) & ".lizenz", True)
+        FuelleLizenzListe()
+    End Sub
+
+    Private Sub buttonLizenzEntfernen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonLizenzEntfernen.Click
+        IO.File.Delete(AnwendungsdatenPfad & "\" & LizenzDateienListe(listLizenzen.SelectedIndex))
+        FuelleLizenzListe()
+    End Sub
+
     Private Sub FuelleLizenzListe()
 
         LizenzDateienListe.Clear()

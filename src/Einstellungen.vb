@@ -27,4 +27,45 @@ Partial Public Class Einstellungen
         BausteineListe.SelectedIndex = -1
     End Sub
 
+    ''' <summary>
+    ''' Schreibt die Textbausteine sofort nach bausteine.xml im Anwendungsdatenverzeichnis und baut
+    ''' die Liste neu auf.
+    ''' </summary>
+    Private Sub SpeichereBausteine()
+        Using Schreiber As New IO.StreamWriter(AnwendungsdatenPfad & "\bausteine.xml")
+            Call New Serialization.XmlSerializer(GetType(CuFASTextbausteine)).Serialize(Schreiber, Textbausteine)
+        End Using
+        ErstelleBausteinListe()
+    End Sub
+
+    ''' <summary>
+    ''' Fügt den Text als neuen Baustein hinzu oder ersetzt den Baustein, der gerade bearbeitet
+    ''' wird (Tag hält seinen Index, "-1" für neu).
+    ''' </summary>
+    Private Sub buttonTextbausteineHinzu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonTextbausteineHinzu.Click
+        If Trim(txtTextbausteine.Text) = "" Then Exit Sub
+        If txtTextbausteine.Tag = "-1" Then
+            Textbausteine.Baustein.Add(New CuFASTextbausteineBaustein With {.Value = txtTextbausteine.Text})
+        Else
+            Textbausteine.Baustein(CInt(txtTextbausteine.Tag)).Value = txtTextbausteine.Text
+        End If
+        txtTextbausteine.Text = ""
+        txtTextbausteine.Tag = "-1"
+        SpeichereBausteine()
+    End Sub
+
+    Private Sub buttonTextbausteineBearbeiten_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonTextbausteineBearbeiten.Click
+        If BausteineListe.SelectedIndex < 0 Then Exit Sub
+        txtTextbausteine.Text = Textbausteine.Baustein(BausteineListe.SelectedIndex).Value
+        txtTextbausteine.Tag = CStr(BausteineListe.SelectedIndex)
+    End Sub
+
+    Private Sub buttonTextbausteineLoeschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonTextbausteineLoeschen.Click
+        If BausteineListe.SelectedIndex < 0 Then Exit Sub
+        Textbausteine.Baustein.RemoveAt(BausteineListe.SelectedIndex)
+        ' Die Indizes haben sich verschoben: ein Text in Bearbeitung wird zum neuen Baustein.
+        txtTextbausteine.Tag = "-1"
+        SpeichereBausteine()
+    End Sub
+
 End Class
