@@ -251,18 +251,19 @@ Partial Public Class Einstellungen
         ' Verhandlungsort an der Adresse der Schiedsperson: die fünf Felder bleiben leer.
         Dim Ort As Boolean = radioVerhandlungsortAdresse2.Checked
         With My.Computer.Registry
+            ' Breite und Höhe formatiert FormatiereZahlen nicht mit.
             .SetValue(KE, "XNummer", txtXWertNummer.Text)
             .SetValue(KE, "YNummer", txtYWertNummer.Text)
-            .SetValue(KE, "BNummer", txtBreiteNummer.Text)
-            .SetValue(KE, "HNummer", txtHoeheNummer.Text)
+            .SetValue(KE, "BNummer", FormatiereBetrag(txtBreiteNummer.Text, True))
+            .SetValue(KE, "HNummer", FormatiereBetrag(txtHoeheNummer.Text, True))
             .SetValue(KE, "XAdresse", txtXWertAdresse.Text)
             .SetValue(KE, "YAdresse", txtYWertAdresse.Text)
-            .SetValue(KE, "BAdresse", txtBreiteAdresse.Text)
-            .SetValue(KE, "HAdresse", txtHoeheAdresse.Text)
+            .SetValue(KE, "BAdresse", FormatiereBetrag(txtBreiteAdresse.Text, True))
+            .SetValue(KE, "HAdresse", FormatiereBetrag(txtHoeheAdresse.Text, True))
             .SetValue(KE, "XAbsender", txtXWertAbsender.Text)
             .SetValue(KE, "YAbsender", txtYWertAbsender.Text)
-            .SetValue(KE, "BAbsender", txtBreiteAbsender.Text)
-            .SetValue(KE, "HAbsender", txtHoeheAbsender.Text)
+            .SetValue(KE, "BAbsender", FormatiereBetrag(txtBreiteAbsender.Text, True))
+            .SetValue(KE, "HAbsender", FormatiereBetrag(txtHoeheAbsender.Text, True))
 
             .SetValue(KA, "SchiedspersonAnrede", CStr(IIf(radioSchiedsfrau.Checked, CInt(PersonAnrede.Frau), CInt(PersonAnrede.Herr))))
             .SetValue(KA, "SchiedspersonMediator", IIf(checkMediator.Checked, "1", "0"))

@@ -25,6 +25,9 @@ Partial Public Class Einstellungen
             BausteineListe.Items.Add(Baustein.Value)
         Next
         BausteineListe.SelectedIndex = -1
+        ' Wie bei den Lizenzen: ohne Einträge nichts zu bearbeiten oder zu löschen
+        buttonTextbausteineBearbeiten.Enabled = BausteineListe.Items.Count > 0
+        buttonTextbausteineLoeschen.Enabled = BausteineListe.Items.Count > 0
     End Sub
 
     ''' <summary>

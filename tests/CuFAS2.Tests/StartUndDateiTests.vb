@@ -14,7 +14,7 @@ Public Class StartUndDateiTests
     ''' <summary>
     ''' Leert das Anwendungsdatenverzeichnis von Lizenzdateien und legt es an, falls es fehlt.
     ''' </summary>
-    Private Shared Sub EntferneLizenzen()
+    Friend Shared Sub EntferneLizenzen()
         Directory.CreateDirectory(AnwendungsdatenPfad.Replace("\", "/"))
         For Each Datei In Directory.GetFiles(AnwendungsdatenPfad, "*.lizenz")
             File.Delete(Datei)
