@@ -367,7 +367,17 @@ Partial Public Class Einstellungen
     End Sub
 
     Private Sub lblWeblink_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblWeblink.LinkClicked
-        Process.Start("http://" & lblWeblink.Text)
+        Try
+            Process.Start("http://" & lblWeblink.Text)
+        Catch
+            With Infofenster
+                .WindowType = Infofenster.Fenstertyp.Fehler
+                .AddInfoItem("Internetseite konnte nicht geöffnet werden", "Beim Öffnen der Seite »" & lblWeblink.Text & "« ist ein Fehler aufgetreten. Möglicherweise ließ sich Ihr Internet-Browser nicht öffnen.", "", "")
+                .checkInfoOption.Visible = False
+                .ConfigureButtons("OK", "", "")
+                .ShowDialog()
+            End With
+        End Try
     End Sub
 
     Private Sub buttonAbbrechen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonAbbrechen.Click
