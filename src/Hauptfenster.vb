@@ -98,6 +98,8 @@ Public Class Hauptfenster
 
     Private Sub MenuExtrasEinstellungen_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuExtrasEinstellungen.Click
         Einstellungen.ShowDialog(Me)
+        ' OK kann Amtsdaten und Gebühren des offenen Verfahrens geändert haben.
+        AktualisiereSeiten()
     End Sub
 
     Private Sub MenuHilfeHilfe_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuHilfeHilfe.Click
