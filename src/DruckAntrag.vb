@@ -36,14 +36,7 @@ Public Class DruckAntrag
     End Sub
 
     Protected Overrides Sub DruckSpeichern()
-        CuFASVerfahren.Formulardruck.Antrag.Add(New CuFASDokumentFormulardruckAntrag)
-        With CuFASVerfahren.Formulardruck.Antrag(CuFASVerfahren.Formulardruck.Antrag.Count - 1)
-            .IDDruck = NeueID(IDBereich.Drucke, CuFASVerfahren)
-            .DatumUhrzeitDruck = DruckZeit
-            .Seiten = SeitenGesamt
-            .inKostenrechnung = checkRechnung.Checked
-            .Abschrift = checkAbschrift.Checked
-        End With
+        NeuerDruck(CuFASVerfahren.Formulardruck.Antrag).Abschrift = checkAbschrift.Checked
     End Sub
 
     ''' <summary>

@@ -21,13 +21,7 @@ Public Class DruckDatenschutz
     End Sub
 
     Protected Overrides Sub DruckSpeichern()
-        CuFASVerfahren.Formulardruck.DatenschutzInfo.Add(New CuFASDokumentFormulardruckDatenschutzInfo)
-        With CuFASVerfahren.Formulardruck.DatenschutzInfo(CuFASVerfahren.Formulardruck.DatenschutzInfo.Count - 1)
-            .IDDruck = NeueID(IDBereich.Drucke, CuFASVerfahren)
-            .DatumUhrzeitDruck = DruckZeit
-            .Seiten = SeitenGesamt
-            .inKostenrechnung = checkRechnung.Checked
-        End With
+        NeuerDruck(CuFASVerfahren.Formulardruck.DatenschutzInfo)
     End Sub
 
     ''' <summary>

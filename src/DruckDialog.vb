@@ -32,6 +32,20 @@ Public Class DruckDialog
     End Sub
 
     ''' <summary>
+    ''' Hängt für den echten Druck einen Eintrag an die Liste an: ID, DruckZeit, SeitenGesamt und
+    ''' checkRechnung. Die Form ergänzt die Felder ihres Formulars.
+    ''' </summary>
+    Protected Function NeuerDruck(Of T As {Druck, New})(ByVal Liste As List(Of T)) As T
+        Dim Eintrag As New T
+        Eintrag.IDDruck = NeueID(IDBereich.Drucke, CuFASVerfahren)
+        Eintrag.DatumUhrzeitDruck = DruckZeit
+        Eintrag.Seiten = SeitenGesamt
+        Eintrag.inKostenrechnung = checkRechnung.Checked
+        Liste.Add(Eintrag)
+        Return Eintrag
+    End Function
+
+    ''' <summary>
     ''' Füllt die Druckerliste und wählt den Drucker des letzten echten Drucks, sonst den
     ''' Standarddrucker. Ohne Drucker sind Drucken und Vorschau gesperrt. Die Druckkosten gehen
     ''' in die Haupt-Kostenrechnung.
