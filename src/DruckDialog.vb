@@ -46,6 +46,27 @@ Public Class DruckDialog
     End Function
 
     ''' <summary>
+    ''' Füllt eine Auswahlliste mit den Personen in der Beschriftung von DruckLadung und wählt die
+    ''' erste; Eintrag i steht für Personen(i).
+    ''' </summary>
+    Protected Shared Sub FuellePersonen(ByVal Auswahl As ComboBox, ByVal Personen As IEnumerable(Of CuFASDokumentVerfahrenPerson))
+        Dim Zusatz As String
+        Auswahl.Items.Clear()
+        For Each Person As CuFASDokumentVerfahrenPerson In Personen
+            With Person
+                Zusatz = ""
+                If .Typ = PersonTyp.Anwalt And .Bevollmaechtigt Then
+                    Zusatz = ", handlungsbevollmächtigt"
+                ElseIf .Typ = PersonTyp.Anwalt Then
+                    Zusatz = " als Rechtsbeistand"
+                End If
+                Auswahl.Items.Add(FormulierePerson(.IDPerson, AnredeFormulierung.Keine, False, False, False) & " (" & FormulierePersonenTypen(.Typ, .Anrede, InWelcherPartei(.IDPerson).AlsTyp, True, True) & " " & .Tag & Zusatz & ")")
+            End With
+        Next
+        If Auswahl.Items.Count > 0 Then Auswahl.SelectedIndex = 0
+    End Sub
+
+    ''' <summary>
     ''' Füllt die Druckerliste und wählt den Drucker des letzten echten Drucks, sonst den
     ''' Standarddrucker. Ohne Drucker sind Drucken und Vorschau gesperrt. Die Druckkosten gehen
     ''' in die Haupt-Kostenrechnung.

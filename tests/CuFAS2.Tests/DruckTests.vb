@@ -5,14 +5,14 @@ Imports System.Drawing.Printing
 ''' </summary>
 Public Class DruckTests
 
-    Private Shared Function Fenster() As CuFAS2.My.MyProject.MyForms
+    Friend Shared Function Fenster() As CuFAS2.My.MyProject.MyForms
         Return CuFAS2.My.MyProject.Forms
     End Function
 
     ''' <summary>
     ''' Zeichnet die Seiten wie die Vorschau, gilt dem Druckauftrag aber als echter Druck.
     ''' </summary>
-    Private Class Papier
+    Friend Class Papier
         Inherits PreviewPrintController
         Public Overrides ReadOnly Property IsPreview As Boolean
             Get
@@ -24,7 +24,7 @@ Public Class DruckTests
     ''' <summary>
     ''' Lädt das Beispielverfahren; mit langem Antragstext läuft der Antrag über zwei Seiten.
     ''' </summary>
-    Private Shared Sub LadeBeispiel(Optional LangerAntrag As Boolean = False)
+    Friend Shared Sub LadeBeispiel(Optional LangerAntrag As Boolean = False)
         Assert.True(XMLDateiLesen(False, Path.GetFullPath(Path.Combine(AppContext.BaseDirectory, "../../../../../beispiel.cufx"))))
         If LangerAntrag Then CuFASVerfahren.Verfahren.Antrag.Text = String.Join(" ", Enumerable.Repeat("Die Hecke ist zu hoch.", 400))
     End Sub
@@ -32,7 +32,7 @@ Public Class DruckTests
     ''' <summary>
     ''' Öffnet den Dialog, druckt mit »Drucken« und gibt die gedruckten Seiten zurück.
     ''' </summary>
-    Private Shared Function Drucke(Dialog As CuFAS2.DruckDialog, Optional Vorher As Action(Of Form) = Nothing) As Integer
+    Friend Shared Function Drucke(Dialog As CuFAS2.DruckDialog, Optional Vorher As Action(Of Form) = Nothing) As Integer
         Dim Controller As New Papier
         Using Schliesser As New Dialoge(Vorher)
             Dialog.Show()
