@@ -11,12 +11,13 @@ Public Class VorschauDruck
     Public AnzahlSeiten As Integer
 
     ''' <summary>
-    ''' Jede Anzeige beginnt auf Seite 1 mit der Zoomstufe aus den Einstellungen: "0" ist die
-    ''' ganze Seite, sonst der Faktor mit Punkt ("0.5" bis "3").
+    ''' Jede Anzeige berechnet die Seiten neu und beginnt auf Seite 1 mit der Zoomstufe aus den
+    ''' Einstellungen: "0" ist die ganze Seite, sonst der Faktor mit Punkt ("0.5" bis "3").
     ''' </summary>
     Private Sub VorschauDruck_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
         If Not Me.Visible Then Exit Sub
         Dim Zoom As Double = Val(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "VorschauZoom", "0"))
+        VorschauElement.InvalidatePreview()
         VorschauElement.StartPage = 0
         If Zoom > 0 Then VorschauElement.Zoom = Zoom Else VorschauElement.AutoZoom = True
     End Sub

@@ -146,4 +146,18 @@ Public Class DruckTests
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "VorschauZoom", "0")
     End Sub
 
+    <Fact>
+    Public Sub ZweiteVorschauZeigtIhrEigenesFormular()
+        LadeBeispiel(True)
+        Dim Vorschau As CuFAS2.VorschauDruck = Fenster.VorschauDruck
+        For Each Dialog As CuFAS2.DruckDialog In {Fenster.DruckAntrag, Fenster.DruckDatenschutz}
+            Dialog.Show()
+            Vorschau.VorschauElement.Document = Dialog.Druckjob
+            Vorschau.Show()
+            Assert.True(Dialoge.Warte(Function() Vorschau.lblSeite.Text = "Seite 1/" & If(TypeOf Dialog Is CuFAS2.DruckAntrag, 2, 1)))
+            Vorschau.Hide()
+            Dialog.Close()
+        Next
+    End Sub
+
 End Class
