@@ -1,0 +1,106 @@
+Imports System.Drawing.Printing
+
+''' <summary>
+''' Druckdialog für die Bestätigung zur Vorlage bei Behörden: Die gewählte Person ist am
+''' Verfahren beteiligt und zum gewählten Verhandlungstermin geladen.
+''' </summary>
+Public Class DruckBestaetigung
+
+    ''' <summary>
+    ''' Die Personen beider Parteien und die Termine nach Datum; Eintrag i von comboPerson und
+    ''' comboTermine steht für Personen(i) und Termine(i).
+    ''' </summary>
+    Private Personen As List(Of CuFASDokumentVerfahrenPerson)
+    Private Termine As List(Of CuFASDokumentVerfahrenTermine)
+
+    ''' <summary>
+    ''' Füllt Personen und Termine; gewählt ist der letzte Termin.
+    ''' </summary>
+    Private Sub DruckBestaetigung_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Personen = CuFASVerfahren.Verfahren.Antragspartei.Concat(CuFASVerfahren.Verfahren.Gegenpartei).ToList()
+        FuellePersonen(comboPerson, Personen)
+        Termine = Hauptfenster.HauptSeite5.TerminListe.ToList()
+        For i As Integer = 0 To Termine.Count - 1
+            comboTermine.Items.Add(Format(Gueltig(Termine(i)).DatumUhrzeit, "dd.MM.yyyy") & " | " & i + 1 & ". Termin")
+        Next
+        comboTermine.SelectedIndex = comboTermine.Items.Count - 1
+    End Sub
+
+    ''' <summary>
+    ''' Kopfzeile, Aktenzeichen, die Person, die Parteien und Termin mit Verhandlungsort.
+    ''' </summary>
+    Friend Overrides Function FehlendeAngaben() As List(Of FehlerRueckgabe)
+        Dim Fehlende As New List(Of FehlerRueckgabe)
+        Fehlende = KontrolleAufFehler(Fehlende, FehlerTest.Amtsdaten, "", 0)
+        Fehlende = KontrolleAufFehler(Fehlende, FehlerTest.VerfahrensNummern, "", 0)
+        Fehlende = KontrolleAufFehler(Fehlende, FehlerTest.Adressfeld, Personen(comboPerson.SelectedIndex).IDPerson, 0)
+        Fehlende = KontrolleAufFehler(Fehlende, FehlerTest.AGegenB, "", 0)
+        Fehlende = KontrolleAufFehler(Fehlende, FehlerTest.Termin, "", 0)
+        If comboTermine.SelectedIndex < 0 Then Return Fehlende
+        Return KontrolleAufFehler(Fehlende, FehlerTest.Verhandlungsort, Termine(comboTermine.SelectedIndex).IDTermin, 0)
+    End Function
+
+    ''' <summary>
+    ''' Einleitung und Person, Beteiligung und Termin im Wechsel von Text und eingerückten fetten
+    ''' Angaben; ohne Termin bleibt dessen Angabe leer.
+    ''' </summary>
+    Protected Overrides Sub DruckeSeite(e As PrintPageEventArgs)
+        Dim g As Graphics = e.Graphics
+        Dim Y As Single = Seitenanfang(g, startX, startY, True, "Bestätigung", "zur Vorlage bei Behörden")
+        Dim Person As CuFASDokumentVerfahrenPerson = Personen(comboPerson.SelectedIndex)
+        Dim Rolle As String = FormulierePersonenTypen(Person.Typ, Person.Anrede, InWelcherPartei(Person.IDPerson).AlsTyp, False, False)
+        If Person.Typ <> PersonTyp.Hauptperson Then Rolle &= " der " & InWelcherPartei(Person.IDPerson).AlsText
+        Dim Termin As String = ""
+        If comboTermine.SelectedIndex >= 0 Then Termin = Termintext(Gueltig(Termine(comboTermine.SelectedIndex)))
+        Dim Bloecke() As String = {"Hiermit bestätige ich, dass",
+                                   DruckFormPersonalie(Person.IDPerson, 1) & vbCrLf & DruckFormPersonalie(Person.IDPerson, 2),
+                                   "als " & Rolle & " an dem bei mir anhängigen Schlichtungsverfahren " & DruckFormAgegenB(False) & " gegen " & DruckFormAgegenB(True) &
+                                   " beteiligt ist und zu folgendem Termin zur Schlichtungsverhandlung geladen wurde:",
+                                   Termin}
+        For i As Integer = 0 To Bloecke.Length - 1
+            If i Mod 2 = 0 Then
+                Y += TextKasten(g, Bloecke(i), New Font("Arial", 10), Y, 40, 40).KastenHoehe + 4
+            Else
+                Y += TextKasten(g, Bloecke(i), New Font("Arial", 10, FontStyle.Bold), Y, 40, 40, 25, 170).KastenHoehe + 4
+            End If
+        Next
+        KastenUnterschrift(g, Unterschrift.Schiedsperson, "", False, CuFASVerfahren.Amtsdaten.Schiedsperson.Adresse.Ort & ", " & Format(DruckZeit, "dd.MM.yyyy"))
+        TextKasten(g, "(Dienstsiegel)", New Font("Arial", 6), 262, 10, 10, 102, 96, Ausrichtung.Mitte)
+    End Sub
+
+    Protected Overrides Sub DruckSpeichern()
+        NeuerDruck(CuFASVerfahren.Formulardruck.BestaetigungBehoerden).BetreffendePersonID = Personen(comboPerson.SelectedIndex).IDPerson
+    End Sub
+
+    ''' <summary>
+    ''' Der verlegte Termin, wenn der Termin verlegt ist, sonst der Termin selbst.
+    ''' </summary>
+    Private Shared Function Gueltig(ByVal Termin As CuFASDokumentVerfahrenTermine) As Termin
+        If Termin.VerschobenerTermin.DatumUhrzeit.Year = 1 Then Return Termin
+        Return Termin.VerschobenerTermin
+    End Function
+
+    ''' <summary>
+    ''' Wochentag, Datum und Uhrzeit, darunter der Verhandlungsort wie in der Ladung: die Adresse
+    ''' des Termins, sonst der Verhandlungsort der Amtsdaten, sonst die Adresse der Schiedsperson.
+    ''' </summary>
+    Private Shared Function Termintext(ByVal Termin As Termin) As String
+        Dim Name As String = ""
+        Dim Ort As Adresse = CuFASVerfahren.Amtsdaten.Schiedsperson.Adresse
+        Dim Text As String = DeutschesDatum(DatumsElemente.Wochentag, Termin.DatumUhrzeit.DayOfWeek) & ", " & Format(Termin.DatumUhrzeit, "dd") & ". " &
+                             DeutschesDatum(DatumsElemente.Monat, Termin.DatumUhrzeit.Month) & " " & Format(Termin.DatumUhrzeit, "yyyy") & ", " &
+                             Format(Termin.DatumUhrzeit, "HH:mm") & " Uhr"
+        If Termin.NurOnline Then Return Text & vbCrLf & "als Online-Videokonferenz"
+        With CuFASVerfahren.Amtsdaten.Verhandlungsort
+            If Termin.Adresse.Name & Termin.Adresse.Strasse & Termin.Adresse.Adresszusatz & Termin.Adresse.PLZ & Termin.Adresse.Ort <> "" Then
+                Name = Termin.Adresse.Name
+                Ort = Termin.Adresse
+            ElseIf .Name & .Adresse.Strasse & .Adresse.Adresszusatz & .Adresse.PLZ & .Adresse.Ort <> "" Then
+                Name = .Name
+                Ort = .Adresse
+            End If
+        End With
+        Return Join({Text, Name, Ort.Strasse, Ort.Adresszusatz, Trim(Ort.PLZ & " " & Ort.Ort)}.Where(Function(t) t <> "").ToArray(), vbCrLf)
+    End Function
+
+End Class
