@@ -51,6 +51,9 @@ Public Class DruckPZU
         TextKasten(g, Text, New Font("Arial", 10), Wert("Y" & Feldname, Y), Wert("H" & Feldname, H), Wert("H" & Feldname, H), Wert("X" & Feldname, X), Wert("B" & Feldname, B))
     End Sub
 
+    ''' <summary>
+    ''' Eine Stelle in mm; fehlt der Schlüssel ganz, liefert GetValue Nothing statt des Standardwerts.
+    ''' </summary>
     Private Shared Function Wert(ByVal Name As String, ByVal Standard As String) As Single
         Return WandleBetragZurueck(If(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", Name, Standard), Standard))
     End Function

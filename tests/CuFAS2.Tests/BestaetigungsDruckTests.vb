@@ -34,7 +34,7 @@ Public Class BestaetigungsDruckTests
     ''' Die Anschrift steht dort, wo die Einstellungen sie hinlegen, und nicht am Standardplatz.
     ''' </summary>
     <Fact>
-    Public Sub PZUDrucktAnDerEingestelltenStelleUndWirdGezaehlt()
+    Public Sub PZUDrucktAnDerEingestelltenStelleUndWirdEingetragen()
         DruckTests.LadeBeispiel()
         My.Computer.Registry.SetValue(KE, "XAdresse", "100,00")
         My.Computer.Registry.SetValue(KE, "YAdresse", "150,00")
