@@ -68,7 +68,7 @@ Public Class DruckRechnung
                           ({"Dolmetscherkosten", FormatiereBetrag(Rechnung.Dolmetscher.Value)}), ({"Telefon- und Fahrtkosten", FormatiereBetrag(Rechnung.TelefonFahrt.Value)}),
                           ({"Sonstige Kosten", FormatiereBetrag(Rechnung.Sonstiges.Value)})}
                 Gesamt = .txtKostenGesamt.Text
-                Abrechnung = {({"", "Antragspartei", "Gegenpartei"}), ({"Anteil an den Kosten", .txtAnteilAntrag.Text, .txtAnteilGegner.Text}),
+                Abrechnung = {({"", "Antragspartei", "Gegenpartei"}), ({"Anteil an den Kosten", .txtAnteilAntrag.Text, FormatiereBetrag(Rechnung.GegnerAnteil)}),
                               ({"Vorschuss gezahlt", .txtVorschussAntrag.Text, ""}), ({"Nach-/Rückzahlungen", .txtZahlungAntrag.Text, .txtZahlungGegner.Text}),
                               ({"Zu zahlen (+) / Erstattung (-)", .txtForderungAntrag.Text, .txtForderungGegner.Text})}
             Else
