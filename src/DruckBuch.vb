@@ -14,7 +14,8 @@ Public Class DruckBuch
     End Function
 
     ''' <summary>
-    ''' Die Buchseite liegt quer; die Grundform stellt vor dem Druck hochkant ein.
+    ''' Die Buchseite liegt quer; die Grundform stellt vor dem Druck hochkant ein. Mono legt die
+    ''' Druckseite gleich nach diesem Ereignis nach den Standardeinstellungen an, nicht je Seite.
     ''' </summary>
     Private Sub Druckjob_BeginPrint(sender As Object, e As PrintEventArgs) Handles Druckjob.BeginPrint
         Druckjob.DefaultPageSettings.Landscape = True
