@@ -51,7 +51,7 @@ Public Class DruckBestaetigung
         Dim Rolle As String = FormulierePersonenTypen(Person.Typ, Person.Anrede, InWelcherPartei(Person.IDPerson).AlsTyp, False, False)
         If Person.Typ <> PersonTyp.Hauptperson Then Rolle &= " der " & InWelcherPartei(Person.IDPerson).AlsText
         Dim Termin As String = ""
-        If comboTermine.SelectedIndex >= 0 Then Termin = Termintext(Gueltig(Termine(comboTermine.SelectedIndex)))
+        If comboTermine.SelectedIndex >= 0 Then Termin = Zeitpunkt(Gueltig(Termine(comboTermine.SelectedIndex)).DatumUhrzeit) & vbCrLf & Verhandlungsort(Gueltig(Termine(comboTermine.SelectedIndex)))
         Dim Bloecke() As String = {"Hiermit bestätige ich, dass",
                                    DruckFormPersonalie(Person.IDPerson, 1) & vbCrLf & DruckFormPersonalie(Person.IDPerson, 2),
                                    "als " & Rolle & " an dem bei mir anhängigen Schlichtungsverfahren " & DruckFormAgegenB(False) & " gegen " & DruckFormAgegenB(True) &
@@ -78,29 +78,6 @@ Public Class DruckBestaetigung
     Private Shared Function Gueltig(ByVal Termin As CuFASDokumentVerfahrenTermine) As Termin
         If Termin.VerschobenerTermin.DatumUhrzeit.Year = 1 Then Return Termin
         Return Termin.VerschobenerTermin
-    End Function
-
-    ''' <summary>
-    ''' Wochentag, Datum und Uhrzeit, darunter der Verhandlungsort wie in der Ladung: die Adresse
-    ''' des Termins, sonst der Verhandlungsort der Amtsdaten, sonst die Adresse der Schiedsperson.
-    ''' </summary>
-    Private Shared Function Termintext(ByVal Termin As Termin) As String
-        Dim Name As String = ""
-        Dim Ort As Adresse = CuFASVerfahren.Amtsdaten.Schiedsperson.Adresse
-        Dim Text As String = DeutschesDatum(DatumsElemente.Wochentag, Termin.DatumUhrzeit.DayOfWeek) & ", " & Format(Termin.DatumUhrzeit, "dd") & ". " &
-                             DeutschesDatum(DatumsElemente.Monat, Termin.DatumUhrzeit.Month) & " " & Format(Termin.DatumUhrzeit, "yyyy") & ", " &
-                             Format(Termin.DatumUhrzeit, "HH:mm") & " Uhr"
-        If Termin.NurOnline Then Return Text & vbCrLf & "als Online-Videokonferenz"
-        With CuFASVerfahren.Amtsdaten.Verhandlungsort
-            If Termin.Adresse.Name & Termin.Adresse.Strasse & Termin.Adresse.Adresszusatz & Termin.Adresse.PLZ & Termin.Adresse.Ort <> "" Then
-                Name = Termin.Adresse.Name
-                Ort = Termin.Adresse
-            ElseIf .Name & .Adresse.Strasse & .Adresse.Adresszusatz & .Adresse.PLZ & .Adresse.Ort <> "" Then
-                Name = .Name
-                Ort = .Adresse
-            End If
-        End With
-        Return Join({Text, Name, Ort.Strasse, Ort.Adresszusatz, Trim(Ort.PLZ & " " & Ort.Ort)}.Where(Function(t) t <> "").ToArray(), vbCrLf)
     End Function
 
 End Class

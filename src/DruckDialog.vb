@@ -217,15 +217,78 @@ Public Class DruckDialog
     Protected Shared Function Seitenanfang(ByVal g As Graphics, ByVal X As Single, ByVal Y As Single, ByVal Kopf As Boolean, ByVal Titel As String, ByVal Untertitel As String) As Single
         Dim Oben As Single = 12
         If Kopf Then Oben = 36
+        Blatt(g, X, Y)
+        KleinerKasten(g, Kopf)
+        TextKasten(g, Titel, New Font("Arial", 12, FontStyle.Bold), Oben + 2, 10, 10, 105, 90)
+        TextKasten(g, Untertitel, New Font("Arial", 10), Oben + 8, 10, 10, 105, 90)
+        Return Oben + 24
+    End Function
+
+    ''' <summary>
+    ''' Beginnt eine Seite ohne Kasten: CuFAS-Signatur, Verschiebung um die harten Ränder X und Y
+    ''' in mm und ohne Lizenz der Teststempel.
+    ''' </summary>
+    Protected Shared Sub Blatt(ByVal g As Graphics, ByVal X As Single, ByVal Y As Single)
         g.PageUnit = GraphicsUnit.Millimeter
         CuFASSignatur(g, X, Y, False)
         g.ResetTransform()
         g.TranslateTransform(-X, -Y)
         TestStempel(g, X, Y, False)
-        KleinerKasten(g, Kopf)
-        TextKasten(g, Titel, New Font("Arial", 12, FontStyle.Bold), Oben + 2, 10, 10, 105, 90)
-        TextKasten(g, Untertitel, New Font("Arial", 10), Oben + 8, 10, 10, 105, 90)
-        Return Oben + 24
+    End Sub
+
+    ''' <summary>
+    ''' Beginnt einen Brief in mm wie DruckLadung: Signatur, Verschiebung um die harten Ränder X
+    ''' und Y, Teststempel, Briefkopf mit Adressfeld, rechts Titel und Untertitel, die Aktenzeichen
+    ''' der Anwälte, Ort und Datum. Gibt das Y zurück, an dem die Briefanrede beginnt.
+    ''' </summary>
+    Protected Function Briefanfang(ByVal g As Graphics, ByVal X As Single, ByVal Y As Single, ByVal Adressat As CuFASDokumentVerfahrenPerson, ByVal Titel As String, ByVal Untertitel As String) As Single
+        Dim Oben As Single
+        Blatt(g, X, Y)
+        BriefkopfKasten(g)
+        TextKasten(g, Titel, New Font("Arial", 12, FontStyle.Bold), 44, 10, 10, 105, 90)
+        TextKasten(g, Untertitel, New Font("Arial", 10), 54, 10, 10, 105, 90)
+        Adressfeld(g, Adressat)
+        Oben = DruckAktenzeichen(g, True) + 2.5
+        TextKasten(g, CuFASVerfahren.Amtsdaten.Schiedsperson.Adresse.Ort & ", " & Format(DruckZeit, "dd.MM.yyyy"), New Font("Arial", 10), Oben, 10, 10, 15, 180, Ausrichtung.RechtsUnten)
+        Return Oben + 10
+    End Function
+
+    ''' <summary>
+    ''' Zum Beispiel »Freitag, 18. Dezember 2026, 17:00 Uhr«.
+    ''' </summary>
+    Protected Shared Function Zeitpunkt(ByVal Wann As Date) As String
+        Return DeutschesDatum(DatumsElemente.Wochentag, Wann.DayOfWeek) & ", " & Wann.Day & ". " & DeutschesDatum(DatumsElemente.Monat, Wann.Month) & " " &
+               Wann.Year & ", " & Format(Wann, "HH:mm") & " Uhr"
+    End Function
+
+    ''' <summary>
+    ''' Der Ort eines Termins in einer Zeile, in der Reihenfolge von DruckLadung: die Anschrift des
+    ''' Termins, sonst der Verhandlungsort der Amtsdaten, sonst die Anschrift der Schiedsperson.
+    ''' </summary>
+    Protected Shared Function Verhandlungsort(ByVal Wann As Termin) As String
+        Dim Gesetzt = Function(N As String, A As Adresse) N & A.Strasse & A.Adresszusatz & A.PLZ & A.Ort <> ""
+        Dim Name As String = ""
+        Dim Ort As Adresse = CuFASVerfahren.Amtsdaten.Schiedsperson.Adresse
+        If Wann.NurOnline Then Return "Online-Videokonferenz"
+        If Gesetzt(Wann.Adresse.Name, Wann.Adresse) Then
+            Name = Wann.Adresse.Name
+            Ort = Wann.Adresse
+        ElseIf Gesetzt(CuFASVerfahren.Amtsdaten.Verhandlungsort.Name, CuFASVerfahren.Amtsdaten.Verhandlungsort.Adresse) Then
+            Name = CuFASVerfahren.Amtsdaten.Verhandlungsort.Name
+            Ort = CuFASVerfahren.Amtsdaten.Verhandlungsort.Adresse
+        End If
+        Return Join({Name, Ort.Strasse, Ort.Adresszusatz, Trim(Ort.PLZ & " " & Ort.Ort)}.Where(Function(t) t <> "").ToArray(), ", ")
+    End Function
+
+    ''' <summary>
+    ''' Kontoinhaber, IBAN und BIC oder die ältere Kontonummer mit Bankleitzahl, und das Geldinstitut.
+    ''' </summary>
+    Protected Shared Function Bankverbindung() As String
+        With CuFASVerfahren.Amtsdaten.Schiedsperson
+            Return "Kontoinhaber: " & Trim(.Vorname & " " & .Name) & vbCrLf &
+                If(.Bankverbindung.IBAN <> "", "IBAN: " & .Bankverbindung.IBAN & "   BIC: " & .Bankverbindung.BIC, "Kontonummer: " & .Bankverbindung.Konto & "   BLZ: " & .Bankverbindung.BLZ) & vbCrLf &
+                .Bankverbindung.Bank
+        End With
     End Function
 
 End Class

@@ -56,7 +56,7 @@ Public Class DruckErfolglos
             Y = DruckProtokoll.Absatz(g, DruckFormAgegenB(False) & vbCrLf & "gegen" & vbCrLf & DruckFormAgegenB(True), True, Y)
             Y = DruckProtokoll.Absatz(g, "wegen " & .Antrag.Klagegrund, False, Y)
             Y = DruckProtokoll.Absatz(g, "bescheinige ich, dass der " & Versuch & " in der Schlichtungsverhandlung am " &
-                                      DruckProtokoll.Zeitpunkt(DruckProtokoll.Verhandlung().DatumUhrzeit) & " erfolglos geblieben ist. Das Verfahren ist am " &
+                                      Zeitpunkt(DruckProtokoll.Verhandlung().DatumUhrzeit) & " erfolglos geblieben ist. Das Verfahren ist am " &
                                       Format(.DatumVerfahrensende, "dd.MM.yyyy") & " beendet worden.", False, Y)
         End With
         DruckProtokoll.Absatz(g, "Diese Bescheinigung wird " & FormulierePerson(Empfaenger(comboEmpfaenger.SelectedIndex).IDPerson, AnredeFormulierung.Empfaenger) & " erteilt.", False, Y)

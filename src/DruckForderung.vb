@@ -2,8 +2,8 @@ Imports System.Drawing.Printing
 
 ''' <summary>
 ''' Druckdialog für die Vorschuss-Forderung: ein Brief, der eine Person des Verfahrens um einen
-''' Kostenvorschuss auf das Konto der Schiedsperson bittet. Briefanfang, BriefAngaben und
-''' Bankverbindung dienen auch der Kostenrechnung.
+''' Kostenvorschuss auf das Konto der Schiedsperson bittet. BriefAngaben dient auch der
+''' Kostenrechnung.
 ''' </summary>
 Public Class DruckForderung
 
@@ -62,38 +62,6 @@ Public Class DruckForderung
         Fehlende = KontrolleAufFehler(Fehlende, FehlerTest.Adressfeld, AdressatID, 0)
         Fehlende = KontrolleAufFehler(Fehlende, FehlerTest.AGegenB, "", 0)
         Return KontrolleAufFehler(Fehlende, FehlerTest.Bankdaten, "", 0)
-    End Function
-
-    ''' <summary>
-    ''' Beginnt einen Brief in mm wie DruckLadung: Signatur, Verschiebung um die harten Ränder X
-    ''' und Y, Teststempel, Briefkopf mit Adressfeld, rechts Titel und Untertitel, die Aktenzeichen
-    ''' der Anwälte, Ort und Datum. Gibt das Y zurück, an dem die Briefanrede beginnt.
-    ''' </summary>
-    Friend Shared Function Briefanfang(ByVal g As Graphics, ByVal X As Single, ByVal Y As Single, ByVal Adressat As CuFASDokumentVerfahrenPerson, ByVal Titel As String, ByVal Untertitel As String) As Single
-        Dim Oben As Single
-        g.PageUnit = GraphicsUnit.Millimeter
-        CuFASSignatur(g, X, Y, False)
-        g.ResetTransform()
-        g.TranslateTransform(-X, -Y)
-        TestStempel(g, X, Y, False)
-        BriefkopfKasten(g)
-        TextKasten(g, Titel, New Font("Arial", 12, FontStyle.Bold), 44, 10, 10, 105, 90)
-        TextKasten(g, Untertitel, New Font("Arial", 10), 54, 10, 10, 105, 90)
-        Adressfeld(g, Adressat)
-        Oben = DruckAktenzeichen(g, True) + 2.5
-        TextKasten(g, CuFASVerfahren.Amtsdaten.Schiedsperson.Adresse.Ort & ", " & Format(Date.Now, "dd.MM.yyyy"), New Font("Arial", 10), Oben, 10, 10, 15, 180, Ausrichtung.RechtsUnten)
-        Return Oben + 10
-    End Function
-
-    ''' <summary>
-    ''' Kontoinhaber, IBAN und BIC oder die ältere Kontonummer mit Bankleitzahl, und das Geldinstitut.
-    ''' </summary>
-    Friend Shared Function Bankverbindung() As String
-        With CuFASVerfahren.Amtsdaten.Schiedsperson
-            Return "Kontoinhaber: " & Trim(.Vorname & " " & .Name) & vbCrLf &
-                If(.Bankverbindung.IBAN <> "", "IBAN: " & .Bankverbindung.IBAN & "   BIC: " & .Bankverbindung.BIC, "Kontonummer: " & .Bankverbindung.Konto & "   BLZ: " & .Bankverbindung.BLZ) & vbCrLf &
-                .Bankverbindung.Bank
-        End With
     End Function
 
 End Class

@@ -55,35 +55,20 @@ Public Class DruckOrdnungsgeld
         Dim Schuldner As CuFASDokumentVerfahrenPerson = ErmittlePerson(Ordnungsgeld.SchuldnerID)
         Praedikate.FindString = Ordnungsgeld.TerminID
         Dim Termin As CuFASDokumentVerfahrenTermine = CuFASVerfahren.Verfahren.Termine.Find(AddressOf Praedikate.SucheTerminID)
-        Dim Zeitpunkt As Date = Termin.DatumUhrzeit
-        If Termin.VerschobenerTermin.DatumUhrzeit.Year <> 1 Then Zeitpunkt = Termin.VerschobenerTermin.DatumUhrzeit
-        Dim TempString As String = DeutschesDatum(DatumsElemente.Wochentag, Zeitpunkt.DayOfWeek) & ", " & Format(Zeitpunkt, "dd") & ". " &
-            DeutschesDatum(DatumsElemente.Monat, Zeitpunkt.Month) & " " & Format(Zeitpunkt, "yyyy, HH:mm") & " Uhr, "
+        Dim Wann As Date = Termin.DatumUhrzeit
+        If Termin.VerschobenerTermin.DatumUhrzeit.Year <> 1 Then Wann = Termin.VerschobenerTermin.DatumUhrzeit
+        Dim TempString As String = Zeitpunkt(Wann) & ", "
         If Ordnungsgeld.Grund = CuFASDokumentVerfahrenFinanzenOrdnungsgeldGrund.NichtErschienen Then
             TempString = "zu der Verhandlung am " & TempString & "sind Sie ohne genügende Entschuldigung nicht erschienen."
         Else
             TempString = "die Verhandlung am " & TempString & "haben Sie ohne genügende Entschuldigung vor ihrem Schluss verlassen."
         End If
         TempString &= " Deshalb setze ich gegen Sie ein Ordnungsgeld in Höhe von " & FormatiereBetrag(Ordnungsgeld.Value) & " EUR fest." & vbCrLf & vbCrLf &
-            "Bitte überweisen Sie den Betrag innerhalb von zwei Wochen unter Angabe der Geschäftsnummer " & CuFASVerfahren.Verfahren.Geschaeftsnummer & " auf folgendes Konto:"
+            "Bitte überweisen Sie den Betrag innerhalb von zwei Wochen unter Angabe der Geschäftsnummer " & CuFASVerfahren.Verfahren.Geschaeftsnummer & " auf folgendes Konto:" & vbCrLf & vbCrLf & Bankverbindung()
 
-        g.PageUnit = GraphicsUnit.Millimeter
-        CuFASSignatur(g, startX, startY, False)
-        g.ResetTransform()
-        g.TranslateTransform(-startX, -startY)
-        TestStempel(g, startX, startY, False)
-        BriefkopfKasten(g)
-        TextKasten(g, "Ordnungsgeldbescheid", New Font("Arial", 12, FontStyle.Bold), 44, 10, 10, 105, 90)
-        TextKasten(g, DruckFormModus(False), FontNormal, 54, 10, 10, 105, 90)
-        Adressfeld(g, Schuldner)
-        Dim Y As Single = DruckAktenzeichen(g, True) + 2.5
-        Y += TextKasten(g, CuFASVerfahren.Amtsdaten.Schiedsperson.Adresse.Ort & ", " & Format(DruckZeit, "dd.MM.yyyy"), FontNormal, Y, 10, 10, 15, 180, Ausrichtung.RechtsUnten).KastenHoehe + 1
+        Dim Y As Single = Briefanfang(g, startX, startY, Schuldner, "Ordnungsgeldbescheid", DruckFormModus(False))
         Y += TextKasten(g, DruckFormBriefanrede(Schuldner), FontNormal, Y, 10, 10).KastenHoehe + 4
-        Y += TextKasten(g, TempString, FontNormal, Y, 60, 60).KastenHoehe + 4
-        With CuFASVerfahren.Amtsdaten.Schiedsperson
-            Y = DruckQuittung.Angaben(g, Y, "Kontoinhaber:", FormulierePerson("p0", AnredeFormulierung.Keine), "Geldinstitut:", .Bankverbindung.Bank,
-                                      "IBAN:", .Bankverbindung.IBAN, "BIC:", .Bankverbindung.BIC, "Kontonummer:", .Bankverbindung.Konto, "Bankleitzahl:", .Bankverbindung.BLZ)
-        End With
+        Y += TextKasten(g, TempString, FontNormal, Y, 80, 80).KastenHoehe + 4
         TextKasten(g, My.Resources.ordnungsgeld_belehrung & vbCrLf & "Zuständig ist das " & DruckFormAnschrift(True) & ".", New Font("Arial", 8), Y + 4, 255 - Y, 255 - Y)
         KastenUnterschrift(g, Unterschrift.Schiedsperson)
     End Sub

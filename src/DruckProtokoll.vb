@@ -155,45 +155,6 @@ Public Class DruckProtokoll
     End Function
 
     ''' <summary>
-    ''' Der Ort eines Termins in einer Zeile, in der Reihenfolge von DruckLadung: die Anschrift des
-    ''' Termins, sonst der Verhandlungsort der Amtsdaten, sonst die Anschrift der Schiedsperson.
-    ''' </summary>
-    Friend Shared Function Verhandlungsort(ByVal Wann As Termin) As String
-        Dim Gesetzt = Function(N As String, A As Adresse) N & A.Strasse & A.Adresszusatz & A.PLZ & A.Ort <> ""
-        Dim Name As String = ""
-        Dim Ort As Adresse = CuFASVerfahren.Amtsdaten.Schiedsperson.Adresse
-        If Wann.NurOnline Then Return "Online-Videokonferenz"
-        If Gesetzt(Wann.Adresse.Name, Wann.Adresse) Then
-            Name = Wann.Adresse.Name
-            Ort = Wann.Adresse
-        ElseIf Gesetzt(CuFASVerfahren.Amtsdaten.Verhandlungsort.Name, CuFASVerfahren.Amtsdaten.Verhandlungsort.Adresse) Then
-            Name = CuFASVerfahren.Amtsdaten.Verhandlungsort.Name
-            Ort = CuFASVerfahren.Amtsdaten.Verhandlungsort.Adresse
-        End If
-        Return Join({Name, Ort.Strasse, Ort.Adresszusatz, Trim(Ort.PLZ & " " & Ort.Ort)}.Where(Function(t) t <> "").ToArray(), ", ")
-    End Function
-
-    ''' <summary>
-    ''' Zum Beispiel »Freitag, 18. Dezember 2026, 17:00 Uhr«.
-    ''' </summary>
-    Friend Shared Function Zeitpunkt(ByVal Wann As Date) As String
-        Return DeutschesDatum(DatumsElemente.Wochentag, Wann.DayOfWeek) & ", " & Wann.Day & ". " & DeutschesDatum(DatumsElemente.Monat, Wann.Month) & " " &
-               Wann.Year & ", " & Format(Wann, "HH:mm") & " Uhr"
-    End Function
-
-    ''' <summary>
-    ''' Beginnt eine Seite wie Seitenanfang, aber ohne Kasten: CuFAS-Signatur, Verschiebung um die
-    ''' harten Ränder X und Y in mm und ohne Lizenz der Teststempel.
-    ''' </summary>
-    Friend Shared Sub Blatt(ByVal g As Graphics, ByVal X As Single, ByVal Y As Single)
-        g.PageUnit = GraphicsUnit.Millimeter
-        CuFASSignatur(g, X, Y, False)
-        g.ResetTransform()
-        g.TranslateTransform(-X, -Y)
-        TestStempel(g, X, Y, False)
-    End Sub
-
-    ''' <summary>
     ''' Schreibt einen Absatz über die volle Breite ab Y und gibt das Y nach ihm und 4 mm Abstand
     ''' zurück.
     ''' </summary>

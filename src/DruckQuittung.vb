@@ -76,7 +76,7 @@ Public Class DruckQuittung
     ''' Schreibt Paare aus Bezeichnung und Angabe untereinander, die Bezeichnung fett ab 15 mm, die
     ''' Angabe ab 70 mm. Paare ohne Angabe entfallen. Gibt das Y unter dem letzten Paar zurück.
     ''' </summary>
-    Friend Shared Function Angaben(ByVal g As Graphics, ByVal Y As Single, ByVal ParamArray Paare() As String) As Single
+    Private Shared Function Angaben(ByVal g As Graphics, ByVal Y As Single, ByVal ParamArray Paare() As String) As Single
         For i As Integer = 0 To Paare.Length - 2 Step 2
             If Paare(i + 1) <> "" Then
                 TextKasten(g, Paare(i), New Font("Arial", 10, FontStyle.Bold), Y, 10, 10, 15, 55)

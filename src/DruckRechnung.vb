@@ -56,7 +56,7 @@ Public Class DruckRechnung
         Dim Posten, Abrechnung As String()()
         Dim Gesamt As String
         Dim Gezahlt As Decimal
-        Dim LaufendesY As Single = DruckForderung.Briefanfang(g, startX, startY, Adressat, "Kostenrechnung", comboTyp.Text)
+        Dim LaufendesY As Single = Briefanfang(g, startX, startY, Adressat, "Kostenrechnung", comboTyp.Text)
 
         With Hauptfenster.HauptSeite7
             If Rechnung.IDRechnung = "r0" Then
@@ -97,7 +97,7 @@ Public Class DruckRechnung
             LaufendesY += 5
         Next
         TextKasten(g, "Bitte überweisen Sie den zu zahlenden Betrag unter Angabe der Geschäftsnummer " & CuFASVerfahren.Verfahren.Geschaeftsnummer &
-                   " auf folgendes Konto:" & vbCrLf & vbCrLf & DruckForderung.Bankverbindung(), FontNormal, LaufendesY + 5, 250 - LaufendesY - 5, 250 - LaufendesY - 5)
+                   " auf folgendes Konto:" & vbCrLf & vbCrLf & Bankverbindung(), FontNormal, LaufendesY + 5, 250 - LaufendesY - 5, 250 - LaufendesY - 5)
         KastenUnterschrift(g, Unterschrift.Schiedsperson, "", True, "", 260)
     End Sub
 

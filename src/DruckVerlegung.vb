@@ -59,18 +59,12 @@ Public Class DruckVerlegung
         Dim Adressat As CuFASDokumentVerfahrenPerson = Personen(comboAdressat.SelectedIndex)
         Dim Verlegt As CuFASDokumentVerfahrenTermine = Verlegte(comboTermin.SelectedIndex)
         Dim Y As Single
-        DruckProtokoll.Blatt(g, startX, startY)
-        BriefkopfKasten(g)
-        TextKasten(g, "Terminverlegung", New Font("Arial", 12, FontStyle.Bold), 44, 10, 10, 105, 90)
-        TextKasten(g, DruckFormModus(False), New Font("Arial", 10), 54, 10, 10, 105, 90)
-        Adressfeld(g, Adressat)
-        Y = DruckAktenzeichen(g, True) + 2.5
-        Y += TextKasten(g, CuFASVerfahren.Amtsdaten.Schiedsperson.Adresse.Ort & ", " & Format(DruckZeit, "dd.MM.yyyy"), New Font("Arial", 10), Y, 10, 10, 15, 180, Ausrichtung.RechtsUnten).KastenHoehe + 1
+        Y = Briefanfang(g, startX, startY, Adressat, "Terminverlegung", DruckFormModus(False))
         Y = DruckProtokoll.Absatz(g, DruckFormBriefanrede(Adressat), False, Y)
         Y = DruckProtokoll.Absatz(g, "in der Sache " & DruckFormAgegenB(False) & " gegen " & DruckFormAgegenB(True) & " muss ich den Verhandlungstermin am " &
-                                  DruckProtokoll.Zeitpunkt(Verlegt.DatumUhrzeit) & " verlegen. Die Verhandlung findet nun statt am", False, Y)
-        Y = DruckProtokoll.Absatz(g, DruckProtokoll.Zeitpunkt(Verlegt.VerschobenerTermin.DatumUhrzeit) & vbCrLf &
-                                  "Ort: " & DruckProtokoll.Verhandlungsort(Verlegt.VerschobenerTermin), True, Y)
+                                  Zeitpunkt(Verlegt.DatumUhrzeit) & " verlegen. Die Verhandlung findet nun statt am", False, Y)
+        Y = DruckProtokoll.Absatz(g, Zeitpunkt(Verlegt.VerschobenerTermin.DatumUhrzeit) & vbCrLf &
+                                  "Ort: " & Verhandlungsort(Verlegt.VerschobenerTermin), True, Y)
         DruckProtokoll.Absatz(g, "Alle übrigen Angaben zur Verhandlung bleiben unverändert.", False, Y)
         KastenUnterschrift(g, Unterschrift.Schiedsperson, "", True)
         TextKasten(g, "(Dienstsiegel)", New Font("Arial", 6), 262, 10, 10, 102, 96, Ausrichtung.Mitte)
