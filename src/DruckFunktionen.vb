@@ -34,7 +34,7 @@ Module DruckFunktionen
         Dim k As Single = TextFaktor(gr)
         Dim Zeichenpassen As Integer
         Dim Zeilenpassen As Integer
-        Dim textSize As SizeF = gr.MeasureString(Text, Schrift, New SizeF(Breite * k, Hoehe * k), StrFormat, Zeichenpassen, Zeilenpassen)
+        Dim textSize As SizeF = gr.MeasureString(Text, TextSchrift(gr, Schrift), New SizeF(Breite * k, Hoehe * k), StrFormat, Zeichenpassen, Zeilenpassen)
         Ausgabe.KastenBreite = textSize.Width / k
         Ausgabe.KastenHoehe = textSize.Height / k
         Ausgabe.ZeichenInKasten = Zeichenpassen
@@ -90,10 +90,10 @@ Module DruckFunktionen
                 ' high. With LineLimit only the lines that fit are drawn, and when not even one
                 ' line fits, nothing is drawn.
                 If Ausgabe.ZeichenInKasten <> 0 Then
-                    gr.DrawString(Text, Schrift, Brushes.Black, New RectangleF(XWert * k, YWert * k, Breite * k, AltHoehe * k), StrFormat)
+                    gr.DrawString(Text, TextSchrift(gr, Schrift), Brushes.Black, New RectangleF(XWert * k, YWert * k, Breite * k, AltHoehe * k), StrFormat)
                 End If
             Else
-                gr.DrawString(Text, Schrift, Brushes.Black, New RectangleF(XWert * k, YWert * k, Breite * k, Hoehe * k), StrFormat)
+                gr.DrawString(Text, TextSchrift(gr, Schrift), Brushes.Black, New RectangleF(XWert * k, YWert * k, Breite * k, Hoehe * k), StrFormat)
             End If
             Return Ausgabe
         End If
@@ -114,11 +114,20 @@ Module DruckFunktionen
         Return gr.DpiX / 25.4F
     End Function
     ''' <summary>
+    ''' Die Schrift für die Seite. Auf der Druckerseite unter Mono gilt ein Punkt der Schrift als
+    ''' Bildschirmpixel (96 dpi), die Seite aber zählt in Punkten (72 dpi); ohne diesen Ausgleich
+    ''' wäre jeder gedruckte Text um ein Drittel größer als in der Vorschau.
+    ''' </summary>
+    Function TextSchrift(ByVal gr As System.Drawing.Graphics, ByVal Schrift As Font) As Font
+        If TextFaktor(gr) <> 72 / 25.4F Then Return Schrift
+        Return New Font(Schrift.FontFamily, Schrift.SizeInPoints * 72 / 96, Schrift.Style)
+    End Function
+    ''' <summary>
     ''' DrawString an einem Punkt der Seite, auch unter Mono an der richtigen Stelle.
     ''' </summary>
     Sub Schreibe(ByVal gr As System.Drawing.Graphics, ByVal Text As String, ByVal Schrift As Font, ByVal Pinsel As Brush, ByVal X As Single, ByVal Y As Single)
         Dim k As Single = TextFaktor(gr)
-        gr.DrawString(Text, Schrift, Pinsel, X * k, Y * k)
+        gr.DrawString(Text, TextSchrift(gr, Schrift), Pinsel, X * k, Y * k)
     End Sub
     ''' <summary>
     ''' Prints the footer signature line. On portrait pages it is rotated by -90° and placed 9.5 mm

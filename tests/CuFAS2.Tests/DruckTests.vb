@@ -141,8 +141,7 @@ Public Class DruckTests
             Dialog.buttonDrucken.PerformClick()
             Assert.Empty(Schliesser.Geschlossen)
         End Using
-        ' Die Druckerseite setzt unter Mono weniger Zeilen als die Vorschau.
-        Assert.True(CuFASVerfahren.Formulardruck.Antrag.Single().Seiten >= 2)
+        Assert.Equal(2, CuFASVerfahren.Formulardruck.Antrag.Single().Seiten)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "VorschauZoom", "0")
     End Sub
 
