@@ -7,7 +7,8 @@ Public Class EinstellungenTests
     Private Const KA As String = "HKEY_CURRENT_USER\Software\CuFAS2\Amtsdaten"
 
     Private Shared Function Zeige() As CuFAS2.Einstellungen
-        If CuFASVerfahren Is Nothing Then NeuesVerfahren()
+        ' Ein gesperrtes Verfahren aus einem anderen Test sperrte auch »OK«.
+        NeuesVerfahren()
         Dim Dialog As New CuFAS2.Einstellungen
         Dialog.Show()
         Return Dialog
