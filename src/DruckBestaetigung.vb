@@ -17,8 +17,7 @@ Public Class DruckBestaetigung
     ''' Füllt Personen und Termine; gewählt ist der letzte Termin.
     ''' </summary>
     Private Sub DruckBestaetigung_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Personen = CuFASVerfahren.Verfahren.Antragspartei.Concat(CuFASVerfahren.Verfahren.Gegenpartei).ToList()
-        FuellePersonen(comboPerson, Personen)
+        Personen = FuellePersonen(comboPerson)
         Termine = Hauptfenster.HauptSeite5.TerminListe.ToList()
         For i As Integer = 0 To Termine.Count - 1
             comboTermine.Items.Add(Format(Gueltig(Termine(i)).DatumUhrzeit, "dd.MM.yyyy") & " | " & i + 1 & ". Termin")
@@ -71,13 +70,5 @@ Public Class DruckBestaetigung
     Protected Overrides Sub DruckSpeichern()
         NeuerDruck(CuFASVerfahren.Formulardruck.BestaetigungBehoerden).BetreffendePersonID = Personen(comboPerson.SelectedIndex).IDPerson
     End Sub
-
-    ''' <summary>
-    ''' Der verlegte Termin, wenn der Termin verlegt ist, sonst der Termin selbst.
-    ''' </summary>
-    Private Shared Function Gueltig(ByVal Termin As CuFASDokumentVerfahrenTermine) As Termin
-        If Termin.VerschobenerTermin.DatumUhrzeit.Year = 1 Then Return Termin
-        Return Termin.VerschobenerTermin
-    End Function
 
 End Class

@@ -45,11 +45,7 @@ Public Class DruckBuch
             Breiten = {26, 25, 36, 66, 60, 30, 30}
         End If
 
-        g.PageUnit = GraphicsUnit.Millimeter
-        CuFASSignatur(g, startX, startY, True)
-        g.ResetTransform()
-        g.TranslateTransform(-startX, -startY)
-        TestStempel(g, startX, startY, True)
+        Blatt(g, startX, startY, True)
         TextKasten(g, Titel, New Font("Arial", 14, FontStyle.Bold), 10, 10, 10, 12, 100)
         TextKasten(g, "Schiedsamt " & AktiveLizenz.Bezirk & vbCrLf & FormulierePerson("p0", AnredeFormulierung.Keine), New Font("Arial", 8), 10, 10, 10, 100, 90)
         TextKasten(g, "Jahr: ____________     Seite: ________", New Font("Arial", 10), 12, 10, 10, 185, 100, Ausrichtung.RechtsUnten)

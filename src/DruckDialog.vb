@@ -46,11 +46,13 @@ Public Class DruckDialog
     End Function
 
     ''' <summary>
-    ''' Füllt eine Auswahlliste mit den Personen in der Beschriftung von DruckLadung und wählt die
-    ''' erste; Eintrag i steht für Personen(i).
+    ''' Füllt eine Auswahlliste mit den Personen, ohne Angabe denen beider Parteien, in der
+    ''' Beschriftung von DruckLadung und wählt die erste. Gibt die Personen zurück; Eintrag i steht
+    ''' für Personen(i).
     ''' </summary>
-    Protected Shared Sub FuellePersonen(ByVal Auswahl As ComboBox, ByVal Personen As IEnumerable(Of CuFASDokumentVerfahrenPerson))
+    Protected Shared Function FuellePersonen(ByVal Auswahl As ComboBox, Optional ByVal Personen As List(Of CuFASDokumentVerfahrenPerson) = Nothing) As List(Of CuFASDokumentVerfahrenPerson)
         Dim Zusatz As String
+        If Personen Is Nothing Then Personen = CuFASVerfahren.Verfahren.Antragspartei.Concat(CuFASVerfahren.Verfahren.Gegenpartei).ToList()
         Auswahl.Items.Clear()
         For Each Person As CuFASDokumentVerfahrenPerson In Personen
             With Person
@@ -64,7 +66,8 @@ Public Class DruckDialog
             End With
         Next
         If Auswahl.Items.Count > 0 Then Auswahl.SelectedIndex = 0
-    End Sub
+        Return Personen
+    End Function
 
     ''' <summary>
     ''' Füllt die Druckerliste und wählt den Drucker des letzten echten Drucks, sonst den
@@ -226,15 +229,23 @@ Public Class DruckDialog
 
     ''' <summary>
     ''' Beginnt eine Seite ohne Kasten: CuFAS-Signatur, Verschiebung um die harten Ränder X und Y
-    ''' in mm und ohne Lizenz der Teststempel.
+    ''' in mm und ohne Lizenz der Teststempel, auf Wunsch im Querformat.
     ''' </summary>
-    Protected Shared Sub Blatt(ByVal g As Graphics, ByVal X As Single, ByVal Y As Single)
+    Protected Shared Sub Blatt(ByVal g As Graphics, ByVal X As Single, ByVal Y As Single, Optional ByVal Querformat As Boolean = False)
         g.PageUnit = GraphicsUnit.Millimeter
-        CuFASSignatur(g, X, Y, False)
+        CuFASSignatur(g, X, Y, Querformat)
         g.ResetTransform()
         g.TranslateTransform(-X, -Y)
-        TestStempel(g, X, Y, False)
+        TestStempel(g, X, Y, Querformat)
     End Sub
+
+    ''' <summary>
+    ''' Der verlegte Termin, wenn der Termin verlegt ist, sonst der Termin selbst.
+    ''' </summary>
+    Protected Shared Function Gueltig(ByVal Termin As CuFASDokumentVerfahrenTermine) As Termin
+        If Termin.VerschobenerTermin.DatumUhrzeit.Year = 1 Then Return Termin
+        Return Termin.VerschobenerTermin
+    End Function
 
     ''' <summary>
     ''' Beginnt einen Brief in mm wie DruckLadung: Signatur, Verschiebung um die harten Ränder X

@@ -22,8 +22,7 @@ Public Class DruckErfolglos
 
     Private Sub DruckErfolglos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Text = "Druck Formular »" & Titel() & "«"
-        Empfaenger = DruckProtokoll.Parteien()
-        FuellePersonen(comboEmpfaenger, Empfaenger)
+        Empfaenger = FuellePersonen(comboEmpfaenger, DruckProtokoll.Parteien())
     End Sub
 
     ''' <summary>

@@ -16,8 +16,7 @@ Public Class DruckForderung
     ''' Vorgeschlagen wird der Standardvorschuss der Programmeinstellungen.
     ''' </summary>
     Private Sub DruckForderung_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Personen = CuFASVerfahren.Verfahren.Antragspartei.Concat(CuFASVerfahren.Verfahren.Gegenpartei).ToList()
-        FuellePersonen(comboAdressat, Personen)
+        Personen = FuellePersonen(comboAdressat)
         txtBetrag.Text = FormatiereBetrag(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "StandardVorschuss", StandardVorschuss))
     End Sub
 

@@ -55,9 +55,7 @@ Public Class DruckOrdnungsgeld
         Dim Schuldner As CuFASDokumentVerfahrenPerson = ErmittlePerson(Ordnungsgeld.SchuldnerID)
         Praedikate.FindString = Ordnungsgeld.TerminID
         Dim Termin As CuFASDokumentVerfahrenTermine = CuFASVerfahren.Verfahren.Termine.Find(AddressOf Praedikate.SucheTerminID)
-        Dim Wann As Date = Termin.DatumUhrzeit
-        If Termin.VerschobenerTermin.DatumUhrzeit.Year <> 1 Then Wann = Termin.VerschobenerTermin.DatumUhrzeit
-        Dim TempString As String = Zeitpunkt(Wann) & ", "
+        Dim TempString As String = Zeitpunkt(Gueltig(Termin).DatumUhrzeit) & ", "
         If Ordnungsgeld.Grund = CuFASDokumentVerfahrenFinanzenOrdnungsgeldGrund.NichtErschienen Then
             TempString = "zu der Verhandlung am " & TempString & "sind Sie ohne genügende Entschuldigung nicht erschienen."
         Else

@@ -14,8 +14,7 @@ Public Class DruckPZU
     Private Personen As List(Of CuFASDokumentVerfahrenPerson)
 
     Private Sub DruckPZU_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Personen = CuFASVerfahren.Verfahren.Antragspartei.Concat(CuFASVerfahren.Verfahren.Gegenpartei).ToList()
-        FuellePersonen(comboAdressat, Personen)
+        Personen = FuellePersonen(comboAdressat)
     End Sub
 
     ''' <summary>

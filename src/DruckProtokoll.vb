@@ -16,8 +16,7 @@ Public Class DruckProtokoll
     Private Bloecke As List(Of String), Zaehler As Integer, RestText As String
 
     Private Sub DruckProtokoll_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Empfaenger = Parteien()
-        FuellePersonen(comboEmpfaenger, Empfaenger)
+        Empfaenger = FuellePersonen(comboEmpfaenger, Parteien())
         comboTyp.SelectedIndex = 0
     End Sub
 
@@ -149,9 +148,7 @@ Public Class DruckProtokoll
         Dim Termine As New List(Of CuFASDokumentVerfahrenTermine)(CuFASVerfahren.Verfahren.Termine)
         Termine.Sort(AddressOf Praedikate.SortiereTermine)
         Praedikate.FindString = CuFASVerfahren.Verfahren.Protokoll.TerminID
-        Dim Gewaehlt As CuFASDokumentVerfahrenTermine = If(Termine.Find(AddressOf Praedikate.SucheTerminID), Termine.Last())
-        If Gewaehlt.VerschobenerTermin.DatumUhrzeit.Year = 1 Then Return Gewaehlt
-        Return Gewaehlt.VerschobenerTermin
+        Return Gueltig(If(Termine.Find(AddressOf Praedikate.SucheTerminID), Termine.Last()))
     End Function
 
     ''' <summary>

@@ -15,8 +15,7 @@ Public Class DruckRechnung
     Private Personen As List(Of CuFASDokumentVerfahrenPerson)
 
     Private Sub DruckRechnung_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Personen = CuFASVerfahren.Verfahren.Antragspartei.Concat(CuFASVerfahren.Verfahren.Gegenpartei).ToList()
-        FuellePersonen(comboEmpfaenger, Personen)
+        Personen = FuellePersonen(comboEmpfaenger)
         With Hauptfenster.HauptSeite7
             .ErstelleListeRechnungen()
             Rechnungen = New List(Of CuFASDokumentVerfahrenFinanzenRechnung)(.RechnungListe)

@@ -24,8 +24,7 @@ Public Class DruckVerlegung
             comboTermin.Items.Add(Format(Verlegt.DatumUhrzeit, "dd.MM.yyyy") & " verlegt auf " & Format(Verlegt.VerschobenerTermin.DatumUhrzeit, "dd.MM.yyyy"))
         Next
         comboTermin.SelectedIndex = comboTermin.Items.Count - 1
-        Personen = CuFASVerfahren.Verfahren.Antragspartei.Concat(CuFASVerfahren.Verfahren.Gegenpartei).ToList()
-        FuellePersonen(comboAdressat, Personen)
+        Personen = FuellePersonen(comboAdressat)
     End Sub
 
     ''' <summary>
