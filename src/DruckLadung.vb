@@ -347,6 +347,8 @@ Public Class DruckLadung
                 Druckjob.PrinterSettings.Copies = 1S
                 Druckjob.DefaultPageSettings.PaperSize.RawKind = PaperKind.A4
                 Druckjob.DefaultPageSettings.Landscape = False
+                ' Mono leaves the preview's controller on the document after a preview.
+                If Druckjob.PrintController.IsPreview Then Druckjob.PrintController = New StandardPrintController
                 ' Print runs all PrintPage calls and EndPrint before it returns.
                 Druckjob.Print()
 
@@ -453,8 +455,9 @@ Public Class DruckLadung
         DatenschutzInfoMitdrucken = checkDatenschutz.Checked
 
         ' Preview draws from the paper corner, so the hard-margin offset set in
-        ' buttonDrucken_Click applies only to real printing.
-        If e.PrintAction <> PrintAction.PrintToPrinter Then
+        ' buttonDrucken_Click applies only to real printing. The controller tells a preview, as
+        ' Mono does not fill e.PrintAction.
+        If Druckjob.PrintController.IsPreview Then
             startX = 0
             startY = 0
         End If
@@ -1060,7 +1063,7 @@ Public Class DruckLadung
     Private Sub Druckjob_EndPrint(sender As Object, e As PrintEventArgs) Handles Druckjob.EndPrint
 
         ' Only a real print is logged and remembers its printer, which Load preselects next time.
-        If e.PrintAction = PrintAction.PrintToPrinter Then ' Zur tatsächlichen Sicherung im Druckspooler
+        If Not Druckjob.PrintController.IsPreview Then ' Zur tatsächlichen Sicherung im Druckspooler
 
             DruckSpeichern()
             AktuellerDrucker = Druckjob.PrinterSettings.PrinterName ' Aktuellen Drucker sichern
@@ -1068,7 +1071,7 @@ Public Class DruckLadung
             Me.Close()
             Me.Dispose()
 
-        ElseIf e.PrintAction = PrintAction.PrintToPreview Then ' Zur Druckvorschau
+        Else ' Zur Druckvorschau
             ' +1 turns the zero-based start page into a page number.
             VorschauDruck.lblSeite.Text = "Seite " & VorschauDruck.VorschauElement.StartPage + 1 & "/" & SeitenGesamt
             VorschauDruck.AnzahlSeiten = SeitenGesamt

@@ -36,11 +36,14 @@ Partial Class Hauptfenster
         Me.HauptSeite5 = New CuFAS2.Seite5()
         Me.tabSeite7 = New System.Windows.Forms.TabPage()
         Me.HauptSeite7 = New CuFAS2.Seite7()
+        Me.tabSeite8 = New System.Windows.Forms.TabPage()
+        Me.HauptSeite8 = New CuFAS2.Seite8()
         Me.MenuHaupt.SuspendLayout()
         Me.tabHaupt.SuspendLayout()
         Me.tabSeite1.SuspendLayout()
         Me.tabSeite5.SuspendLayout()
         Me.tabSeite7.SuspendLayout()
+        Me.tabSeite8.SuspendLayout()
         Me.SuspendLayout()
         '
         'MenuHaupt
@@ -98,6 +101,7 @@ Partial Class Hauptfenster
         Me.tabHaupt.Controls.Add(Me.tabSeite1)
         Me.tabHaupt.Controls.Add(Me.tabSeite5)
         Me.tabHaupt.Controls.Add(Me.tabSeite7)
+        Me.tabHaupt.Controls.Add(Me.tabSeite8)
         Me.tabHaupt.Dock = System.Windows.Forms.DockStyle.Fill
         Me.tabHaupt.Location = New System.Drawing.Point(0, 24)
         Me.tabHaupt.Name = "tabHaupt"
@@ -129,6 +133,14 @@ Partial Class Hauptfenster
         Me.HauptSeite7.Dock = System.Windows.Forms.DockStyle.Fill
         Me.HauptSeite7.Name = "HauptSeite7"
         '
+        'tabSeite8
+        '
+        Me.tabSeite8.Controls.Add(Me.HauptSeite8)
+        Me.tabSeite8.Name = "tabSeite8"
+        Me.tabSeite8.Text = "Formulardruck"
+        Me.HauptSeite8.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.HauptSeite8.Name = "HauptSeite8"
+        '
         'Hauptfenster
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -145,6 +157,7 @@ Partial Class Hauptfenster
         Me.tabSeite1.ResumeLayout(False)
         Me.tabSeite5.ResumeLayout(False)
         Me.tabSeite7.ResumeLayout(False)
+        Me.tabSeite8.ResumeLayout(False)
         Me.tabHaupt.ResumeLayout(False)
         Me.ResumeLayout(False)
         Me.PerformLayout()
@@ -172,4 +185,6 @@ Partial Class Hauptfenster
     Friend WithEvents HauptSeite5 As CuFAS2.Seite5
     Friend WithEvents tabSeite7 As System.Windows.Forms.TabPage
     Friend WithEvents HauptSeite7 As CuFAS2.Seite7
+    Friend WithEvents tabSeite8 As System.Windows.Forms.TabPage
+    Friend WithEvents HauptSeite8 As CuFAS2.Seite8
 End Class

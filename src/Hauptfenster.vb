@@ -15,6 +15,8 @@ Public Class Hauptfenster
         HauptSeite1.Verfahrensstart()
         HauptSeite5.Verfahrensstart()
         HauptSeite7.Verfahrensstart()
+        HauptSeite8.Verfahrensstart()
+        HauptSeite8.Modus(CuFASVerfahren.Verfahren.Rechtsform)
     End Sub
 
     ''' <summary>
