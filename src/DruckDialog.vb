@@ -242,7 +242,7 @@ Public Class DruckDialog
     ''' <summary>
     ''' Der verlegte Termin, wenn der Termin verlegt ist, sonst der Termin selbst.
     ''' </summary>
-    Protected Shared Function Gueltig(ByVal Termin As CuFASDokumentVerfahrenTermine) As Termin
+    Friend Shared Function Gueltig(ByVal Termin As CuFASDokumentVerfahrenTermine) As Termin
         If Termin.VerschobenerTermin.DatumUhrzeit.Year = 1 Then Return Termin
         Return Termin.VerschobenerTermin
     End Function

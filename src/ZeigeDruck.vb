@@ -70,8 +70,7 @@ Public Class ZeigeDruck
         FindString = TerminID
         Dim Termin As CuFASDokumentVerfahrenTermine = CuFASVerfahren.Verfahren.Termine.Find(AddressOf SucheTerminID)
         If Termin Is Nothing Then Return ""
-        If Termin.VerschobenerTermin.DatumUhrzeit.Year = 1 Then Return Format(Termin.DatumUhrzeit, "dd.MM.yyyy, HH:mm") & " Uhr"
-        Return Format(Termin.VerschobenerTermin.DatumUhrzeit, "dd.MM.yyyy, HH:mm") & " Uhr"
+        Return Format(DruckDialog.Gueltig(Termin).DatumUhrzeit, "dd.MM.yyyy, HH:mm") & " Uhr"
     End Function
 
     Private Sub buttonLoeschen_Click(sender As Object, e As EventArgs) Handles buttonLoeschen.Click
