@@ -3,6 +3,14 @@
 ''' und die Prüfungen vor dem Öffnen eines Druckdialogs.
 ''' </summary>
 Public Class DruckseiteTests
+    Implements IDisposable
+
+    ''' <summary>
+    ''' Wie in KostenTests: das Hauptfenster wird wieder verborgen, wie es die Starttests erwarten.
+    ''' </summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        DruckTests.Fenster.Hauptfenster.Hide()
+    End Sub
 
     ''' <summary>
     ''' Zeigt das Hauptfenster mit der Seite »Formulardruck« des aktuellen Verfahrens.
