@@ -294,7 +294,9 @@ Public Class DruckJahresbericht
                 startY = InMM(Druckjob.DefaultPageSettings.HardMarginY)
 
                 ' Print runs BeginPrint, PrintPage and EndPrint before it returns. EndPrint
-                ' already stores the printer and closes the form.
+                ' already stores the printer and closes the form. Mono leaves the preview's
+                ' controller on the document after a preview.
+                If Druckjob.PrintController.IsPreview Then Druckjob.PrintController = New StandardPrintController
                 Druckjob.Print()
 
                 Me.Close()
@@ -386,9 +388,9 @@ Public Class DruckJahresbericht
         '
         ' ggf. Position für Ausdruck zurücksetzen
         '
-        If e.PrintAction <> Printing.PrintAction.PrintToPrinter Then
+        If Druckjob.PrintController.IsPreview Then
             ' The preview has no hard margin, so the offset is zeroed for anything but a real
-            ' printer. buttonVorschau never sets startX or startY; this reset makes that
+            ' printer. The controller tells a preview, as Mono does not fill e.PrintAction. buttonVorschau never sets startX or startY; this reset makes that
             ' unnecessary.
             startX = 0
             startY = 0
@@ -539,13 +541,13 @@ Public Class DruckJahresbericht
             '
             PosY += 5
             ' --> Spalte 1
-            .DrawString("A.", FontFormular, Brushes.Black, 23, PosY)
+            Schreibe(e.Graphics, "A.", FontFormular, Brushes.Black, 23, PosY)
             ' --> Spalte 2
-            .DrawString("Bürgerliche" & vbNewLine & _
+            Schreibe(e.Graphics, "Bürgerliche" & vbNewLine & _
                         "Rechtsstreitigkeiten", FontFormular, _
                         Brushes.Black, 33, PosY)
             ' --> Spalte 3
-            .DrawString("1.", FontFormular, Brushes.Black, 76, PosY)
+            Schreibe(e.Graphics, "1.", FontFormular, Brushes.Black, 76, PosY)
             '
             ' Text 1
             '
@@ -571,7 +573,7 @@ Public Class DruckJahresbericht
             ' Text 2
             '
             PosY += 5
-            .DrawString("2.", FontFormular, Brushes.Black, 76, PosY)
+            Schreibe(e.Graphics, "2.", FontFormular, Brushes.Black, 76, PosY)
             TempRueckgabe = TextKasten(e.Graphics, "Zahl der Fälle, in denen beide Parteien erschienen sind:", FontFormular, _
                                        PosY, 50, 50, _
                                        80, 81, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
@@ -589,7 +591,7 @@ Public Class DruckJahresbericht
             ' Text 3
             '
             PosY += 5
-            .DrawString("3.", FontFormular, Brushes.Black, 76, PosY)
+            Schreibe(e.Graphics, "3.", FontFormular, Brushes.Black, 76, PosY)
             TempRueckgabe = TextKasten(e.Graphics, "Zahl der durch Vergleich erledigten Fälle:", FontFormular, _
                                        PosY, 50, 50, _
                                        80, 81, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
@@ -607,7 +609,7 @@ Public Class DruckJahresbericht
             ' Text 4
             '
             PosY += 5
-            .DrawString("4.", FontFormular, Brushes.Black, 76, PosY)
+            Schreibe(e.Graphics, "4.", FontFormular, Brushes.Black, 76, PosY)
             TempRueckgabe = TextKasten(e.Graphics, "Zahl der Fälle, in denen eine Partei nicht erschienen ist:", FontFormular, _
                                        PosY, 50, 50, _
                                        80, 81, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
@@ -625,7 +627,7 @@ Public Class DruckJahresbericht
             ' Text 5
             '
             PosY += 5
-            .DrawString("5.", FontFormular, Brushes.Black, 76, PosY)
+            Schreibe(e.Graphics, "5.", FontFormular, Brushes.Black, 76, PosY)
             TempRueckgabe = TextKasten(e.Graphics, "Zahl der Fälle, in denen eine Erfolglosigkeits- " & _
                                         "bescheinigung erteilt worden ist, weil binnen einer Frist " & _
                                         "von drei Monaten seit Antragstellung das Schlichtungsverfahren " & _
@@ -647,7 +649,7 @@ Public Class DruckJahresbericht
             ' Text 6
             '
             PosY += 5
-            .DrawString("6.", FontFormular, Brushes.Black, 76, PosY)
+            Schreibe(e.Graphics, "6.", FontFormular, Brushes.Black, 76, PosY)
             TempRueckgabe = TextKasten(e.Graphics, "Zahl der Fälle, in denen der Streit formlos, d. h. " & _
                                         "ohne Einleitung eines Schiedsverfahrens, beigelegt wurde*:", _
                                         FontFormular, _
@@ -676,12 +678,12 @@ Public Class DruckJahresbericht
             .DrawLine(Stift, 20, PosY, 190, PosY)
             ' --> Spalte 1
             PosY += 5
-            .DrawString("B.", FontFormular, Brushes.Black, 23, PosY)
+            Schreibe(e.Graphics, "B.", FontFormular, Brushes.Black, 23, PosY)
             ' --> Spalte 2
-            .DrawString("Strafsachen", FontFormular, _
+            Schreibe(e.Graphics, "Strafsachen", FontFormular, _
                         Brushes.Black, 33, PosY)
             ' --> Spalte 3
-            .DrawString("1.", FontFormular, Brushes.Black, 76, PosY)
+            Schreibe(e.Graphics, "1.", FontFormular, Brushes.Black, 76, PosY)
             '
             ' Text 1
             '
@@ -702,7 +704,7 @@ Public Class DruckJahresbericht
             ' Text 2
             '
             PosY += 5
-            .DrawString("2.", FontFormular, Brushes.Black, 76, PosY)
+            Schreibe(e.Graphics, "2.", FontFormular, Brushes.Black, 76, PosY)
             TempRueckgabe = TextKasten(e.Graphics, "Zahl der Fälle, in denen beide Parteien erschienen sind:", FontFormular, _
                                        PosY, 50, 50, _
                                        80, 81, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
@@ -720,7 +722,7 @@ Public Class DruckJahresbericht
             ' Text 3
             '
             PosY += 5
-            .DrawString("3.", FontFormular, Brushes.Black, 76, PosY)
+            Schreibe(e.Graphics, "3.", FontFormular, Brushes.Black, 76, PosY)
             TempRueckgabe = TextKasten(e.Graphics, "Zahl der durch Vergleich erledigten Fälle:", FontFormular, _
                                        PosY, 50, 50, _
                                        80, 81, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
@@ -738,7 +740,7 @@ Public Class DruckJahresbericht
             ' Text 4
             '
             PosY += 5
-            .DrawString("4.", FontFormular, Brushes.Black, 76, PosY)
+            Schreibe(e.Graphics, "4.", FontFormular, Brushes.Black, 76, PosY)
             TempRueckgabe = TextKasten(e.Graphics, "Zahl der Personen, gegen die Ordnungsgeld auf Grund des" & _
                                         " § 39 SchAG NRW festgesetzt worden ist:", FontFormular, _
                                        PosY, 50, 50, _
@@ -757,7 +759,7 @@ Public Class DruckJahresbericht
             ' Text 5
             '
             PosY += 5
-            .DrawString("5.", FontFormular, Brushes.Black, 76, PosY)
+            Schreibe(e.Graphics, "5.", FontFormular, Brushes.Black, 76, PosY)
             TempRueckgabe = TextKasten(e.Graphics, "Zahl der Fälle, in denen der Streit formlos, d. h. " & _
                                         "ohne Einleitung eines Schiedsverfahrens, beigelegt wurde*:", _
                                         FontFormular, _
@@ -785,13 +787,13 @@ Public Class DruckJahresbericht
             .DrawLine(Stift, 20, PosY, 190, PosY)
             ' --> Spalte 1
             PosY += 5
-            .DrawString("C.", FontFormular, Brushes.Black, 23, PosY)
+            Schreibe(e.Graphics, "C.", FontFormular, Brushes.Black, 23, PosY)
             ' --> Spalte 2
-            .DrawString("Summen der Gebühren" & vbNewLine & _
+            Schreibe(e.Graphics, "Summen der Gebühren" & vbNewLine & _
                         "(ohne Auslagen), die...", FontFormular, _
                         Brushes.Black, 33, PosY)
             ' --> Spalte 3
-            .DrawString("1.", FontFormular, Brushes.Black, 76, PosY)
+            Schreibe(e.Graphics, "1.", FontFormular, Brushes.Black, 76, PosY)
             '
             ' Text 1
             '
@@ -820,9 +822,9 @@ Public Class DruckJahresbericht
                 ' times 100 is rounded to a whole cent count. Example: 22.5 gives Truncate 22
                 ' euros and 0.5 × 100 = 50 cents.
                 TempString = Trim(Str(Decimal.Round(CDec((UeberGebuehren - CSng(Decimal.Floor(UeberGebuehren))) * 100))))
-                ' A zero fraction yields "0" and is shown as "00", so a whole amount prints as 00
-                ' cents.
-                If TempString.Length = 1 Then TempString = TempString & "0"
+                ' A single digit gets a leading zero, so 5 cents print as 05 and a whole amount
+                ' as 00 cents.
+                If TempString.Length = 1 Then TempString = "0" & TempString
                 TextKasten(e.Graphics, TempString, FontFormularFett, _
                             PosY - 4.5, 10, 10, _
                             169.5, 8, Ausrichtung.RechtsUnten, Ausrichtung.LinksOben)
@@ -831,7 +833,7 @@ Public Class DruckJahresbericht
             ' Text 2
             '
             PosY += 5
-            .DrawString("2.", FontFormular, Brushes.Black, 76, PosY)
+            Schreibe(e.Graphics, "2.", FontFormular, Brushes.Black, 76, PosY)
             TempRueckgabe = TextKasten(e.Graphics, "...dem Schiedsamt verblieben sind:", FontFormular, _
                                        PosY, 50, 50, _
                                        80, 60, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
@@ -855,7 +857,7 @@ Public Class DruckJahresbericht
                 ' add up to the total. Example: a total of 45 with a municipal half of 22.5 leaves
                 ' 22.5, printed as 22 euros and 50 cents.
                 TempString = Trim(Str(Decimal.Round(CDec((UeberTemp.Gebuehren - UeberGebuehren - CSng(Decimal.Floor(UeberTemp.Gebuehren - UeberGebuehren))) * 100))))
-                If TempString.Length = 1 Then TempString = TempString & "0"
+                If TempString.Length = 1 Then TempString = "0" & TempString
                 TextKasten(e.Graphics, TempString, FontFormularFett, _
                             PosY - 4.5, 10, 10, _
                             169.5, 8, Ausrichtung.RechtsUnten, Ausrichtung.LinksOben)
@@ -907,12 +909,12 @@ Public Class DruckJahresbericht
     Private Sub Druckjob_EndPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) _
         Handles Druckjob.EndPrint
 
-        If e.PrintAction = Printing.PrintAction.PrintToPrinter Then
+        If Not Druckjob.PrintController.IsPreview Then
 
             AktuellerDrucker = Druckjob.PrinterSettings.PrinterName
             Me.Close()
 
-        ElseIf e.PrintAction = PrintAction.PrintToPreview Then
+        Else
             ' PrintPage never sets HasMorePages, so the report is always exactly one page.
             VorschauDruck.lblSeite.Text = "Seite 1/1"
             VorschauDruck.AnzahlSeiten = 1
@@ -1427,7 +1429,7 @@ Public Class DruckJahresbericht
 
                                 ' After a failed validation, TempVerfahrensklasse stays the empty
                                 ' object created at the start.
-                                If ErweitertesValidieren(DateiPfad) = -1 Then
+                                If ErweitertesValidieren(TempDatei) = -1 Then
 
                                     '
                                     ' Fehler-Meldung anzeigen

@@ -22,7 +22,7 @@ Public Class StartUndDateiTests
         Next
     End Sub
 
-    Private Shared Function SpeichereVerfahren(Dokument As CuFASDokument) As String
+    Friend Shared Function SpeichereVerfahren(Dokument As CuFASDokument) As String
         Dim Pfad As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".cufx")
         Using Schreiber As New StreamWriter(Pfad, False, New Text.UTF8Encoding(False))
             Call New XmlSerializer(GetType(CuFASDokument)).Serialize(Schreiber, Dokument)
@@ -33,7 +33,7 @@ Public Class StartUndDateiTests
     ''' <summary>
     ''' Schützt eine Verfahrensdatei mit dem Passwort: Kennung, dann Base64 aus Salz und AES-Daten.
     ''' </summary>
-    Private Shared Function Verschluessele(Pfad As String, Passwort As String) As String
+    Friend Shared Function Verschluessele(Pfad As String, Passwort As String) As String
         Dim Salz(15) As Byte
         Dim Ableitung As New Rfc2898DeriveBytes(Passwort, Salz, 10000)
         Dim Klartext() As Byte = File.ReadAllBytes(Pfad)
