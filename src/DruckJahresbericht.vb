@@ -390,8 +390,8 @@ Public Class DruckJahresbericht
         '
         If Druckjob.PrintController.IsPreview Then
             ' The preview has no hard margin, so the offset is zeroed for anything but a real
-            ' printer. The controller tells a preview, as Mono does not fill e.PrintAction. buttonVorschau never sets startX or startY; this reset makes that
-            ' unnecessary.
+            ' printer. The controller tells a preview, as Mono does not fill e.PrintAction.
+            ' buttonVorschau never sets startX or startY; this reset makes that unnecessary.
             startX = 0
             startY = 0
         End If
