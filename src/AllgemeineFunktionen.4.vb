@@ -320,6 +320,21 @@ Partial Module AllgemeineFunktionen
         End Try
     End Function
 
+    ''' <summary>
+    ''' Schreibt den Klartext mit dem Passwort als geschützte Verfahrensdatei nach Ziel, wie
+    ''' EntschluesseleDatei sie liest.
+    ''' </summary>
+    Public Sub VerschluesseleDatei(ByVal Klartext() As Byte, ByVal Ziel As String, ByVal Passwort As String)
+        Dim Salz(15) As Byte
+        RandomNumberGenerator.Create().GetBytes(Salz)
+        Dim Ableitung As New Rfc2898DeriveBytes(Passwort, Salz, 10000)
+        Dim Daten As New List(Of Byte)(Salz)
+        Using Verfahren As Aes = Aes.Create()
+            Daten.AddRange(Verfahren.CreateEncryptor(Ableitung.GetBytes(32), Ableitung.GetBytes(16)).TransformFinalBlock(Klartext, 0, Klartext.Length))
+        End Using
+        IO.File.WriteAllLines(Ziel, New String() {KennungGeschuetzt, Convert.ToBase64String(Daten.ToArray)})
+    End Sub
+
 #End Region
 
 

@@ -28,9 +28,9 @@ Partial Module AllgemeineFunktionen
         Dim strProtokolldatei As String = ""
 
         Try
-            ' Encoding.Default is the system's ANSI code page, so umlauts are read correctly only
-            ' when the file was written with the same code page.
-            Using sR As New StreamReader(Datei, System.Text.Encoding.Default)
+            ' The 1.x files were written in the Windows code page 1252, the ANSI code page of the
+            ' German Windows, so their umlauts are read with it on every system.
+            Using sR As New StreamReader(Datei, System.Text.Encoding.GetEncoding(1252))
                 Do
                     ReadStr = sR.ReadLine()
                     ' i starts at 0 and serves as the line index here. It is reused later as the
@@ -600,6 +600,13 @@ Partial Module AllgemeineFunktionen
                             .Verfahren.Finanzen.Rechnung(0).Gebuehr.Value = 0
                         End If
                         .Verfahren.Finanzen.Rechnung(0).Gebuehr.Bemerkung = Trim(lesStrZeile(259))
+                    End If
+                    ' The costs page and the annual report add Gebuehr to the fee for the result,
+                    ' so it keeps only the difference of the 1.x fee from that fee.
+                    If .Verfahren.Protokoll.Ergebnis = CuFASDokumentVerfahrenProtokollErgebnis.Vergleich Then
+                        .Verfahren.Finanzen.Rechnung(0).Gebuehr.Value -= .Verfahren.Finanzen.mitVergleich
+                    Else
+                        .Verfahren.Finanzen.Rechnung(0).Gebuehr.Value -= .Verfahren.Finanzen.ohneVergleich
                     End If
 
                     'Beurkundungsverfahren, Attest

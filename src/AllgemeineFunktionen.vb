@@ -356,9 +356,14 @@ Partial Module AllgemeineFunktionen
                 Using Leser As New StreamReader(Klartext)
                     NeuesDokument = CType(New XmlSerializer(GetType(CuFASDokument)).Deserialize(Leser), CuFASDokument)
                 End Using
+                ' Die Einstellungen warnen, wenn Amtsdaten oder Gebühren der Datei von ihnen abweichen.
+                CuFASVerfahren = New CuFASDokument
+                AmtsdatenInVerfahren()
+                GebuehrenInVerfahren()
+                gblnAbweichung = WeichtAb(CuFASVerfahren, NeuesDokument)
                 CuFASVerfahren = NeuesDokument
                 gstrOffeneDatei = Datei
-                gblnAbweichung = False
+                gstrSchluessel = Passwort
                 ' Eine Datei aus einem fremden Bezirk wird nur gelesen.
                 gblnSperren = (CuFASVerfahren.Amtsdaten.Bezirk <> AktiveLizenz.Bezirk)
             End If
@@ -387,7 +392,30 @@ Partial Module AllgemeineFunktionen
     End Function
 
     ''' <summary>
-    ''' Speichert das offene Verfahren als .cufx (UTF-8 ohne BOM). Mit Dialog = True oder ohne
+    ''' True, wenn die Amtsdaten (ohne Bezirk) oder die Gebühren der beiden Verfahren voneinander
+    ''' abweichen.
+    ''' </summary>
+    Private Function WeichtAb(ByVal Einstellungen As CuFASDokument, ByVal Verfahren As CuFASDokument) As Boolean
+        Dim Texte As New List(Of String)
+        For Each Dokument As CuFASDokument In New CuFASDokument() {Einstellungen, Verfahren}
+            Dim Vergleich As New CuFASDokument
+            Vergleich.Amtsdaten = Dokument.Amtsdaten
+            Using Schreiber As New StringWriter
+                Call New XmlSerializer(GetType(CuFASDokument)).Serialize(Schreiber, Vergleich)
+                Texte.Add(Schreiber.ToString.Replace("Bezirk=""" & Dokument.Amtsdaten.Bezirk & """", ""))
+            End Using
+        Next
+        With Einstellungen.Verfahren.Finanzen
+            Return Texte(0) <> Texte(1) Or .ohneVergleich <> Verfahren.Verfahren.Finanzen.ohneVergleich Or _
+                .mitVergleich <> Verfahren.Verfahren.Finanzen.mitVergleich Or .proFormular1 <> Verfahren.Verfahren.Finanzen.proFormular1 Or _
+                .proFormular2 <> Verfahren.Verfahren.Finanzen.proFormular2 Or .proFormular2abSeite <> Verfahren.Verfahren.Finanzen.proFormular2abSeite Or _
+                .proPZU <> Verfahren.Verfahren.Finanzen.proPZU
+        End With
+    End Function
+
+    ''' <summary>
+    ''' Speichert das offene Verfahren als .cufx (UTF-8 ohne BOM), ein mit Passwort geöffnetes mit
+    ''' demselben Passwort geschützt. Mit Dialog = True oder ohne
     ''' offene Datei wird der Dateiname erfragt. Ein Verfahren einer fremden Lizenz wird nicht
     ''' gespeichert.
     ''' </summary>
@@ -415,9 +443,16 @@ Partial Module AllgemeineFunktionen
         CuFASVerfahren.ZuletztBearbeitet = Format(Date.Now, "dd.MM.yyyy HH:mm:ss")
         CuFASVerfahren.Version += 1
         Try
-            Using Schreiber As New StreamWriter(Datei, False, New Text.UTF8Encoding(False))
+            Dim Puffer As New MemoryStream
+            Using Schreiber As New StreamWriter(Puffer, New Text.UTF8Encoding(False))
                 Call New XmlSerializer(GetType(CuFASDokument)).Serialize(Schreiber, CuFASVerfahren)
             End Using
+            ' Ein mit Passwort geöffnetes Verfahren wird wieder geschützt geschrieben.
+            If gstrSchluessel = "" Then
+                File.WriteAllBytes(Datei, Puffer.ToArray)
+            Else
+                VerschluesseleDatei(Puffer.ToArray, Datei, gstrSchluessel)
+            End If
         Catch
             With Infofenster
                 .WindowType = Infofenster.Fenstertyp.Fehler

@@ -1100,8 +1100,8 @@ Public Class DruckLadung
             .mitAbschriftAntrag = checkAbschrift.Checked
             .mitDatenschutzInfo = checkDatenschutz.Checked
         End With
-        ' Refreshes the print list shown in the main window.
-        Hauptfenster.HauptSeite8.ErstelleListeDrucke()
+        ' Rebuilds the pages of the main window, so the print list and the costs show the new print.
+        Hauptfenster.AktualisiereSeiten()
     End Sub
 
     ''' <summary>

@@ -242,8 +242,8 @@ Partial Public Class Einstellungen
     Private Sub buttonOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonOK.Click
         Const KE As String = "HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen"
         Const KA As String = "HKEY_CURRENT_USER\Software\CuFAS2\Amtsdaten"
-        FormatiereZahlen()
         If EingabeFehler() Then Exit Sub
+        FormatiereZahlen()
 
         ' Dasselbe Textfeldpaar hält Kontonummer und BLZ oder IBAN und BIC; gespeichert wird nur
         ' die gewählte Art, die andere leer (Load wählt die Art nach der Kontonummer).
@@ -324,9 +324,10 @@ Partial Public Class Einstellungen
             .SetValue(KE, "Lizenzauswahl", IIf(checkLizenzAuswahl.Checked, "1", "0"))
         End With
 
-        ' Das offene Verfahren übernimmt Amtsdaten und Gebühren, das Menü die neue Dateianzahl.
+        ' Das offene Verfahren übernimmt Amtsdaten und Gebühren und weicht nicht mehr ab, das Menü die neue Dateianzahl.
         AmtsdatenInVerfahren()
         GebuehrenInVerfahren()
+        gblnAbweichung = False
         LetzteDateienListe()
         Hauptfenster.FuelleBausteineListen()
         Me.Close()

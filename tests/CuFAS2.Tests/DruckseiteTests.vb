@@ -24,7 +24,7 @@ Public Class DruckseiteTests
     End Function
 
     <Fact>
-    Public Sub LadungMitAnhaengenWirdGedrucktUndErscheintInDerListe()
+    Public Sub LadungMitAnhaengenWirdGedrucktUndErscheintInListeUndKosten()
         DruckTests.LadeBeispiel()
         Dim Dialog As CuFAS2.DruckLadung = DruckTests.Fenster.DruckLadung
         Dim Controller As New DruckTests.Papier
@@ -48,6 +48,8 @@ Public Class DruckseiteTests
             Assert.Equal(Format(Date.Now, "dd.MM.yyyy") & " | Ladung", .comboDrucke.Text)
             Assert.True(.buttonDruckAnzeigen.Enabled)
         End With
+        ' Die Kosten der Seiten stehen sofort auf der Seite »Finanzen«.
+        Assert.Equal({"3", "1,50"}, {DruckTests.Fenster.Hauptfenster.HauptSeite7.txtKostenFormulareSeiten.Text, DruckTests.Fenster.Hauptfenster.HauptSeite7.txtKostenFormulare.Text})
     End Sub
 
     <Fact>

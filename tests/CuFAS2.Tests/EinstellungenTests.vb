@@ -134,19 +134,51 @@ Public Class EinstellungenTests
     End Sub
 
     <Fact>
-    Public Sub LeeresPflichtfeldHaeltDialogOffen()
+    Public Sub LeeresPflichtfeldUndLeereGebuehrHaltenDialogOffen()
         Dim Dialog = Zeige()
         Dim Vorher As Object = My.Computer.Registry.GetValue(KA, "SchiedspersonVorname", Nothing)
         Dialog.txtSchiedsmannVorname.Text = "Neu"
         Dialog.txtSchiedsmannName.Text = " "
-        Using Schliesser As New Dialoge
+        Dialog.txtOhneVergleich.Text = ""
+        Dim Meldung As String = ""
+        Using Schliesser As New Dialoge(Sub(Info) Meldung = CType(Info, CuFAS2.Infofenster).txtMeldung.Text)
             ' Dialoge wählt den ersten Knopf: »Eingaben jetzt ergänzen«
             Dialog.buttonOK.PerformClick()
             Assert.Equal({"Infofenster"}, Schliesser.Geschlossen)
         End Using
+        Assert.Contains("»Schiedsperson: Name«", Meldung)
+        Assert.Contains("»Verfahrensgebühr ohne Vergleich«", Meldung)
+        Assert.Equal("", Dialog.txtOhneVergleich.Text)
         Assert.False(Dialog.IsDisposed)
         Assert.Equal(Vorher, My.Computer.Registry.GetValue(KA, "SchiedspersonVorname", Nothing))
         Dialog.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub AbweichendeDateiWarntAufAmtsdatenUndKostenBisOK()
+        My.Computer.Registry.CurrentUser.DeleteSubKeyTree("Software\CuFAS2\Einstellungen", False)
+        My.Computer.Registry.CurrentUser.DeleteSubKeyTree("Software\CuFAS2\Amtsdaten", False)
+        ' Ohne Lizenz gilt der Bezirk »N/A« wie in beispiel.cufx.
+        StartUndDateiTests.EntferneLizenzen()
+        Using Schliesser As New Dialoge
+            Programmstart()
+        End Using
+        Assert.False(gblnAbweichung)
+        DruckTests.LadeBeispiel()
+        Dim Dialog As New CuFAS2.Einstellungen
+        Dialog.Show()
+        Dim Warnung As New List(Of Boolean)
+        For Each Seite In {Dialog.tabEinstellungenSeite2, Dialog.tabEinstellungenSeite3, Dialog.tabEinstellungenSeite1}
+            Dialog.tabEinstellungen.SelectedTab = Seite
+            Warnung.Add(Dialog.lblWarnung.Visible)
+        Next
+        Assert.Equal({True, True, False}, Warnung)
+        Dialog.buttonOK.PerformClick()
+        Assert.True(Dialog.IsDisposed)
+        DruckTests.LadeBeispiel()
+        Assert.False(gblnAbweichung)
+        My.Computer.Registry.CurrentUser.DeleteSubKeyTree("Software\CuFAS2\Einstellungen", False)
+        My.Computer.Registry.CurrentUser.DeleteSubKeyTree("Software\CuFAS2\Amtsdaten", False)
     End Sub
 
     <Fact>
@@ -227,6 +259,7 @@ Public Class EinstellungenTests
         Dialog.tabEinstellungen.SelectedTab = Dialog.tabEinstellungenSeite1
         Ausloesen(Dialog.lblHilfeLink, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(Dialog.lblHilfeLink.Links(0)))
         Assert.Equal("Seite »Lizenzen«", CuFAS2.My.MyProject.Forms.Hilfe.treeMenue.SelectedNode.Text)
+        Assert.Contains("Lizenz", CuFAS2.My.MyProject.Forms.Hilfe.txtSeite.Text)
         CuFAS2.My.MyProject.Forms.Hilfe.Close()
         Dialog.Dispose()
     End Sub

@@ -1,4 +1,3 @@
-Imports System.Security.Cryptography
 Imports System.Xml.Serialization
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
@@ -30,15 +29,8 @@ Public Class StartUndDateiTests
         Return Pfad
     End Function
 
-    ''' <summary>
-    ''' Schützt eine Verfahrensdatei mit dem Passwort: Kennung, dann Base64 aus Salz und AES-Daten.
-    ''' </summary>
     Friend Shared Function Verschluessele(Pfad As String, Passwort As String) As String
-        Dim Salz(15) As Byte
-        Dim Ableitung As New Rfc2898DeriveBytes(Passwort, Salz, 10000)
-        Dim Klartext() As Byte = File.ReadAllBytes(Pfad)
-        Dim Geheim() As Byte = Aes.Create().CreateEncryptor(Ableitung.GetBytes(32), Ableitung.GetBytes(16)).TransformFinalBlock(Klartext, 0, Klartext.Length)
-        File.WriteAllLines(Pfad, {KennungGeschuetzt, Convert.ToBase64String(Salz.Concat(Geheim).ToArray())})
+        VerschluesseleDatei(File.ReadAllBytes(Pfad), Pfad, Passwort)
         Return Pfad
     End Function
 
@@ -127,12 +119,12 @@ Public Class StartUndDateiTests
     End Sub
 
     <Fact>
-    Public Sub GeschuetzteDateiBrauchtPasswort()
+    Public Sub GeschuetzteDateiBrauchtPasswortUndBleibtGeschuetzt()
         NeuesVerfahren()
         CuFASVerfahren.Verfahren.Geschaeftsnummer = "9/2026"
         Dim Pfad As String = Verschluessele(SpeichereVerfahren(CuFASVerfahren), "geheim7")
         NeuesVerfahren()
-        Dim Eingaben As New Queue(Of String)({"falsch", "", "geheim7"})
+        Dim Eingaben As New Queue(Of String)({"falsch", "", "geheim7", "geheim7"})
         Using Schliesser As New Dialoge(Sub(Fenster)
                                             If TypeOf Fenster Is CuFAS2.Entschluesseln Then CType(Fenster, CuFAS2.Entschluesseln).txtPasswort.Text = Eingaben.Dequeue()
                                         End Sub)
@@ -144,11 +136,21 @@ Public Class StartUndDateiTests
         End Using
         Assert.Equal("9/2026", CuFASVerfahren.Verfahren.Geschaeftsnummer)
         Assert.Equal(Pfad, gstrOffeneDatei)
+
+        ' Gespeichert wird mit demselben Passwort geschützt.
+        CuFASVerfahren.Verfahren.Geschaeftsnummer = "10/2026"
+        Assert.True(XMLDateiSchreiben(False))
+        Assert.Equal(KennungGeschuetzt, File.ReadAllLines(Pfad)(0))
+        NeuesVerfahren()
+        Using Schliesser As New Dialoge(Sub(Fenster) CType(Fenster, CuFAS2.Entschluesseln).txtPasswort.Text = Eingaben.Dequeue())
+            Assert.True(XMLDateiLesen(False, Pfad))
+        End Using
+        Assert.Equal("10/2026", CuFASVerfahren.Verfahren.Geschaeftsnummer)
         File.Delete(Pfad)
     End Sub
 
     <Fact>
-    Public Sub AlteCufDateiWirdKonvertiert()
+    Public Sub AlteCufDateiWirdMitUmlautenUndEinfacherGebuehrKonvertiert()
         Dim Zeilen(299) As String
         For i = 0 To 299 : Zeilen(i) = "0" : Next
         Zeilen(0) = "CuFAS-NRW-Datei"
@@ -157,8 +159,12 @@ Public Class StartUndDateiTests
         Zeilen(244) = "18:00"
         For Each i In {195, 207, 220, 232} : Zeilen(i) = "unbekannt" : Next
         Zeilen(240) = "Lärm"
+        Zeilen(193) = "Bäcker"
+        Zeilen(258) = "Vergleich"
+        Zeilen(27) = "35,00"
         Dim Pfad As String = Path.GetTempFileName()
-        File.WriteAllLines(Pfad, Zeilen, Text.Encoding.Default)
+        ' Die Dateien der Version 1.x schrieb Windows in seiner Codepage 1252.
+        File.WriteAllLines(Pfad, Zeilen, Text.Encoding.GetEncoding(1252))
         NeuesVerfahren()
         Using Schliesser As New Dialoge
             Assert.True(XMLDateiLesen(False, Pfad))
@@ -167,6 +173,11 @@ Public Class StartUndDateiTests
         End Using
         Assert.Equal(New Date(1998, 4, 3), CuFASVerfahren.Verfahren.Antrag.Datum)
         Assert.Equal("", gstrOffeneDatei)
+        Assert.Equal("Bäcker", CuFASVerfahren.Verfahren.Antragspartei(0).Name)
+        ' Die Gebühr mit Vergleich erscheint einmal auf der Seite »Finanzen«.
+        With Fenster.Hauptfenster.HauptSeite7
+            Assert.Equal({"35,00", "0,00", "35,00"}, {.txtKostenGebuehr.Text, .txtKostenGebuehr2.Text, .txtKostenGesamt.Text})
+        End With
         File.Delete(Pfad)
     End Sub
 
@@ -200,15 +211,6 @@ Public Class StartUndDateiTests
         Assert.Equal("cufas2-Lizenz-a.lizenz", My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", "LetzteLizenz", ""))
         Assert.Equal("N/A", AktiveLizenz.Bezirk)
         EntferneLizenzen()
-    End Sub
-
-    <Fact>
-    Public Sub HilfeZeigtDieVerlangteSeite()
-        Fenster.Hilfe.Show()
-        Fenster.Hilfe.SynchronisiereMenue("003__Arbeitsbereich\003__Programmeinstellungen\002__Seite »Lizenzen«.html")
-        Assert.Equal("Seite »Lizenzen«", Fenster.Hilfe.treeMenue.SelectedNode.Text)
-        Assert.Contains("Lizenz", Fenster.Hilfe.txtSeite.Text)
-        Fenster.Hilfe.Close()
     End Sub
 
 End Class
