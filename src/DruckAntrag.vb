@@ -97,7 +97,7 @@ Public Class DruckAntrag
         For Each Person As CuFASDokumentVerfahrenPerson In Partei
             If Person.Typ = PersonTyp.Hauptperson Or Person.Typ = PersonTyp.GesetzlicherVertreter Or
                Person.Typ = PersonTyp.Bevollmaechtigter Or (Person.Typ = PersonTyp.Anwalt And Person.Bevollmaechtigt) Then
-                Zeilen.Add(Join({DruckFormPersonalie(Person.IDPerson, 1), DruckFormPersonalie(Person.IDPerson, 2), DruckFormPersonalie(Person.IDPerson, 3)}.Where(Function(t) t <> "").ToArray(), ", "))
+                Zeilen.Add(Verbinde(", ", DruckFormPersonalie(Person.IDPerson, 1), DruckFormPersonalie(Person.IDPerson, 2), DruckFormPersonalie(Person.IDPerson, 3)))
             End If
         Next
         Return Join(Zeilen.ToArray(), vbCrLf)

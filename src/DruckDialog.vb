@@ -277,7 +277,6 @@ Public Class DruckDialog
     ''' Termins, sonst der Verhandlungsort der Amtsdaten, sonst die Anschrift der Schiedsperson.
     ''' </summary>
     Protected Shared Function Verhandlungsort(ByVal Wann As Termin) As String
-        Dim Gesetzt = Function(N As String, A As Adresse) N & A.Strasse & A.Adresszusatz & A.PLZ & A.Ort <> ""
         Dim Name As String = ""
         Dim Ort As Adresse = CuFASVerfahren.Amtsdaten.Schiedsperson.Adresse
         If Wann.NurOnline Then Return "Online-Videokonferenz"
@@ -288,7 +287,25 @@ Public Class DruckDialog
             Name = CuFASVerfahren.Amtsdaten.Verhandlungsort.Name
             Ort = CuFASVerfahren.Amtsdaten.Verhandlungsort.Adresse
         End If
-        Return Join({Name, Ort.Strasse, Ort.Adresszusatz, Trim(Ort.PLZ & " " & Ort.Ort)}.Where(Function(t) t <> "").ToArray(), ", ")
+        Return Verbinde(", ", Name, Ort.Strasse, Ort.Adresszusatz, Trim(Ort.PLZ & " " & Ort.Ort))
+    End Function
+
+    ''' <summary>
+    ''' Ob zu einem Ort ein Name oder ein Teil der Anschrift angegeben ist.
+    ''' </summary>
+    Private Shared Function Gesetzt(ByVal Name As String, ByVal Ort As Adresse) As Boolean
+        Return Name & Ort.Strasse & Ort.Adresszusatz & Ort.PLZ & Ort.Ort <> ""
+    End Function
+
+    ''' <summary>
+    ''' Die nicht leeren Teile in ihrer Reihenfolge, getrennt durch Trenner.
+    ''' </summary>
+    Protected Shared Function Verbinde(ByVal Trenner As String, ByVal ParamArray Teile() As String) As String
+        Dim Gefuellt As New List(Of String)
+        For Each Teil As String In Teile
+            If Teil <> "" Then Gefuellt.Add(Teil)
+        Next
+        Return Join(Gefuellt.ToArray(), Trenner)
     End Function
 
     ''' <summary>

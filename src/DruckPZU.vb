@@ -62,8 +62,8 @@ Public Class DruckPZU
     ''' </summary>
     Friend Shared Function Absender() As String
         With CuFASVerfahren.Amtsdaten.Schiedsperson
-            Return Join({"Schiedsamt " & AktiveLizenz.Bezirk, If(.Anrede = PersonAnrede.Frau, "Schiedsfrau ", "Schiedsmann ") & Trim(.Vorname & " " & .Name),
-                         .Adresse.Strasse, .Adresse.Adresszusatz, Trim(.Adresse.PLZ & " " & .Adresse.Ort)}.Where(Function(t) t <> "").ToArray(), vbCrLf)
+            Return Verbinde(vbCrLf, "Schiedsamt " & AktiveLizenz.Bezirk, If(.Anrede = PersonAnrede.Frau, "Schiedsfrau ", "Schiedsmann ") & Trim(.Vorname & " " & .Name),
+                            .Adresse.Strasse, .Adresse.Adresszusatz, Trim(.Adresse.PLZ & " " & .Adresse.Ort))
         End With
     End Function
 
