@@ -516,7 +516,8 @@ Partial Module AllgemeineFunktionen
     ''' </summary>
     Public Function InWelcherPartei(ByVal PersonID As String) As ParteiRueckgabe
         Dim Ergebnis As New ParteiRueckgabe
-        If CuFASVerfahren.Verfahren.Antragspartei.Exists(Function(p) p.IDPerson = PersonID) Then
+        Praedikate.FindString = PersonID
+        If CuFASVerfahren.Verfahren.Antragspartei.Exists(AddressOf Praedikate.SuchePersonID) Then
             Ergebnis.AlsListe = CuFASVerfahren.Verfahren.Antragspartei
             Ergebnis.AlsTyp = Partei.Antragspartei
             Ergebnis.AlsText = "Antragspartei"
@@ -532,11 +533,16 @@ Partial Module AllgemeineFunktionen
     ''' Die gesetzlichen Vertreter der Person aus ihrer Partei.
     ''' </summary>
     Public Function HatVertreter(ByVal PersonID As String) As List(Of CuFASDokumentVerfahrenPerson)
-        Return InWelcherPartei(PersonID).AlsListe.FindAll(Function(p) p.Typ = PersonTyp.GesetzlicherVertreter And p.BezugZuPersonID = PersonID)
+        Dim Vertreter As New List(Of CuFASDokumentVerfahrenPerson)
+        For Each Person As CuFASDokumentVerfahrenPerson In InWelcherPartei(PersonID).AlsListe
+            If Person.Typ = PersonTyp.GesetzlicherVertreter And Person.BezugZuPersonID = PersonID Then Vertreter.Add(Person)
+        Next
+        Return Vertreter
     End Function
 
     Public Function ErmittlePerson(ByVal PersonID As String) As CuFASDokumentVerfahrenPerson
-        Return InWelcherPartei(PersonID).AlsListe.Find(Function(p) p.IDPerson = PersonID)
+        Praedikate.FindString = PersonID
+        Return InWelcherPartei(PersonID).AlsListe.Find(AddressOf Praedikate.SuchePersonID)
     End Function
 
     ''' <summary>

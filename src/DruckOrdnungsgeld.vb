@@ -17,9 +17,11 @@ Public Class DruckOrdnungsgeld
     ''' die Druckkosten der Urschrift zunächst nicht in die Kostenrechnung.
     ''' </summary>
     Private Sub DruckOrdnungsgeld_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        For Each Ordnungsgeld In CuFASVerfahren.Verfahren.Finanzen.Ordnungsgeld.FindAll(Function(o) Not o.Aufgehoben)
-            IDs.Add(Ordnungsgeld.IDOrdnungsgeld)
-            comboOrdnungsgeld.Items.Add(Format(Ordnungsgeld.Datum, "dd.MM.yyyy") & " | " & FormatiereBetrag(Ordnungsgeld.Value) & " EUR | " & FormulierePerson(Ordnungsgeld.SchuldnerID, AnredeFormulierung.Keine))
+        For Each Ordnungsgeld As CuFASDokumentVerfahrenFinanzenOrdnungsgeld In CuFASVerfahren.Verfahren.Finanzen.Ordnungsgeld
+            If Not Ordnungsgeld.Aufgehoben Then
+                IDs.Add(Ordnungsgeld.IDOrdnungsgeld)
+                comboOrdnungsgeld.Items.Add(Format(Ordnungsgeld.Datum, "dd.MM.yyyy") & " | " & FormatiereBetrag(Ordnungsgeld.Value) & " EUR | " & FormulierePerson(Ordnungsgeld.SchuldnerID, AnredeFormulierung.Keine))
+            End If
         Next
         comboOrdnungsgeld.SelectedIndex = 0
         checkRechnung.Checked = False

@@ -118,14 +118,15 @@ Public Class DruckProtokoll
         Dim Schiedsperson As String = "der Schiedsmann "
         If CuFASVerfahren.Amtsdaten.Schiedsperson.Anrede = PersonAnrede.Frau Then Schiedsperson = "die Schiedsfrau "
         With CuFASVerfahren.Verfahren
-            Dim Liste As New List(Of String) From {
+            Dim Liste As New List(Of String)
+            Liste.AddRange(New String() {
                 "Verhandlung", "am " & Zeitpunkt(Verhandlung().DatumUhrzeit) & vbCrLf & "Ort: " & Verhandlungsort(Verhandlung()) & vbCrLf &
                                "Es verhandelt " & Schiedsperson & Trim(CuFASVerfahren.Amtsdaten.Schiedsperson.Vorname & " " & CuFASVerfahren.Amtsdaten.Schiedsperson.Name) & ".",
                 "In der Sache", DruckFormAgegenB(False) & " gegen " & DruckFormAgegenB(True),
                 "Erschienen", Trim(.Protokoll.Vermerk1.Value & vbCrLf & .Protokoll.Vermerk2.Value),
                 "Antrag", "Klagegrund: " & .Antrag.Klagegrund & vbCrLf & .Antrag.Text,
                 "Verhandlungsverlauf", .Protokoll.Text,
-                "Ergebnis", Ergebnis(.Protokoll.Ergebnis) & If(.Protokoll.Ergebnis = CuFASDokumentVerfahrenProtokollErgebnis.Erfolglos, Grund(.Protokoll.ErfolglosGrund), "")}
+                "Ergebnis", Ergebnis(.Protokoll.Ergebnis) & If(.Protokoll.Ergebnis = CuFASDokumentVerfahrenProtokollErgebnis.Erfolglos, Grund(.Protokoll.ErfolglosGrund), "")})
             If Liste(5) = "" Then Liste.RemoveRange(4, 2)
             Return Liste
         End With
@@ -136,8 +137,16 @@ Public Class DruckProtokoll
     ''' Vertreter, Bevollmächtigte und Anwälte.
     ''' </summary>
     Friend Shared Function Parteien() As List(Of CuFASDokumentVerfahrenPerson)
-        Return CuFASVerfahren.Verfahren.Antragspartei.Concat(CuFASVerfahren.Verfahren.Gegenpartei).Where(
-            Function(p) {PersonTyp.Hauptperson, PersonTyp.GesetzlicherVertreter, PersonTyp.Bevollmaechtigter, PersonTyp.Anwalt}.Contains(p.Typ)).ToList()
+        Dim Alle As New List(Of CuFASDokumentVerfahrenPerson)(CuFASVerfahren.Verfahren.Antragspartei)
+        Dim Personen As New List(Of CuFASDokumentVerfahrenPerson)
+        Alle.AddRange(CuFASVerfahren.Verfahren.Gegenpartei)
+        For Each Person As CuFASDokumentVerfahrenPerson In Alle
+            Select Case Person.Typ
+                Case PersonTyp.Hauptperson, PersonTyp.GesetzlicherVertreter, PersonTyp.Bevollmaechtigter, PersonTyp.Anwalt
+                    Personen.Add(Person)
+            End Select
+        Next
+        Return Personen
     End Function
 
     ''' <summary>
@@ -148,7 +157,7 @@ Public Class DruckProtokoll
         Dim Termine As New List(Of CuFASDokumentVerfahrenTermine)(CuFASVerfahren.Verfahren.Termine)
         Termine.Sort(AddressOf Praedikate.SortiereTermine)
         Praedikate.FindString = CuFASVerfahren.Verfahren.Protokoll.TerminID
-        Return Gueltig(If(Termine.Find(AddressOf Praedikate.SucheTerminID), Termine.Last()))
+        Return Gueltig(If(Termine.Find(AddressOf Praedikate.SucheTerminID), Termine(Termine.Count - 1)))
     End Function
 
     ''' <summary>

@@ -16,7 +16,10 @@ Public Class DruckQuittung
     ''' Füllt die Auswahl nach Datum wie die Seite »Finanzen« und wählt die letzte Zahlung.
     ''' </summary>
     Private Sub DruckQuittung_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Zahlungen = CuFASVerfahren.Verfahren.Finanzen.Zahlung.FindAll(Function(z) z.ZahlerID <> "p0")
+        Zahlungen = New List(Of CuFASDokumentVerfahrenFinanzenZahlung)
+        For Each Zahlung As CuFASDokumentVerfahrenFinanzenZahlung In CuFASVerfahren.Verfahren.Finanzen.Zahlung
+            If Zahlung.ZahlerID <> "p0" Then Zahlungen.Add(Zahlung)
+        Next
         Zahlungen.Sort(AddressOf Praedikate.SortiereZahlungen)
         For Each Zahlung In Zahlungen
             comboZahlung.Items.Add(Format(Zahlung.Datum, "dd.MM.yyyy") & " | " & FormatiereBetrag(Zahlung.Value) & " EUR | " & FormulierePerson(Zahlung.ZahlerID, AnredeFormulierung.Keine))

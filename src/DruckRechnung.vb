@@ -19,7 +19,8 @@ Public Class DruckRechnung
         With Hauptfenster.HauptSeite7
             .ErstelleListeRechnungen()
             Rechnungen = New List(Of CuFASDokumentVerfahrenFinanzenRechnung)(.RechnungListe)
-            Rechnungen.Insert(0, CuFASVerfahren.Verfahren.Finanzen.Rechnung.Find(Function(r) r.IDRechnung = "r0"))
+            Praedikate.FindString = "r0"
+            Rechnungen.Insert(0, CuFASVerfahren.Verfahren.Finanzen.Rechnung.Find(AddressOf Praedikate.SucheRechnungID))
             comboKostenrechnung.Items.Add("Haupt-Kostenrechnung")
             For Each Eintrag As Object In .comboZusRechnungen.Items
                 comboKostenrechnung.Items.Add(Eintrag)
@@ -33,7 +34,9 @@ Public Class DruckRechnung
     ''' Hat die gewählte Rechnung einen Schuldner, geht sie an ihn.
     ''' </summary>
     Private Sub comboKostenrechnung_SelectedIndexChanged(sender As Object, e As EventArgs) Handles comboKostenrechnung.SelectedIndexChanged
-        Dim Schuldner As Integer = Personen.FindIndex(Function(p) p.IDPerson = Rechnungen(comboKostenrechnung.SelectedIndex).SchuldnerID)
+        Dim Schuldner As Integer
+        Praedikate.FindString = Rechnungen(comboKostenrechnung.SelectedIndex).SchuldnerID
+        Schuldner = Personen.FindIndex(AddressOf Praedikate.SuchePersonID)
         If Schuldner >= 0 Then comboEmpfaenger.SelectedIndex = Schuldner
     End Sub
 
@@ -72,7 +75,10 @@ Public Class DruckRechnung
                               ({"Zu zahlen (+) / Erstattung (-)", .txtForderungAntrag.Text, .txtForderungGegner.Text})}
             Else
                 .ErstelleListeRechnungen()
-                Gezahlt = CuFASVerfahren.Verfahren.Finanzen.Zahlung.Where(Function(z) z.RechnungID = Rechnung.IDRechnung).Sum(Function(z) z.Value)
+                Praedikate.FindString = Rechnung.IDRechnung
+                For Each Zahlung As CuFASDokumentVerfahrenFinanzenZahlung In CuFASVerfahren.Verfahren.Finanzen.Zahlung.FindAll(AddressOf Praedikate.SucheZahlung)
+                    Gezahlt += Zahlung.Value
+                Next
                 Posten = {({"Schreibauslagen", FormatiereBetrag(Rechnung.Tag - Rechnung.Porto.Value - Rechnung.TelefonFahrt.Value - Rechnung.Sonstiges.Value)}),
                           ({"Portokosten", FormatiereBetrag(Rechnung.Porto.Value)}), ({"Telefon- und Fahrtkosten", FormatiereBetrag(Rechnung.TelefonFahrt.Value)}),
                           ({"Sonstige Kosten", FormatiereBetrag(Rechnung.Sonstiges.Value)})}
@@ -84,9 +90,11 @@ Public Class DruckRechnung
         LaufendesY += TextKasten(g, DruckFormBriefanrede(Adressat) & vbCrLf & vbCrLf & "in dem Verfahren " & DruckFormAgegenB() & " gegen " & DruckFormAgegenB(True) &
                                  " berechne ich folgende Kosten:", FontNormal, LaufendesY, 30, 30).KastenHoehe + 4
         Zeile(g, LaufendesY, FontFett, "Posten", "EUR")
-        For Each Eintrag As String() In Posten.Where(Function(p) p(1) <> "0,00")
-            LaufendesY += 5
-            Zeile(g, LaufendesY, FontNormal, Eintrag)
+        For Each Eintrag As String() In Posten
+            If Eintrag(1) <> "0,00" Then
+                LaufendesY += 5
+                Zeile(g, LaufendesY, FontNormal, Eintrag)
+            End If
         Next
         g.DrawLine(New Pen(Brushes.Black, 0.25), 15, LaufendesY + 5.5F, 195, LaufendesY + 5.5F)
         Zeile(g, LaufendesY + 6, FontFett, "Gesamtkosten", Gesamt)

@@ -18,7 +18,10 @@ Public Class DruckVerlegung
     ''' Parteien.
     ''' </summary>
     Private Sub DruckVerlegung_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Verlegte = CuFASVerfahren.Verfahren.Termine.FindAll(Function(t) t.VerschobenerTermin.DatumUhrzeit.Year <> 1)
+        Verlegte = New List(Of CuFASDokumentVerfahrenTermine)
+        For Each Termin As CuFASDokumentVerfahrenTermine In CuFASVerfahren.Verfahren.Termine
+            If Termin.VerschobenerTermin.DatumUhrzeit.Year <> 1 Then Verlegte.Add(Termin)
+        Next
         Verlegte.Sort(AddressOf Praedikate.SortiereTermine)
         For Each Verlegt As CuFASDokumentVerfahrenTermine In Verlegte
             comboTermin.Items.Add(Format(Verlegt.DatumUhrzeit, "dd.MM.yyyy") & " verlegt auf " & Format(Verlegt.VerschobenerTermin.DatumUhrzeit, "dd.MM.yyyy"))

@@ -47,10 +47,12 @@ Public Class Hauptfenster
             End If
             If .Vermerk2.AutoText Then
                 .Vermerk2.Value = ""
-                For Each Ordnungsgeld In CuFASVerfahren.Verfahren.Finanzen.Ordnungsgeld.FindAll(Function(o) Not o.Aufgehoben)
-                    .Vermerk2.Value = Trim(.Vermerk2.Value & " Gegen " & FormulierePerson(Ordnungsgeld.SchuldnerID, AllgemeineFunktionen.AnredeFormulierung.Empfaenger) & _
-                        If(Ordnungsgeld.Grund = CuFASDokumentVerfahrenFinanzenOrdnungsgeldGrund.NichtErschienen, " wurde wegen Nichterscheinens", " wurde wegen vorzeitigen Verlassens der Schlichtungsverhandlung") & _
-                        " ein Ordnungsgeld in Höhe von " & FormatiereBetrag(Ordnungsgeld.Value) & " EUR festgesetzt.")
+                For Each Ordnungsgeld As CuFASDokumentVerfahrenFinanzenOrdnungsgeld In CuFASVerfahren.Verfahren.Finanzen.Ordnungsgeld
+                    If Not Ordnungsgeld.Aufgehoben Then
+                        .Vermerk2.Value = Trim(.Vermerk2.Value & " Gegen " & FormulierePerson(Ordnungsgeld.SchuldnerID, AllgemeineFunktionen.AnredeFormulierung.Empfaenger) & _
+                            If(Ordnungsgeld.Grund = CuFASDokumentVerfahrenFinanzenOrdnungsgeldGrund.NichtErschienen, " wurde wegen Nichterscheinens", " wurde wegen vorzeitigen Verlassens der Schlichtungsverhandlung") & _
+                            " ein Ordnungsgeld in Höhe von " & FormatiereBetrag(Ordnungsgeld.Value) & " EUR festgesetzt.")
+                    End If
                 Next
             End If
         End With

@@ -248,6 +248,24 @@ Partial Public Class Seite7
     End Function
 
     ''' <summary>
+    ''' Ob ein Formulardruck zu r0 zählt: Antrag, Protokoll, Bescheinigung und Datenschutz-Information
+    ''' nur ohne eigene oder mit der Kostenrechnung r0, alle übrigen Formulare immer.
+    ''' </summary>
+    Private Function InHauptrechnung(ByVal Eintrag As Druck) As Boolean
+        Dim RechnungID As String = ""
+        If TypeOf Eintrag Is CuFASDokumentFormulardruckAntrag Then
+            RechnungID = CType(Eintrag, CuFASDokumentFormulardruckAntrag).inKostenrechnungID
+        ElseIf TypeOf Eintrag Is CuFASDokumentFormulardruckProtokoll Then
+            RechnungID = CType(Eintrag, CuFASDokumentFormulardruckProtokoll).inKostenrechnungID
+        ElseIf TypeOf Eintrag Is CuFASDokumentFormulardruckErfolglosSuehne Then
+            RechnungID = CType(Eintrag, CuFASDokumentFormulardruckErfolglosSuehne).inKostenrechnungID
+        ElseIf TypeOf Eintrag Is CuFASDokumentFormulardruckDatenschutzInfo Then
+            RechnungID = CType(Eintrag, CuFASDokumentFormulardruckDatenschutzInfo).inKostenrechnungID
+        End If
+        Return RechnungID = "" Or RechnungID = "r0"
+    End Function
+
+    ''' <summary>
     ''' Zeigt die Haupt-Kostenrechnung r0 und ihre Abrechnung; mit Felder = True auch die
     ''' Eingabefelder aus r0.
     ''' </summary>
@@ -260,14 +278,11 @@ Partial Public Class Seite7
         ' Rechnung zugeordnet sind.
         With AllgemeineFunktionen.CuFASVerfahren.Formulardruck
             For Each Liste As IEnumerable(Of Druck) In New IEnumerable(Of Druck)() { _
-                .Antrag.FindAll(Function(d) d.inKostenrechnungID = "" Or d.inKostenrechnungID = "r0"), _
-                .Protokoll.FindAll(Function(d) d.inKostenrechnungID = "" Or d.inKostenrechnungID = "r0"), _
-                .ErfolglosSuehne.FindAll(Function(d) d.inKostenrechnungID = "" Or d.inKostenrechnungID = "r0"), _
-                .DatenschutzInfo.FindAll(Function(d) d.inKostenrechnungID = "" Or d.inKostenrechnungID = "r0"), _
+                .Antrag, .Protokoll, .ErfolglosSuehne, .DatenschutzInfo, _
                 .Ladung, .VorschussForderung, .Quittung, .Kostenrechnung, .BescheidOrdnungsgeld, .Terminverlegung, _
                 .BestaetigungBehoerden, .PZU, .BestaetigungEmpfang}
                 For Each Eintrag As Druck In Liste
-                    If Eintrag.inKostenrechnung Then Formulare += Eintrag.Seiten
+                    If Eintrag.inKostenrechnung And InHauptrechnung(Eintrag) Then Formulare += Eintrag.Seiten
                 Next
             Next
         End With
@@ -283,7 +298,8 @@ Partial Public Class Seite7
                 r0.Porto.Value + r0.Dolmetscher.Value + r0.TelefonFahrt.Value + r0.Sonstiges.Value
 
             ' Zahlt die Schiedsperson (p0), ist es eine Rückzahlung an die Partei des Empfängers.
-            For Each Zahlung In .Zahlung.FindAll(Function(z) z.RechnungID = "r0")
+            Praedikate.FindString = "r0"
+            For Each Zahlung In .Zahlung.FindAll(AddressOf Praedikate.SucheZahlung)
                 Betrag = If(Zahlung.ZahlerID = "p0", -Zahlung.Value, Zahlung.Value)
                 If AllgemeineFunktionen.InWelcherPartei(If(Zahlung.ZahlerID = "p0", Zahlung.EmpfaengerID, Zahlung.ZahlerID)).AlsTyp = AllgemeineFunktionen.Partei.Gegenpartei Then
                     ZahlungGegner += Betrag

@@ -14,7 +14,13 @@ Public Class ZeigeDruck
         With CuFASVerfahren.Formulardruck
             For Each DruckArt As IList In New IList() {.Antrag, .Ladung, .Protokoll, .ErfolglosSuehne, .VorschussForderung, .Quittung, .Kostenrechnung,
                                                        .BescheidOrdnungsgeld, .Terminverlegung, .BestaetigungBehoerden, .PZU, .DatenschutzInfo, .BestaetigungEmpfang}
-                Eintrag = DruckArt.Cast(Of Druck).FirstOrDefault(Function(x) x.IDDruck = Auswahl.IDDruck)
+                Eintrag = Nothing
+                For Each Element As Druck In DruckArt
+                    If Element.IDDruck = Auswahl.IDDruck Then
+                        Eintrag = Element
+                        Exit For
+                    End If
+                Next
                 Liste = DruckArt
                 If Eintrag IsNot Nothing Then Exit For
             Next
