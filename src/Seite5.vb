@@ -9,16 +9,16 @@ Public Class Seite5
     Public TerminListe As New List(Of CuFASDokumentVerfahrenTermine)
 
     Public Sub Verfahrensstart()
+        Dim Eintrag As String
         TerminListe.Clear()
         TerminListe.AddRange(CuFASVerfahren.Verfahren.Termine)
         TerminListe.Sort(AddressOf Praedikate.SortiereTermine)
         listTermine.Items.Clear()
         For Each Termin As CuFASDokumentVerfahrenTermine In TerminListe
-            If Termin.VerschobenerTermin.DatumUhrzeit.Year = 1 Then
-                listTermine.Items.Add(Format(Termin.DatumUhrzeit, "dd.MM.yyyy, HH:mm") & " Uhr")
-            Else
-                listTermine.Items.Add(Format(Termin.VerschobenerTermin.DatumUhrzeit, "dd.MM.yyyy, HH:mm") & " Uhr (verlegt vom " & Format(Termin.DatumUhrzeit, "dd.MM.yyyy") & ")")
-            End If
+            ' Der gültige Termin wie in den Druckdialogen; ein verlegter nennt dazu seinen alten Tag.
+            Eintrag = Format(DruckDialog.Gueltig(Termin).DatumUhrzeit, "dd.MM.yyyy, HH:mm") & " Uhr"
+            If DruckDialog.Gueltig(Termin) IsNot Termin Then Eintrag &= " (verlegt vom " & Format(Termin.DatumUhrzeit, "dd.MM.yyyy") & ")"
+            listTermine.Items.Add(Eintrag)
         Next
     End Sub
 
