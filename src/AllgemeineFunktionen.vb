@@ -360,6 +360,8 @@ Partial Module AllgemeineFunktionen
                 CuFASVerfahren = New CuFASDokument
                 AmtsdatenInVerfahren()
                 GebuehrenInVerfahren()
+                ' Der Bezirk kommt aus der Lizenz, nicht aus den Einstellungen.
+                CuFASVerfahren.Amtsdaten.Bezirk = NeuesDokument.Amtsdaten.Bezirk
                 gblnAbweichung = WeichtAb(CuFASVerfahren, NeuesDokument)
                 CuFASVerfahren = NeuesDokument
                 gstrOffeneDatei = Datei
@@ -392,8 +394,7 @@ Partial Module AllgemeineFunktionen
     End Function
 
     ''' <summary>
-    ''' True, wenn die Amtsdaten (ohne Bezirk) oder die Gebühren der beiden Verfahren voneinander
-    ''' abweichen.
+    ''' True, wenn die Amtsdaten oder die Gebühren der beiden Verfahren voneinander abweichen.
     ''' </summary>
     Private Function WeichtAb(ByVal Einstellungen As CuFASDokument, ByVal Verfahren As CuFASDokument) As Boolean
         Dim Texte As New List(Of String)
@@ -402,7 +403,7 @@ Partial Module AllgemeineFunktionen
             Vergleich.Amtsdaten = Dokument.Amtsdaten
             Using Schreiber As New StringWriter
                 Call New XmlSerializer(GetType(CuFASDokument)).Serialize(Schreiber, Vergleich)
-                Texte.Add(Schreiber.ToString.Replace("Bezirk=""" & Dokument.Amtsdaten.Bezirk & """", ""))
+                Texte.Add(Schreiber.ToString)
             End Using
         Next
         With Einstellungen.Verfahren.Finanzen
