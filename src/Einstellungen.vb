@@ -46,9 +46,13 @@ Partial Public Class Einstellungen
     ''' wird (Tag hält seinen Index, "-1" für neu).
     ''' </summary>
     Private Sub buttonTextbausteineHinzu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonTextbausteineHinzu.Click
+        Dim Baustein As CuFASTextbausteineBaustein
+
         If Trim(txtTextbausteine.Text) = "" Then Exit Sub
         If txtTextbausteine.Tag = "-1" Then
-            Textbausteine.Baustein.Add(New CuFASTextbausteineBaustein With {.Value = txtTextbausteine.Text})
+            Baustein = New CuFASTextbausteineBaustein
+            Baustein.Value = txtTextbausteine.Text
+            Textbausteine.Baustein.Add(Baustein)
         Else
             Textbausteine.Baustein(CInt(txtTextbausteine.Tag)).Value = txtTextbausteine.Text
         End If
