@@ -50,9 +50,13 @@ Public Class DruckDialog
     ''' Beschriftung von DruckLadung und wählt die erste. Gibt die Personen zurück; Eintrag i steht
     ''' für Personen(i).
     ''' </summary>
-    Protected Shared Function FuellePersonen(ByVal Auswahl As ComboBox, Optional ByVal Personen As List(Of CuFASDokumentVerfahrenPerson) = Nothing) As List(Of CuFASDokumentVerfahrenPerson)
+    Friend Shared Function FuellePersonen(ByVal Auswahl As ComboBox, Optional ByVal Personen As List(Of CuFASDokumentVerfahrenPerson) = Nothing) As List(Of CuFASDokumentVerfahrenPerson)
         Dim Zusatz As String
-        If Personen Is Nothing Then Personen = CuFASVerfahren.Verfahren.Antragspartei.Concat(CuFASVerfahren.Verfahren.Gegenpartei).ToList()
+        If Personen Is Nothing Then
+            Personen = New List(Of CuFASDokumentVerfahrenPerson)
+            Personen.AddRange(CuFASVerfahren.Verfahren.Antragspartei)
+            Personen.AddRange(CuFASVerfahren.Verfahren.Gegenpartei)
+        End If
         Auswahl.Items.Clear()
         For Each Person As CuFASDokumentVerfahrenPerson In Personen
             With Person
