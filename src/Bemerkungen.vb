@@ -3,24 +3,13 @@
 ''' mit den Textbausteinen zum Einfügen.
 ''' </summary>
 Public Class Bemerkungen
-    Inherits KostenDialog
 
-    Friend txtGebuehr As TextBox = Zeile("Verfahrensgebühr", New TextBox)
-    Friend txtSeiten As TextBox = Zeile("Weitere Schreibauslagen", New TextBox)
-    Friend txtPorto As TextBox = Zeile("Weitere Portokosten", New TextBox)
-    Friend txtDolmetscher As TextBox = Zeile("Dolmetscherkosten", New TextBox)
-    Friend txtTelefonFahrt As TextBox = Zeile("Telefon- und Fahrtkosten", New TextBox)
-    Friend txtSonstiges As TextBox = Zeile("Sonstige Kosten", New TextBox)
-    Friend comboBausteine As ComboBox = Auswahlfeld("Textbaustein")
-    Friend WithEvents buttonEinfuegen As Button = Zeile("", New Button With {.Text = "Einfügen", .Height = 27})
     ' Das Bemerkungsfeld, das zuletzt den Fokus hatte; dorthin wird ein Textbaustein eingefügt.
-    Private Ziel As TextBox = txtGebuehr
+    Private Ziel As TextBox
 
     Public Sub New()
-        Text = "Bemerkungen zu den Rechnungs-Positionen"
-        For Each Feld In {txtGebuehr, txtSeiten, txtPorto, txtDolmetscher, txtTelefonFahrt, txtSonstiges}
-            AddHandler Feld.Enter, Sub(sender As Object, e As EventArgs) Ziel = sender
-        Next
+        InitializeComponent()
+        Ziel = txtGebuehr
         FuelleBausteine()
     End Sub
 
@@ -29,7 +18,7 @@ Public Class Bemerkungen
     ''' </summary>
     Public Sub FuelleBausteine()
         comboBausteine.Items.Clear()
-        For Each Baustein In Textbausteine.Baustein
+        For Each Baustein As CuFASTextbausteineBaustein In Textbausteine.Baustein
             comboBausteine.Items.Add(Baustein.Value)
         Next
         comboBausteine.SelectedItem = TempBemerkungen
@@ -55,6 +44,11 @@ Public Class Bemerkungen
         Rechnung.Sonstiges.Bemerkung = txtSonstiges.Text
         Return True
     End Function
+
+    Private Sub Bemerkung_Enter(ByVal sender As Object, ByVal e As EventArgs) Handles txtGebuehr.Enter, txtSeiten.Enter, _
+        txtPorto.Enter, txtDolmetscher.Enter, txtTelefonFahrt.Enter, txtSonstiges.Enter
+        Ziel = sender
+    End Sub
 
     Private Sub buttonEinfuegen_Click(ByVal sender As Object, ByVal e As EventArgs) Handles buttonEinfuegen.Click
         If comboBausteine.SelectedIndex < 0 Then Exit Sub

@@ -2,27 +2,24 @@
 ''' Dialog der Seite »Finanzen« für ein Ordnungsgeld.
 ''' </summary>
 Public Class OrdnungsgeldBearbeiten
-    Inherits KostenDialog
-
-    Friend dateDatum As DateTimePicker = Zeile("Datum", New DateTimePicker With {.Format = DateTimePickerFormat.Short})
-    Friend comboSchuldner As ComboBox = Auswahlfeld("Schuldner")
-    Friend comboTermin As ComboBox = Auswahlfeld("Verhandlungstermin")
-    Friend comboGrund As ComboBox = Auswahlfeld("Grund", "Nicht erschienen", "Vorzeitig verlassen")
-    Friend checkAufgehoben As CheckBox = Zeile("Aufgehoben", New CheckBox)
-    Friend txtBetrag As TextBox = Betragsfeld("Betrag (EUR)")
 
     ''' <summary>
     ''' Zeigt das Ordnungsgeld; nur mit »OK« werden die Eingaben in es übernommen.
     ''' </summary>
     Public Function Bearbeite(ByVal Ordnungsgeld As CuFASDokumentVerfahrenFinanzenOrdnungsgeld) As Boolean
-        FuellePersonen(comboSchuldner, False, Ordnungsgeld.SchuldnerID)
-        FuelleAuswahl(comboTermin, CuFASVerfahren.Verfahren.Termine.ConvertAll(Function(t) t.IDTermin), _
-                      CuFASVerfahren.Verfahren.Termine.ConvertAll(Function(t) Format(t.DatumUhrzeit, "dd.MM.yyyy, HH:mm") & " Uhr"), Ordnungsgeld.TerminID)
+        Dim IDs As New List(Of String)
+        Dim Texte As New List(Of String)
+
+        For Each Termin As CuFASDokumentVerfahrenTermine In CuFASVerfahren.Verfahren.Termine
+            IDs.Add(Termin.IDTermin)
+            Texte.Add(Format(Termin.DatumUhrzeit, "dd.MM.yyyy, HH:mm") & " Uhr")
+        Next
+        FuellePersonenAuswahl(comboSchuldner, False, Ordnungsgeld.SchuldnerID)
+        FuelleAuswahl(comboTermin, IDs, Texte, Ordnungsgeld.TerminID)
         dateDatum.Value = Ordnungsgeld.Datum
         comboGrund.SelectedIndex = Ordnungsgeld.Grund
         checkAufgehoben.Checked = Ordnungsgeld.Aufgehoben
         txtBetrag.Text = FormatiereBetrag(Ordnungsgeld.Value)
-        Text = "Ordnungsgeld"
         If ShowDialog() <> DialogResult.OK Then Return False
 
         Ordnungsgeld.Datum = dateDatum.Value.Date
@@ -33,5 +30,12 @@ Public Class OrdnungsgeldBearbeiten
         Ordnungsgeld.Value = WandleBetragZurueck(txtBetrag.Text)
         Return True
     End Function
+
+    ''' <summary>
+    ''' Der Betrag nimmt nur Ziffern und ein Komma an.
+    ''' </summary>
+    Private Sub txtBetrag_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles txtBetrag.KeyPress
+        e.Handled = Not NurNummern(Asc(e.KeyChar))
+    End Sub
 
 End Class

@@ -2,38 +2,34 @@
 ''' Dialog der Seite »Finanzen« für eine Zahlung.
 ''' </summary>
 Public Class ZahlungBearbeiten
-    Inherits KostenDialog
-
-    Friend dateDatum As DateTimePicker = Zeile("Datum", New DateTimePicker With {.Format = DateTimePickerFormat.Short})
-    Friend comboZahler As ComboBox = Auswahlfeld("Zahler")
-    Friend comboEmpfaenger As ComboBox = Auswahlfeld("Empfänger")
-    Friend comboTyp As ComboBox = Auswahlfeld("Art der Zahlung", "Vorschuss", "Nach-/Rückzahlung")
-    Friend comboRechnung As ComboBox = Auswahlfeld("Bezahlt wird")
-    Friend txtKassenbuch As TextBox = Zeile("Kassenbuch-Nummer", New TextBox)
-    Friend txtBetrag As TextBox = Betragsfeld("Betrag (EUR)")
 
     ''' <summary>
     ''' Zeigt die Zahlung; nur mit »OK« werden die Eingaben in sie übernommen.
     ''' </summary>
     Public Function Bearbeite(ByVal Zahlung As CuFASDokumentVerfahrenFinanzenZahlung) As Boolean
-        Dim IDs As New List(Of String) From {"r0"}
-        Dim Texte As New List(Of String) From {"Haupt-Kostenrechnung"}
-        For Each Rechnung In CuFASVerfahren.Verfahren.Finanzen.Rechnung.FindAll(Function(r) r.IDRechnung <> "r0")
-            IDs.Add(Rechnung.IDRechnung)
-            Texte.Add("Kostenrechnung vom " & Format(Rechnung.Datum, "dd.MM.yyyy"))
+        Dim IDs As New List(Of String)
+        Dim Texte As New List(Of String)
+
+        ' Bezahlt wird die Haupt-Kostenrechnung, eine zusätzliche Kostenrechnung oder ein Ordnungsgeld.
+        IDs.Add("r0")
+        Texte.Add("Haupt-Kostenrechnung")
+        For Each Rechnung As CuFASDokumentVerfahrenFinanzenRechnung In CuFASVerfahren.Verfahren.Finanzen.Rechnung
+            If Rechnung.IDRechnung <> "r0" Then
+                IDs.Add(Rechnung.IDRechnung)
+                Texte.Add("Kostenrechnung vom " & Format(Rechnung.Datum, "dd.MM.yyyy"))
+            End If
         Next
-        For Each Ordnungsgeld In CuFASVerfahren.Verfahren.Finanzen.Ordnungsgeld
+        For Each Ordnungsgeld As CuFASDokumentVerfahrenFinanzenOrdnungsgeld In CuFASVerfahren.Verfahren.Finanzen.Ordnungsgeld
             IDs.Add(Ordnungsgeld.IDOrdnungsgeld)
             Texte.Add("Ordnungsgeld vom " & Format(Ordnungsgeld.Datum, "dd.MM.yyyy"))
         Next
         FuelleAuswahl(comboRechnung, IDs, Texte, Zahlung.RechnungID)
-        FuellePersonen(comboZahler, True, Zahlung.ZahlerID)
-        FuellePersonen(comboEmpfaenger, True, Zahlung.EmpfaengerID)
+        FuellePersonenAuswahl(comboZahler, True, Zahlung.ZahlerID)
+        FuellePersonenAuswahl(comboEmpfaenger, True, Zahlung.EmpfaengerID)
         dateDatum.Value = Zahlung.Datum
         comboTyp.SelectedIndex = Zahlung.ZahlungTyp
         txtKassenbuch.Text = Zahlung.KassenbuchNr
         txtBetrag.Text = FormatiereBetrag(Zahlung.Value)
-        Text = "Zahlung"
         If ShowDialog() <> DialogResult.OK Then Return False
 
         Zahlung.Datum = dateDatum.Value.Date
@@ -45,5 +41,12 @@ Public Class ZahlungBearbeiten
         Zahlung.Value = WandleBetragZurueck(txtBetrag.Text)
         Return True
     End Function
+
+    ''' <summary>
+    ''' Der Betrag nimmt nur Ziffern und ein Komma an.
+    ''' </summary>
+    Private Sub txtBetrag_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles txtBetrag.KeyPress
+        e.Handled = Not NurNummern(Asc(e.KeyChar))
+    End Sub
 
 End Class
