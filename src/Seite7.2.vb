@@ -94,16 +94,20 @@ Partial Public Class Seite7
     ''' <summary>
     ''' Gemeinsamer Ablauf der Knöpfe für Zahlungen, Ordnungsgelder und zusätzliche Rechnungen:
     ''' Neu legt den neuen Eintrag an, wenn sein Dialog mit »OK« schließt, Entfernen löscht den
-    ''' gewählten, Bearbeiten zeigt ihn im Dialog. Danach wird die Seite neu aufgebaut.
+    ''' gewählten, Bearbeiten zeigt ihn im Dialog. Gewählt ist der Eintrag der Seitenliste
+    ''' (Eintraege) an der Stelle der Auswahl; der Dialog ist die Form mit Bearbeite für diese Art
+    ''' von Eintrag. Danach wird die Seite neu aufgebaut.
     ''' </summary>
     Private Sub Eintrag_Click(Of T)(ByVal Knopf As Object, ByVal Neu As Button, ByVal Entfernen As Button, ByVal Liste As List(Of T), _
-                                    ByVal Gewaehlt As T, ByVal NeuerEintrag As T, ByVal Bearbeite As Func(Of T, Boolean))
+                                    ByVal Auswahl As ComboBox, ByVal Eintraege As List(Of T), ByVal NeuerEintrag As T, ByVal Dialog As Object)
+        Dim Gewaehlt As T
+        If Auswahl.SelectedIndex >= 0 Then Gewaehlt = Eintraege(Auswahl.SelectedIndex)
         If Knopf Is Entfernen Then
             Liste.Remove(Gewaehlt)
         ElseIf Knopf Is Neu Then
-            If Not Bearbeite(NeuerEintrag) Then Exit Sub
+            If Not Dialog.Bearbeite(NeuerEintrag) Then Exit Sub
             Liste.Add(NeuerEintrag)
-        ElseIf Not Bearbeite(Gewaehlt) Then
+        ElseIf Not Dialog.Bearbeite(Gewaehlt) Then
             Exit Sub
         End If
         Verfahrensstart()
@@ -114,27 +118,36 @@ Partial Public Class Seite7
     ''' Haupt-Kostenrechnung.
     ''' </summary>
     Private Sub Zahlung_Click(ByVal sender As Object, ByVal e As EventArgs) Handles buttonKostenButton1.Click, buttonKostenButton2.Click, buttonZahlungBearbeiten.Click
-        Eintrag_Click(sender, buttonKostenButton1, buttonKostenButton2, CuFASVerfahren.Verfahren.Finanzen.Zahlung, ZahlungListe.ElementAtOrDefault(comboZahlungen.SelectedIndex), _
-                      New CuFASDokumentVerfahrenFinanzenZahlung With {.IDZahlung = NeueID(IDBereich.Zahlungen, CuFASVerfahren), .Datum = Date.Today, .ZahlerID = "p1", .EmpfaengerID = "p0", .RechnungID = "r0"}, _
-                      Function(Zahlung) ZahlungBearbeiten.Bearbeite(Zahlung))
+        Dim Zahlung As New CuFASDokumentVerfahrenFinanzenZahlung
+        Zahlung.IDZahlung = NeueID(IDBereich.Zahlungen, CuFASVerfahren)
+        Zahlung.Datum = Date.Today
+        Zahlung.ZahlerID = "p1"
+        Zahlung.EmpfaengerID = "p0"
+        Zahlung.RechnungID = "r0"
+        Eintrag_Click(sender, buttonKostenButton1, buttonKostenButton2, CuFASVerfahren.Verfahren.Finanzen.Zahlung, comboZahlungen, ZahlungListe, Zahlung, ZahlungBearbeiten)
     End Sub
 
     ''' <summary>
     ''' Ein neues Ordnungsgeld richtet sich zunächst gegen p2 zum Termin des Protokolls.
     ''' </summary>
     Private Sub Ordnungsgeld_Click(ByVal sender As Object, ByVal e As EventArgs) Handles buttonKostenButton3.Click, buttonKostenButton4.Click, buttonOrdnungsgeldBearbeiten.Click
-        Eintrag_Click(sender, buttonKostenButton3, buttonKostenButton4, CuFASVerfahren.Verfahren.Finanzen.Ordnungsgeld, OrdnungsgeldListe.ElementAtOrDefault(comboOrdnungsgelder.SelectedIndex), _
-                      New CuFASDokumentVerfahrenFinanzenOrdnungsgeld With {.IDOrdnungsgeld = NeueID(IDBereich.RechnungenOG, CuFASVerfahren), .Datum = Date.Today, .SchuldnerID = "p2", .TerminID = CuFASVerfahren.Verfahren.Protokoll.TerminID}, _
-                      Function(Ordnungsgeld) OrdnungsgeldBearbeiten.Bearbeite(Ordnungsgeld))
+        Dim Ordnungsgeld As New CuFASDokumentVerfahrenFinanzenOrdnungsgeld
+        Ordnungsgeld.IDOrdnungsgeld = NeueID(IDBereich.RechnungenOG, CuFASVerfahren)
+        Ordnungsgeld.Datum = Date.Today
+        Ordnungsgeld.SchuldnerID = "p2"
+        Ordnungsgeld.TerminID = CuFASVerfahren.Verfahren.Protokoll.TerminID
+        Eintrag_Click(sender, buttonKostenButton3, buttonKostenButton4, CuFASVerfahren.Verfahren.Finanzen.Ordnungsgeld, comboOrdnungsgelder, OrdnungsgeldListe, Ordnungsgeld, OrdnungsgeldBearbeiten)
     End Sub
 
     ''' <summary>
     ''' Eine neue zusätzliche Kostenrechnung geht zunächst an p1.
     ''' </summary>
     Private Sub Rechnung_Click(ByVal sender As Object, ByVal e As EventArgs) Handles buttonKostenButton5.Click, buttonKostenButton6.Click, buttonZusRechnungBearbeiten.Click
-        Eintrag_Click(sender, buttonKostenButton5, buttonKostenButton6, CuFASVerfahren.Verfahren.Finanzen.Rechnung, RechnungListe.ElementAtOrDefault(comboZusRechnungen.SelectedIndex), _
-                      New CuFASDokumentVerfahrenFinanzenRechnung With {.IDRechnung = NeueID(IDBereich.RechnungenOG, CuFASVerfahren), .Datum = Date.Today, .SchuldnerID = "p1"}, _
-                      Function(Rechnung) RechnungBearbeiten.Bearbeite(Rechnung))
+        Dim Rechnung As New CuFASDokumentVerfahrenFinanzenRechnung
+        Rechnung.IDRechnung = NeueID(IDBereich.RechnungenOG, CuFASVerfahren)
+        Rechnung.Datum = Date.Today
+        Rechnung.SchuldnerID = "p1"
+        Eintrag_Click(sender, buttonKostenButton5, buttonKostenButton6, CuFASVerfahren.Verfahren.Finanzen.Rechnung, comboZusRechnungen, RechnungListe, Rechnung, RechnungBearbeiten)
     End Sub
 
 #End Region
