@@ -306,7 +306,9 @@ Partial Module AllgemeineFunktionen
         Try
             Dim Zeilen() As String = IO.File.ReadAllLines(Quelle)
             Dim Daten() As Byte = Convert.FromBase64String(Zeilen(1))
-            Dim Ableitung As New Rfc2898DeriveBytes(Passwort, Daten.Take(16).ToArray(), 10000)
+            Dim Salz(15) As Byte
+            Array.Copy(Daten, Salz, 16)
+            Dim Ableitung As New Rfc2898DeriveBytes(Passwort, Salz, 10000)
             Dim Klartext() As Byte
             Using Verfahren As Aes = Aes.Create()
                 Klartext = Verfahren.CreateDecryptor(Ableitung.GetBytes(32), Ableitung.GetBytes(16)).TransformFinalBlock(Daten, 16, Daten.Length - 16)
