@@ -123,7 +123,7 @@ Partial Module AllgemeineFunktionen
             ' The last space-separated word becomes the surname and the rest becomes the first
             ' names. Example: "Anna Maria Muster" gives Vorname "Anna Maria" and Name "Muster".
             Dim _name() As String = Trim(GetSetting("Cufas", "amtsdaten", "name", "")).Split(" ")
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CuFAS2\Amtsdaten", "SchiedspersonVorname", Trim(Trim(GetSetting("Cufas", "amtsdaten", "name", "")).Replace(_name(_name.Length - 1), "")))
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CuFAS2\Amtsdaten", "SchiedspersonVorname", Trim(String.Join(" ", _name, 0, _name.Length - 1)))
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CuFAS2\Amtsdaten", "SchiedspersonName", _name(_name.Length - 1))
         End If
         ' Anything other than "Frau", including a missing value, writes 0.
@@ -232,8 +232,8 @@ Partial Module AllgemeineFunktionen
             ' rebuilt from Dateien below. With Leeren = True nothing is written back, so the
             ' stored list is cleared as well as the menu. OpenSubKey returns Nothing when the key
             ' is missing, and DeleteValue with False ignores absent values.
-            If Not My.Computer.Registry.CurrentUser.OpenSubKey("Software\CuFAS2\Einstellungen") Is Nothing Then
-                Dim Schluessel = My.Computer.Registry.CurrentUser.OpenSubKey("Software\CuFAS2\Einstellungen", True)
+            Dim Schluessel = My.Computer.Registry.CurrentUser.OpenSubKey("Software\CuFAS2\Einstellungen", True)
+            If Not Schluessel Is Nothing Then
                 Schluessel.DeleteValue("LetzteDatei" & CStr(i), False)
                 Schluessel.Close()
             End If

@@ -110,7 +110,7 @@ Partial Module AllgemeineFunktionen
                         'Details der Einlesung
                         strNamen = Trim(lesStrZeile(6)).Split(" ")
                         'Namen auf Spitze der Namensliste finden
-                        .Amtsdaten.Schiedsperson.Vorname = Trim((Trim(lesStrZeile(6))).Replace(strNamen(strNamen.Length - 1), ""))
+                        .Amtsdaten.Schiedsperson.Vorname = Trim(String.Join(" ", strNamen, 0, strNamen.Length - 1))
                         .Amtsdaten.Schiedsperson.Name = (strNamen(strNamen.Length - 1))
                     Else
                         .Amtsdaten.Schiedsperson.Vorname = ""

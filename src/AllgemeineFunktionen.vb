@@ -134,10 +134,13 @@ Partial Module AllgemeineFunktionen
     Public Sub Programmstart()
         'Kontrollfunktion
         'Old Registry prüfen und übernehmen
-        If My.Computer.Registry.CurrentUser.OpenSubKey("Software\CuFAS2") Is Nothing Then
+        Dim Schluessel = My.Computer.Registry.CurrentUser.OpenSubKey("Software\CuFAS2")
+        If Schluessel Is Nothing Then
             ' Legacy settings are migrated only once: when the new key is still missing and the
             ' old VB settings store has a DatenStatus entry.
             If GetSetting("Cufas", "general", "DatenStatus") <> "" Then UebertrageAlteReg()
+        Else
+            Schluessel.Close()
         End If
         ' Standardwerte prüfen und setzen
         If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Amtsdaten", "SchiedspersonName", Nothing) = "" Then My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CuFAS2\Amtsdaten", "SchiedspersonName", "")

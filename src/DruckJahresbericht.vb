@@ -896,6 +896,13 @@ Public Class DruckJahresbericht
                        PosY, 50, 50, _
                        20, 170, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
 
+            Stift.Dispose()
+            FontFormularTitel.Dispose()
+            FontFormularUntertitel.Dispose()
+            FontFormular.Dispose()
+            FontFormularFett.Dispose()
+            FontFormularInfo.Dispose()
+
         End With
 
     End Sub
@@ -1179,9 +1186,8 @@ Public Class DruckJahresbericht
             ' Textdatei-Inhalt/Inhalte laden (zum Testen, ob Daten verschlüsselt sind und ÜB.)
             ' --------------------------------------------------------------------------------
 
-            TempLesen = New IO.StreamReader(DateiPfad)
-
             Try
+                TempLesen = New IO.StreamReader(DateiPfad)
                 ' Only the first line is read, to tell the formats apart. An empty first line
                 ' means an empty file. An old CuFAS header is rejected. The XML declaration marks
                 ' a plain file. Anything else is treated as encrypted and triggers the password
@@ -1210,7 +1216,7 @@ Public Class DruckJahresbericht
                 End With
 
                 OeffneDatei = False
-                TempLesen.Close()
+                If Not TempLesen Is Nothing Then TempLesen.Close()
 
             End Try
 

@@ -167,6 +167,7 @@ Public Class DruckLadung
                         ' and in criminal cases, or civil cases without such entries, so does the
                         ' person.
                         If .BezugZuPersonID <> "" Then
+                            AktiveListe2.Clear()
                             AktiveListe2.AddRange(HatVertreter(.BezugZuPersonID)) ' Zugehörige Personen, die eventuell über den Bevollmächtigten informiert werden müssen
                             If AktiveListe2.Count > 0 Then
                                 For k = 0 To AktiveListe2.Count - 1
@@ -690,8 +691,8 @@ Public Class DruckLadung
                 LaufendesY += 3
                 ' This branch ends at block 5, with Zaehler then at 6. Jumping to 8 lines it up
                 ' with the other branches, so block 9 (the date box) comes next under the same
-                ' numbering.
-                Zaehler = 8
+                ' numbering. A later page that resumes past the date box keeps its place.
+                If Zaehler < 8 Then Zaehler = 8
             Else
                 ' Erster Termin
                 If Zaehler < 2 Then

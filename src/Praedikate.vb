@@ -181,6 +181,8 @@ Module Praedikate
     Public Function SortiereNachZeit(ByVal x As CuFASDokumentFormulardruckErfolglosSuehne, ByVal y As CuFASDokumentFormulardruckErfolglosSuehne) As Integer
         If x.DatumUhrzeitDruck < y.DatumUhrzeitDruck Then
             Return -1
+        ElseIf x.DatumUhrzeitDruck = y.DatumUhrzeitDruck Then
+            Return 0
         Else
             Return +1
         End If
@@ -189,6 +191,8 @@ Module Praedikate
     Public Function SortiereNachZeit(ByVal x As CuFASDokumentFormulardruckProtokoll, ByVal y As CuFASDokumentFormulardruckProtokoll) As Integer
         If x.DatumUhrzeitDruck < y.DatumUhrzeitDruck Then
             Return -1
+        ElseIf x.DatumUhrzeitDruck = y.DatumUhrzeitDruck Then
+            Return 0
         Else
             Return +1
         End If

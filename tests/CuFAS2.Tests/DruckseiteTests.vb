@@ -52,6 +52,53 @@ Public Class DruckseiteTests
         Assert.Equal({"3", "1,50"}, {DruckTests.Fenster.Hauptfenster.HauptSeite7.txtKostenFormulareSeiten.Text, DruckTests.Fenster.Hauptfenster.HauptSeite7.txtKostenFormulare.Text})
     End Sub
 
+    ''' <summary>
+    ''' Zweiter Termin im Strafverfahren mit einem Online-Hinweis über mehr als eine Seite: jede
+    ''' Folgeseite setzt nach dem Terminkasten fort, statt den Brief von dort neu zu beginnen.
+    ''' </summary>
+    <Fact>
+    Public Sub ZweiterStrafterminLaeuftUeberSeitenOhneWiederholung()
+        DruckTests.LadeBeispiel()
+        CuFASVerfahren.Verfahren.Rechtsform = CuFASDokumentVerfahrenRechtsform.Strafrecht
+        CuFASVerfahren.Verfahren.Termine.Add(New CuFASDokumentVerfahrenTermine With {.IDTermin = "t1", .DatumUhrzeit = New Date(2027, 1, 20, 17, 0, 0), .Hybrid = True,
+                                             .WiederaufnahmeZweiterTermin = True, .HinweisOnline = String.Join(" ", Enumerable.Repeat("Bitte halten Sie Kamera und Mikrofon bereit.", 80))})
+        DruckTests.Fenster.Hauptfenster.AktualisiereSeiten()
+        Dim Dialog As CuFAS2.DruckLadung = DruckTests.Fenster.DruckLadung
+        Dim Seiten As Integer = 0
+        ' Höchstens zehn Seiten, damit ein Fehler den Druck nicht endlos fortsetzt.
+        AddHandler Dialog.Druckjob.PrintPage, Sub(s, e)
+                                                  Seiten += 1
+                                                  If Seiten = 10 Then e.HasMorePages = False
+                                              End Sub
+        Dialog.Show()
+        Application.DoEvents()
+        Assert.True(Dialog.lblTermine1b.Visible)
+        Dialog.Druckjob.PrintController = New DruckTests.Papier
+        Dialog.buttonDrucken.PerformClick()
+        ' Zwei Briefseiten und das Datenschutz-Informationsblatt
+        Assert.Equal(3, Seiten)
+    End Sub
+
+    ''' <summary>
+    ''' Zwei Bevollmächtigte für je eine Hauptperson der Antragspartei: die vertretene Person ohne
+    ''' gesetzlichen Vertreter erhält auch dann eine Nachricht, wenn der andere Bevollmächtigte
+    ''' vorher an der Reihe war.
+    ''' </summary>
+    <Fact>
+    Public Sub JedeVonEinemBevollmaechtigtenVertretenePersonErhaeltNachricht()
+        DruckTests.LadeBeispiel()
+        CuFASVerfahren.Verfahren.Antragspartei.AddRange({
+            New CuFASDokumentVerfahrenPerson With {.IDPerson = "p3", .Vorname = "Paul", .Name = "Muster", .Typ = PersonTyp.Hauptperson},
+            New CuFASDokumentVerfahrenPerson With {.IDPerson = "p4", .Vorname = "Vera", .Name = "Muster", .Typ = PersonTyp.GesetzlicherVertreter, .BezugZuPersonID = "p1"},
+            New CuFASDokumentVerfahrenPerson With {.IDPerson = "p5", .Vorname = "Bernd", .Name = "Muster", .Typ = PersonTyp.Bevollmaechtigter, .BezugZuPersonID = "p1"},
+            New CuFASDokumentVerfahrenPerson With {.IDPerson = "p6", .Vorname = "Bruno", .Name = "Muster", .Typ = PersonTyp.Bevollmaechtigter, .BezugZuPersonID = "p3"}})
+        Dim Dialog As CuFAS2.DruckLadung = DruckTests.Fenster.DruckLadung
+        Dialog.Show()
+        Assert.Equal({"Max Mustermann", "Bernd Muster", "Vera Muster", "Bruno Muster", "Paul Muster"},
+                     Dialog.comboNachricht.Items.Cast(Of String).Select(Function(Eintrag) Eintrag.Substring(0, Eintrag.IndexOf(" ("))))
+        Dialog.Close()
+    End Sub
+
     <Fact>
     Public Sub AnzeigenZeigtDenGewaehltenDruckUndLoeschtNurIhn()
         DruckTests.LadeBeispiel()

@@ -86,14 +86,20 @@ Public Class JahresberichtTests
         Dim Vorjahr As String = Fall(CuFASDokumentVerfahrenRechtsform.Zivilrecht, CuFASDokumentVerfahrenProtokollErgebnis.Vergleich, #12/31/2024#, True, True, 0)
         Dim KeinFall As String = Path.ChangeExtension(Path.GetTempFileName(), ".cufx")
         File.WriteAllText(KeinFall, "<?xml version=""1.0"" encoding=""utf-8""?>" & vbNewLine & "<Liste />")
+        ' Eine Datei, die ein anderes Programm gesperrt hält
+        Dim Gesperrt As String = Fall(CuFASDokumentVerfahrenRechtsform.Zivilrecht, CuFASDokumentVerfahrenProtokollErgebnis.Vergleich, #3/5/2025#, True, True, 0)
         Dim Meldungen As New List(Of String)
         Dim Dialog As CuFAS2.DruckJahresbericht = OeffneBericht(2025)
-        Assert.Empty(FuegeHinzu(Dialog, {Vorjahr, KeinFall}, Sub(F) Meldungen.Add(CType(F, CuFAS2.Infofenster).txtMeldung.Text)))
-        Assert.Equal(2, Meldungen.Count)
+        Using Sperre As New FileStream(Gesperrt, FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+            Assert.Empty(FuegeHinzu(Dialog, {Vorjahr, KeinFall, Gesperrt}, Sub(F) Meldungen.Add(CType(F, CuFAS2.Infofenster).txtMeldung.Text)))
+        End Using
+        Assert.Equal(3, Meldungen.Count)
         Assert.Contains("wurde nicht im Jahre 2025 beendet", Meldungen(0))
         Assert.Contains("Es handelt sich nicht um eine mit", Meldungen(1))
+        Assert.Contains("Ein anderes Programm greift momentan auf die Datei zu.", Meldungen(2))
         Assert.True(Dialog.zahlJahr.Enabled)
         Dialog.Close()
+        File.Delete(Gesperrt)
         File.Delete(Vorjahr)
         File.Delete(KeinFall)
     End Sub
