@@ -1354,4 +1354,104 @@ Partial Class Seite7
 
     End Sub
 
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents lblOrdnungsgelder As System.Windows.Forms.Label
+    Friend WithEvents lblZahlungen As System.Windows.Forms.Label
+    Friend WithEvents lblKostenTitel As System.Windows.Forms.Label
+    Friend WithEvents picKostenLogo As System.Windows.Forms.PictureBox
+    Friend WithEvents lblKostenText As System.Windows.Forms.Label
+    Friend WithEvents buttonZusRechnungBearbeiten As System.Windows.Forms.Button
+    Friend WithEvents comboZusRechnungen As System.Windows.Forms.ComboBox
+    Friend WithEvents lblZusRechnungen As System.Windows.Forms.Label
+    Friend WithEvents lblAbrechnungBeglichen As System.Windows.Forms.Label
+    Friend WithEvents picBeglichenGegner1 As System.Windows.Forms.PictureBox
+    Friend WithEvents picBeglichenAntrag1 As System.Windows.Forms.PictureBox
+    Friend WithEvents picBeglichenGegner3 As System.Windows.Forms.PictureBox
+    Friend WithEvents picBeglichenGegner2 As System.Windows.Forms.PictureBox
+    Friend WithEvents picBeglichenAntrag3 As System.Windows.Forms.PictureBox
+    Friend WithEvents picBeglichenAntrag2 As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolTipKosten As System.Windows.Forms.ToolTip
+    Friend WithEvents panelOrdnungsgelder As System.Windows.Forms.Panel
+    Friend WithEvents panelZusRechnungen As System.Windows.Forms.Panel
+    Friend WithEvents picOrdnungsgelder1 As System.Windows.Forms.PictureBox
+    Friend WithEvents picOrdnungsgelder2 As System.Windows.Forms.PictureBox
+    Friend WithEvents picZusRechnungen1 As System.Windows.Forms.PictureBox
+    Friend WithEvents picZusRechnungen2 As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolTipKosten2 As System.Windows.Forms.ToolTip
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents buttonKostenButton1 As System.Windows.Forms.Button
+    Friend WithEvents buttonKostenButton2 As System.Windows.Forms.Button
+    Friend WithEvents buttonKostenButton3 As System.Windows.Forms.Button
+    Friend WithEvents buttonKostenButton4 As System.Windows.Forms.Button
+    Friend WithEvents buttonKostenButton5 As System.Windows.Forms.Button
+    Friend WithEvents buttonKostenButton6 As System.Windows.Forms.Button
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents lblKostenGebuehr2 As System.Windows.Forms.Label
+    Friend WithEvents txtKostenGebuehr2 As System.Windows.Forms.TextBox
+
+    Friend WithEvents panSeite7Split As System.Windows.Forms.SplitContainer
+    Friend WithEvents boxKosten As System.Windows.Forms.GroupBox
+    Friend WithEvents lblEuro13 As System.Windows.Forms.Label
+    Friend WithEvents lblEuro12 As System.Windows.Forms.Label
+    Friend WithEvents lblEuro11 As System.Windows.Forms.Label
+    Friend WithEvents lblEuro10 As System.Windows.Forms.Label
+    Friend WithEvents lblEuro9 As System.Windows.Forms.Label
+    Friend WithEvents lblEuro8 As System.Windows.Forms.Label
+    Friend WithEvents lblEuro7 As System.Windows.Forms.Label
+    Friend WithEvents lblEuro6 As System.Windows.Forms.Label
+    Friend WithEvents lblEuro5 As System.Windows.Forms.Label
+    Friend WithEvents lblKostenGesamt As System.Windows.Forms.Label
+    Friend WithEvents lblKostenSonst As System.Windows.Forms.Label
+    Friend WithEvents lblKostenTelefon As System.Windows.Forms.Label
+    Friend WithEvents lblKostenDolmetscher As System.Windows.Forms.Label
+    Friend WithEvents lblKostenPorto As System.Windows.Forms.Label
+    Friend WithEvents lblKostenPZU As System.Windows.Forms.Label
+    Friend WithEvents lblKostenBriefe As System.Windows.Forms.Label
+    Friend WithEvents lblSeiten2 As System.Windows.Forms.Label
+    Friend WithEvents lblSeiten1 As System.Windows.Forms.Label
+    Friend WithEvents lblKostenFormulare As System.Windows.Forms.Label
+    Friend WithEvents lblKostenGebuehr As System.Windows.Forms.Label
+    Friend WithEvents txtKostenGesamt As System.Windows.Forms.TextBox
+    Friend WithEvents txtKostenSonst As System.Windows.Forms.TextBox
+    Friend WithEvents txtKostenTelefon As System.Windows.Forms.TextBox
+    Friend WithEvents txtKostenDolmetscher As System.Windows.Forms.TextBox
+    Friend WithEvents txtKostenPorto As System.Windows.Forms.TextBox
+    Friend WithEvents txtKostenPZU As System.Windows.Forms.TextBox
+    Friend WithEvents txtKostenBriefeSeiten As System.Windows.Forms.TextBox
+    Friend WithEvents txtKostenFormulareSeiten As System.Windows.Forms.TextBox
+    Friend WithEvents txtKostenBriefe As System.Windows.Forms.TextBox
+    Friend WithEvents txtKostenFormulare As System.Windows.Forms.TextBox
+    Friend WithEvents txtKostenGebuehr As System.Windows.Forms.TextBox
+    Friend WithEvents lblEuro17 As System.Windows.Forms.Label
+    Friend WithEvents lblEuro19 As System.Windows.Forms.Label
+    Friend WithEvents lblEuro14 As System.Windows.Forms.Label
+    Friend WithEvents txtAnteilGegner As System.Windows.Forms.TextBox
+    Friend WithEvents lblEuro16 As System.Windows.Forms.Label
+    Friend WithEvents txtAnteilAntrag As System.Windows.Forms.TextBox
+    Friend WithEvents txtForderungGegner As System.Windows.Forms.TextBox
+    Friend WithEvents txtForderungAntrag As System.Windows.Forms.TextBox
+    Friend WithEvents lblAbrechnungAnteil As System.Windows.Forms.Label
+    Friend WithEvents lblAbrechnungForderung As System.Windows.Forms.Label
+    Friend WithEvents boxAbrechnung As System.Windows.Forms.GroupBox
+    Friend WithEvents lblEuro4 As System.Windows.Forms.Label
+    Friend WithEvents lblEuro1 As System.Windows.Forms.Label
+    Friend WithEvents lblEuro2 As System.Windows.Forms.Label
+    Friend WithEvents txtZahlungGegner As System.Windows.Forms.TextBox
+    Friend WithEvents txtVorschussAntrag As System.Windows.Forms.TextBox
+    Friend WithEvents lblAbrechnungGegner As System.Windows.Forms.Label
+    Friend WithEvents txtZahlungAntrag As System.Windows.Forms.TextBox
+    Friend WithEvents lblAbrechnungZahlungen As System.Windows.Forms.Label
+    Friend WithEvents lblAbrechnungVorschuss As System.Windows.Forms.Label
+    Friend WithEvents lblAbrechnungAntrag As System.Windows.Forms.Label
+    Friend WithEvents buttonKostenBemerkungen As System.Windows.Forms.Button
+    Friend WithEvents buttonOrdnungsgeldBearbeiten As System.Windows.Forms.Button
+    Friend WithEvents buttonZahlungBearbeiten As System.Windows.Forms.Button
+    Friend WithEvents comboOrdnungsgelder As System.Windows.Forms.ComboBox
+    Friend WithEvents comboZahlungen As System.Windows.Forms.ComboBox
+
 End Class
