@@ -40,7 +40,6 @@ Public Class Seite8
                 .checkInfoOption.Visible = False
                 .ConfigureButtons("OK", "", "")
                 .ShowDialog()
-                Dim retValue = .UserReturns
             End With
         Else
             DruckLadung.ShowDialog()
@@ -56,7 +55,6 @@ Public Class Seite8
                 .checkInfoOption.Visible = False
                 .ConfigureButtons("OK", "", "")
                 .ShowDialog()
-                Dim retValue = .UserReturns
             End With
         Else
             DruckProtokoll.ShowDialog()
@@ -94,7 +92,6 @@ Public Class Seite8
                 .checkInfoOption.Visible = False
                 .ConfigureButtons("OK", "", "")
                 .ShowDialog()
-                Dim retValue = .UserReturns
             End With
         Else
             DruckErfolglos.ShowDialog()
@@ -122,7 +119,6 @@ Public Class Seite8
                 .checkInfoOption.Visible = False
                 .ConfigureButtons("OK", "", "")
                 .ShowDialog()
-                Dim retValue = .UserReturns
             End With
         Else
             DruckQuittung.ShowDialog()
@@ -149,7 +145,6 @@ Public Class Seite8
                 .checkInfoOption.Visible = False
                 .ConfigureButtons("OK", "", "")
                 .ShowDialog()
-                Dim retValue = .UserReturns
             End With
         Else
             DruckOrdnungsgeld.ShowDialog()
@@ -172,7 +167,6 @@ Public Class Seite8
                 .checkInfoOption.Visible = False
                 .ConfigureButtons("OK", "", "")
                 .ShowDialog()
-                Dim retValue = .UserReturns
             End With
         Else
             DruckVerlegung.ShowDialog()
