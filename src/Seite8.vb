@@ -64,25 +64,25 @@ Public Class Seite8
     Private Sub buttonDruckenErfolglos_Click(sender As System.Object, e As System.EventArgs) Handles buttonDruckenErfolglos.Click
 
         Dim hasProblem As Boolean
-        Dim fehlerErfolglos As String
+        Dim Bescheinigung As String
         ' In this handler only Zivilrecht gets the Erfolglosigkeitsbescheinigung wording. Every
         ' other legal form is called Sühnebescheinigung in the messages.
         Select Case CuFASVerfahren.Verfahren.Rechtsform
             Case Is = CuFASDokumentVerfahrenRechtsform.Zivilrecht
-                fehlerErfolglos = "Erfolglosigkeitsbescheinigung"
+                Bescheinigung = "Erfolglosigkeitsbescheinigung"
             Case Else
-                fehlerErfolglos = "Sühnebescheinigung"
+                Bescheinigung = "Sühnebescheinigung"
         End Select
 
         ' Both checks add their items before a single dialog is shown, so the user sees every
         ' unmet condition at once. hasProblem only ever turns True.
         If CuFASVerfahren.Verfahren.Termine.Count = 0 Then
-            Infofenster.AddInfoItem("Kein Verhandlungstermin festgelegt", "Sie haben keinen Termin für eine Schlichtungsverhandlung festgelegt. Daher ist es nicht möglich, eine " & fehlerErfolglos & " zu drucken." & ControlChars.NewLine & ControlChars.NewLine & "Bitte geben Sie zunächst auf der Seite »Termine« des Hauptfensters einen Verhandlungstermin ein.", "", "")
+            Infofenster.AddInfoItem("Kein Verhandlungstermin festgelegt", "Sie haben keinen Termin für eine Schlichtungsverhandlung festgelegt. Daher ist es nicht möglich, eine " & Bescheinigung & " zu drucken." & ControlChars.NewLine & ControlChars.NewLine & "Bitte geben Sie zunächst auf der Seite »Termine« des Hauptfensters einen Verhandlungstermin ein.", "", "")
             hasProblem = True
         End If
 
         If Not CuFASVerfahren.Verfahren.Protokoll.Ergebnis = CuFASDokumentVerfahrenProtokollErgebnis.Erfolglos Then
-            Infofenster.AddInfoItem("Verhandlungsergebnis nicht als erfolglos festgelegt", "Sie haben das Ergebnis der Schlichtungsverhandlung nicht als »erfolglos« festgelegt. Daher kann auch keine " & fehlerErfolglos & " gedruckt werden." & ControlChars.NewLine & ControlChars.NewLine & "Bitte ändern Sie das Verhandlungsergebnis auf der Seite »Protokoll« des Hauptfensters entsprechend ab bzw. verzichten Sie auf den Druck einer " & fehlerErfolglos & ", wenn das Verfahren erfolgreich war oder noch nicht beendet ist.", "", "")
+            Infofenster.AddInfoItem("Verhandlungsergebnis nicht als erfolglos festgelegt", "Sie haben das Ergebnis der Schlichtungsverhandlung nicht als »erfolglos« festgelegt. Daher kann auch keine " & Bescheinigung & " gedruckt werden." & ControlChars.NewLine & ControlChars.NewLine & "Bitte ändern Sie das Verhandlungsergebnis auf der Seite »Protokoll« des Hauptfensters entsprechend ab bzw. verzichten Sie auf den Druck einer " & Bescheinigung & ", wenn das Verfahren erfolgreich war oder noch nicht beendet ist.", "", "")
             hasProblem = True
         End If
 
@@ -242,14 +242,14 @@ Public Class Seite8
     End Sub
 
     Public Sub ErstelleListeDrucke()
-        Dim fehlerErfolglos As String
+        Dim Bescheinigung As String
         ' Only Strafrecht is labelled Sühnebescheinigung here, as in Modus. Every other legal form
         ' gets Erfolglosigkeitsbescheinigung.
         Select Case CuFASVerfahren.Verfahren.Rechtsform
             Case Is = CuFASDokumentVerfahrenRechtsform.Strafrecht
-                fehlerErfolglos = "Sühnebescheinigung"
+                Bescheinigung = "Sühnebescheinigung"
             Case Else
-                fehlerErfolglos = "Erfolglosigkeitsbescheinigung"
+                Bescheinigung = "Erfolglosigkeitsbescheinigung"
         End Select
 
         ' Both lists are cleared together so that they start out aligned.
@@ -285,7 +285,7 @@ Public Class Seite8
             ' The label is taken from the legal form at the time the list is rebuilt, not the one
             ' in force when the form was printed. Changing the legal form relabels every earlier
             ' print of this kind.
-            DruckListe(DruckListe.Count - 1).Tag = fehlerErfolglos
+            DruckListe(DruckListe.Count - 1).Tag = Bescheinigung
         Next
         For Each myDruck As CuFASDokumentFormulardruckVorschussForderung In CuFASVerfahren.Formulardruck.VorschussForderung
             DruckListe.Add(New Druck)
