@@ -354,9 +354,9 @@ Partial Public Class Einstellungen
 
         ' Dasselbe Textfeldpaar hält Kontonummer und BLZ oder IBAN und BIC; gespeichert wird nur
         ' die gewählte Art, die andere leer (Load wählt die Art nach der Kontonummer).
-        Dim Konto As Boolean = radioKontonummer.Checked
+        Dim MitKontonummer As Boolean = radioKontonummer.Checked
         ' Verhandlungsort an der Adresse der Schiedsperson: die fünf Felder bleiben leer.
-        Dim Ort As Boolean = radioVerhandlungsortAdresse2.Checked
+        Dim AndererOrt As Boolean = radioVerhandlungsortAdresse2.Checked
         With My.Computer.Registry
             ' Breite und Höhe formatiert FormatiereZahlen nicht mit.
             .SetValue(KE, "XNummer", txtXWertNummer.Text)
@@ -383,10 +383,10 @@ Partial Public Class Einstellungen
             .SetValue(KA, "SchiedspersonTelefon", txtSchiedsmannTelefon.Text)
             .SetValue(KA, "SchiedspersonTelefax", txtSchiedsmannTelefax.Text)
             .SetValue(KA, "SchiedspersonEMail", txtSchiedsmannEmail.Text)
-            .SetValue(KA, "SchiedspersonKonto", IIf(Konto, txtSchiedsmannKonto.Text, ""))
-            .SetValue(KA, "SchiedspersonBLZ", IIf(Konto, txtSchiedsmannBLZ.Text, ""))
-            .SetValue(KA, "SchiedspersonIBAN", IIf(Konto, "", txtSchiedsmannKonto.Text))
-            .SetValue(KA, "SchiedspersonBIC", IIf(Konto, "", txtSchiedsmannBLZ.Text))
+            .SetValue(KA, "SchiedspersonKonto", IIf(MitKontonummer, txtSchiedsmannKonto.Text, ""))
+            .SetValue(KA, "SchiedspersonBLZ", IIf(MitKontonummer, txtSchiedsmannBLZ.Text, ""))
+            .SetValue(KA, "SchiedspersonIBAN", IIf(MitKontonummer, "", txtSchiedsmannKonto.Text))
+            .SetValue(KA, "SchiedspersonBIC", IIf(MitKontonummer, "", txtSchiedsmannBLZ.Text))
             .SetValue(KA, "SchiedspersonBank", txtSchiedsmannBank.Text)
             If radioVerhandlungsortRaum2.Checked Then
                 .SetValue(KA, "VerhandlungsortRaum", CStr(CInt(CuFASDokumentAmtsdatenVerhandlungsortRaum.Amtsraum)))
@@ -395,11 +395,11 @@ Partial Public Class Einstellungen
             Else
                 .SetValue(KA, "VerhandlungsortRaum", CStr(CInt(CuFASDokumentAmtsdatenVerhandlungsortRaum.Wohnung)))
             End If
-            .SetValue(KA, "VerhandlungsortName", IIf(Ort, txtVerhandlungsortName.Text, ""))
-            .SetValue(KA, "VerhandlungsortStrasse", IIf(Ort, txtVerhandlungsortStrasse.Text, ""))
-            .SetValue(KA, "VerhandlungsortAdresszusatz", IIf(Ort, txtVerhandlungsortZusatz.Text, ""))
-            .SetValue(KA, "VerhandlungsortPLZ", IIf(Ort, txtVerhandlungsortPLZ.Text, ""))
-            .SetValue(KA, "VerhandlungsortOrt", IIf(Ort, txtVerhandlungsortOrt.Text, ""))
+            .SetValue(KA, "VerhandlungsortName", IIf(AndererOrt, txtVerhandlungsortName.Text, ""))
+            .SetValue(KA, "VerhandlungsortStrasse", IIf(AndererOrt, txtVerhandlungsortStrasse.Text, ""))
+            .SetValue(KA, "VerhandlungsortAdresszusatz", IIf(AndererOrt, txtVerhandlungsortZusatz.Text, ""))
+            .SetValue(KA, "VerhandlungsortPLZ", IIf(AndererOrt, txtVerhandlungsortPLZ.Text, ""))
+            .SetValue(KA, "VerhandlungsortOrt", IIf(AndererOrt, txtVerhandlungsortOrt.Text, ""))
             .SetValue(KA, "KommuneName", txtStadtName.Text)
             .SetValue(KA, "KommuneStrasse", txtStadtStrasse.Text)
             .SetValue(KA, "KommuneAdresszusatz", txtStadtZusatz.Text)
