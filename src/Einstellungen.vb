@@ -322,7 +322,7 @@ Partial Public Class Einstellungen
         End If
     End Sub
 
-    Private Sub Me_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown ' Kommt ohne KeyPreview aus (erst seit VS2005)
+    Private Sub Me_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown ' Braucht KeyPreview, im Designer gesetzt
         ' bei F1 Direkt-Hilfe
         If e.Control = False And e.KeyCode = Keys.F1 Then
             ' Plain F1 opens help where it was last; Ctrl+F1 also jumps to the page for the
