@@ -233,7 +233,6 @@ Partial Public Class Einstellungen
 
         txtOhneVergleich.Text = FormatiereBetrag(CuFASVerfahren.Verfahren.Finanzen.ohneVergleich)
         txtMitVergleich.Text = FormatiereBetrag(CuFASVerfahren.Verfahren.Finanzen.mitVergleich)
-        ' CInt rounds to the nearest even number on .5, so 2.5 shows as 2 and 3.5 as 4.
         txtSeiten.Text = CInt(CuFASVerfahren.Verfahren.Finanzen.proFormular2abSeite)
         txtProFormular1.Text = FormatiereBetrag(CuFASVerfahren.Verfahren.Finanzen.proFormular1)
         txtProFormular2.Text = FormatiereBetrag(CuFASVerfahren.Verfahren.Finanzen.proFormular2)
