@@ -74,12 +74,12 @@ Partial Class Seite7
         Me.lblAbrechnungAntrag = New System.Windows.Forms.Label
         Me.lblAbrechnungForderung = New System.Windows.Forms.Label
         Me.SplitContainer1 = New System.Windows.Forms.SplitContainer
-        Me.buttonKostenButton1 = New System.Windows.Forms.Button
-        Me.buttonKostenButton2 = New System.Windows.Forms.Button
+        Me.buttonZahlungNeu = New System.Windows.Forms.Button
+        Me.buttonZahlungEntfernen = New System.Windows.Forms.Button
         Me.panelOrdnungsgelder = New System.Windows.Forms.Panel
-        Me.buttonKostenButton3 = New System.Windows.Forms.Button
+        Me.buttonOrdnungsgeldNeu = New System.Windows.Forms.Button
         Me.picOrdnungsgelder1 = New System.Windows.Forms.PictureBox
-        Me.buttonKostenButton4 = New System.Windows.Forms.Button
+        Me.buttonOrdnungsgeldEntfernen = New System.Windows.Forms.Button
         Me.buttonOrdnungsgeldBearbeiten = New System.Windows.Forms.Button
         Me.picOrdnungsgelder2 = New System.Windows.Forms.PictureBox
         Me.lblOrdnungsgelder = New System.Windows.Forms.Label
@@ -87,9 +87,9 @@ Partial Class Seite7
         Me.comboOrdnungsgelder = New System.Windows.Forms.ComboBox
         Me.lblZahlungen = New System.Windows.Forms.Label
         Me.panelZusRechnungen = New System.Windows.Forms.Panel
-        Me.buttonKostenButton5 = New System.Windows.Forms.Button
+        Me.buttonZusRechnungNeu = New System.Windows.Forms.Button
         Me.picZusRechnungen1 = New System.Windows.Forms.PictureBox
-        Me.buttonKostenButton6 = New System.Windows.Forms.Button
+        Me.buttonZusRechnungEntfernen = New System.Windows.Forms.Button
         Me.buttonZusRechnungBearbeiten = New System.Windows.Forms.Button
         Me.picZusRechnungen2 = New System.Windows.Forms.PictureBox
         Me.lblZusRechnungen = New System.Windows.Forms.Label
@@ -946,8 +946,8 @@ Partial Class Seite7
         'SplitContainer1.Panel1
         '
         Me.SplitContainer1.Panel1.BackColor = System.Drawing.Color.White
-        Me.SplitContainer1.Panel1.Controls.Add(Me.buttonKostenButton1)
-        Me.SplitContainer1.Panel1.Controls.Add(Me.buttonKostenButton2)
+        Me.SplitContainer1.Panel1.Controls.Add(Me.buttonZahlungNeu)
+        Me.SplitContainer1.Panel1.Controls.Add(Me.buttonZahlungEntfernen)
         Me.SplitContainer1.Panel1.Controls.Add(Me.panelOrdnungsgelder)
         Me.SplitContainer1.Panel1.Controls.Add(Me.lblZahlungen)
         Me.SplitContainer1.Panel1.Controls.Add(Me.panelZusRechnungen)
@@ -965,42 +965,42 @@ Partial Class Seite7
         Me.SplitContainer1.TabIndex = 0
         Me.SplitContainer1.TabStop = False
         '
-        'buttonKostenButton1
+        'buttonZahlungNeu
         '
-        Me.buttonKostenButton1.BackColor = System.Drawing.Color.FromArgb(CType(CType(234, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(223, Byte), Integer))
-        Me.buttonKostenButton1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.buttonKostenButton1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.buttonKostenButton1.ForeColor = System.Drawing.Color.Black
-        Me.buttonKostenButton1.Image = CType(resources.GetObject("buttonKostenButton1.Image"), System.Drawing.Image)
-        Me.buttonKostenButton1.Location = New System.Drawing.Point(78, 65)
-        Me.buttonKostenButton1.Name = "buttonKostenButton1"
-        Me.buttonKostenButton1.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
-        Me.buttonKostenButton1.Size = New System.Drawing.Size(40, 27)
-        Me.buttonKostenButton1.TabIndex = 11
-        Me.ToolTipKosten2.SetToolTip(Me.buttonKostenButton1, "Neue Zahlung hinzufügen")
-        Me.buttonKostenButton1.UseVisualStyleBackColor = False
+        Me.buttonZahlungNeu.BackColor = System.Drawing.Color.FromArgb(CType(CType(234, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(223, Byte), Integer))
+        Me.buttonZahlungNeu.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.buttonZahlungNeu.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.buttonZahlungNeu.ForeColor = System.Drawing.Color.Black
+        Me.buttonZahlungNeu.Image = CType(resources.GetObject("buttonZahlungNeu.Image"), System.Drawing.Image)
+        Me.buttonZahlungNeu.Location = New System.Drawing.Point(78, 65)
+        Me.buttonZahlungNeu.Name = "buttonZahlungNeu"
+        Me.buttonZahlungNeu.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
+        Me.buttonZahlungNeu.Size = New System.Drawing.Size(40, 27)
+        Me.buttonZahlungNeu.TabIndex = 11
+        Me.ToolTipKosten2.SetToolTip(Me.buttonZahlungNeu, "Neue Zahlung hinzufügen")
+        Me.buttonZahlungNeu.UseVisualStyleBackColor = False
         '
-        'buttonKostenButton2
+        'buttonZahlungEntfernen
         '
-        Me.buttonKostenButton2.BackColor = System.Drawing.Color.FromArgb(CType(CType(249, Byte), Integer), CType(CType(233, Byte), Integer), CType(CType(227, Byte), Integer))
-        Me.buttonKostenButton2.Enabled = False
-        Me.buttonKostenButton2.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.buttonKostenButton2.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.buttonKostenButton2.ForeColor = System.Drawing.Color.Black
-        Me.buttonKostenButton2.Image = CType(resources.GetObject("buttonKostenButton2.Image"), System.Drawing.Image)
-        Me.buttonKostenButton2.Location = New System.Drawing.Point(124, 65)
-        Me.buttonKostenButton2.Name = "buttonKostenButton2"
-        Me.buttonKostenButton2.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
-        Me.buttonKostenButton2.Size = New System.Drawing.Size(40, 27)
-        Me.buttonKostenButton2.TabIndex = 12
-        Me.ToolTipKosten2.SetToolTip(Me.buttonKostenButton2, "Die ausgewählte Zahlung entfernen")
-        Me.buttonKostenButton2.UseVisualStyleBackColor = False
+        Me.buttonZahlungEntfernen.BackColor = System.Drawing.Color.FromArgb(CType(CType(249, Byte), Integer), CType(CType(233, Byte), Integer), CType(CType(227, Byte), Integer))
+        Me.buttonZahlungEntfernen.Enabled = False
+        Me.buttonZahlungEntfernen.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.buttonZahlungEntfernen.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.buttonZahlungEntfernen.ForeColor = System.Drawing.Color.Black
+        Me.buttonZahlungEntfernen.Image = CType(resources.GetObject("buttonZahlungEntfernen.Image"), System.Drawing.Image)
+        Me.buttonZahlungEntfernen.Location = New System.Drawing.Point(124, 65)
+        Me.buttonZahlungEntfernen.Name = "buttonZahlungEntfernen"
+        Me.buttonZahlungEntfernen.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
+        Me.buttonZahlungEntfernen.Size = New System.Drawing.Size(40, 27)
+        Me.buttonZahlungEntfernen.TabIndex = 12
+        Me.ToolTipKosten2.SetToolTip(Me.buttonZahlungEntfernen, "Die ausgewählte Zahlung entfernen")
+        Me.buttonZahlungEntfernen.UseVisualStyleBackColor = False
         '
         'panelOrdnungsgelder
         '
-        Me.panelOrdnungsgelder.Controls.Add(Me.buttonKostenButton3)
+        Me.panelOrdnungsgelder.Controls.Add(Me.buttonOrdnungsgeldNeu)
         Me.panelOrdnungsgelder.Controls.Add(Me.picOrdnungsgelder1)
-        Me.panelOrdnungsgelder.Controls.Add(Me.buttonKostenButton4)
+        Me.panelOrdnungsgelder.Controls.Add(Me.buttonOrdnungsgeldEntfernen)
         Me.panelOrdnungsgelder.Controls.Add(Me.buttonOrdnungsgeldBearbeiten)
         Me.panelOrdnungsgelder.Controls.Add(Me.picOrdnungsgelder2)
         Me.panelOrdnungsgelder.Controls.Add(Me.lblOrdnungsgelder)
@@ -1010,20 +1010,20 @@ Partial Class Seite7
         Me.panelOrdnungsgelder.Size = New System.Drawing.Size(263, 88)
         Me.panelOrdnungsgelder.TabIndex = 4
         '
-        'buttonKostenButton3
+        'buttonOrdnungsgeldNeu
         '
-        Me.buttonKostenButton3.BackColor = System.Drawing.Color.FromArgb(CType(CType(234, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(223, Byte), Integer))
-        Me.buttonKostenButton3.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.buttonKostenButton3.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.buttonKostenButton3.ForeColor = System.Drawing.Color.Black
-        Me.buttonKostenButton3.Image = CType(resources.GetObject("buttonKostenButton3.Image"), System.Drawing.Image)
-        Me.buttonKostenButton3.Location = New System.Drawing.Point(71, 55)
-        Me.buttonKostenButton3.Name = "buttonKostenButton3"
-        Me.buttonKostenButton3.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
-        Me.buttonKostenButton3.Size = New System.Drawing.Size(40, 27)
-        Me.buttonKostenButton3.TabIndex = 15
-        Me.ToolTipKosten2.SetToolTip(Me.buttonKostenButton3, "Ordnungsgeld hinzufügen")
-        Me.buttonKostenButton3.UseVisualStyleBackColor = False
+        Me.buttonOrdnungsgeldNeu.BackColor = System.Drawing.Color.FromArgb(CType(CType(234, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(223, Byte), Integer))
+        Me.buttonOrdnungsgeldNeu.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.buttonOrdnungsgeldNeu.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.buttonOrdnungsgeldNeu.ForeColor = System.Drawing.Color.Black
+        Me.buttonOrdnungsgeldNeu.Image = CType(resources.GetObject("buttonOrdnungsgeldNeu.Image"), System.Drawing.Image)
+        Me.buttonOrdnungsgeldNeu.Location = New System.Drawing.Point(71, 55)
+        Me.buttonOrdnungsgeldNeu.Name = "buttonOrdnungsgeldNeu"
+        Me.buttonOrdnungsgeldNeu.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
+        Me.buttonOrdnungsgeldNeu.Size = New System.Drawing.Size(40, 27)
+        Me.buttonOrdnungsgeldNeu.TabIndex = 15
+        Me.ToolTipKosten2.SetToolTip(Me.buttonOrdnungsgeldNeu, "Ordnungsgeld hinzufügen")
+        Me.buttonOrdnungsgeldNeu.UseVisualStyleBackColor = False
         '
         'picOrdnungsgelder1
         '
@@ -1036,21 +1036,21 @@ Partial Class Seite7
         Me.ToolTipKosten.SetToolTip(Me.picOrdnungsgelder1, "Alle verhängten Ordnungsgelder wurden bezahlt.")
         Me.picOrdnungsgelder1.Visible = False
         '
-        'buttonKostenButton4
+        'buttonOrdnungsgeldEntfernen
         '
-        Me.buttonKostenButton4.BackColor = System.Drawing.Color.FromArgb(CType(CType(249, Byte), Integer), CType(CType(233, Byte), Integer), CType(CType(227, Byte), Integer))
-        Me.buttonKostenButton4.Enabled = False
-        Me.buttonKostenButton4.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.buttonKostenButton4.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.buttonKostenButton4.ForeColor = System.Drawing.Color.Black
-        Me.buttonKostenButton4.Image = CType(resources.GetObject("buttonKostenButton4.Image"), System.Drawing.Image)
-        Me.buttonKostenButton4.Location = New System.Drawing.Point(117, 55)
-        Me.buttonKostenButton4.Name = "buttonKostenButton4"
-        Me.buttonKostenButton4.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
-        Me.buttonKostenButton4.Size = New System.Drawing.Size(40, 27)
-        Me.buttonKostenButton4.TabIndex = 16
-        Me.ToolTipKosten2.SetToolTip(Me.buttonKostenButton4, "Das ausgewählte Ordnungsgeld entfernen")
-        Me.buttonKostenButton4.UseVisualStyleBackColor = False
+        Me.buttonOrdnungsgeldEntfernen.BackColor = System.Drawing.Color.FromArgb(CType(CType(249, Byte), Integer), CType(CType(233, Byte), Integer), CType(CType(227, Byte), Integer))
+        Me.buttonOrdnungsgeldEntfernen.Enabled = False
+        Me.buttonOrdnungsgeldEntfernen.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.buttonOrdnungsgeldEntfernen.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.buttonOrdnungsgeldEntfernen.ForeColor = System.Drawing.Color.Black
+        Me.buttonOrdnungsgeldEntfernen.Image = CType(resources.GetObject("buttonOrdnungsgeldEntfernen.Image"), System.Drawing.Image)
+        Me.buttonOrdnungsgeldEntfernen.Location = New System.Drawing.Point(117, 55)
+        Me.buttonOrdnungsgeldEntfernen.Name = "buttonOrdnungsgeldEntfernen"
+        Me.buttonOrdnungsgeldEntfernen.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
+        Me.buttonOrdnungsgeldEntfernen.Size = New System.Drawing.Size(40, 27)
+        Me.buttonOrdnungsgeldEntfernen.TabIndex = 16
+        Me.ToolTipKosten2.SetToolTip(Me.buttonOrdnungsgeldEntfernen, "Das ausgewählte Ordnungsgeld entfernen")
+        Me.buttonOrdnungsgeldEntfernen.UseVisualStyleBackColor = False
         '
         'buttonOrdnungsgeldBearbeiten
         '
@@ -1124,9 +1124,9 @@ Partial Class Seite7
         '
         'panelZusRechnungen
         '
-        Me.panelZusRechnungen.Controls.Add(Me.buttonKostenButton5)
+        Me.panelZusRechnungen.Controls.Add(Me.buttonZusRechnungNeu)
         Me.panelZusRechnungen.Controls.Add(Me.picZusRechnungen1)
-        Me.panelZusRechnungen.Controls.Add(Me.buttonKostenButton6)
+        Me.panelZusRechnungen.Controls.Add(Me.buttonZusRechnungEntfernen)
         Me.panelZusRechnungen.Controls.Add(Me.buttonZusRechnungBearbeiten)
         Me.panelZusRechnungen.Controls.Add(Me.picZusRechnungen2)
         Me.panelZusRechnungen.Controls.Add(Me.lblZusRechnungen)
@@ -1136,20 +1136,20 @@ Partial Class Seite7
         Me.panelZusRechnungen.Size = New System.Drawing.Size(263, 88)
         Me.panelZusRechnungen.TabIndex = 5
         '
-        'buttonKostenButton5
+        'buttonZusRechnungNeu
         '
-        Me.buttonKostenButton5.BackColor = System.Drawing.Color.FromArgb(CType(CType(234, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(223, Byte), Integer))
-        Me.buttonKostenButton5.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.buttonKostenButton5.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.buttonKostenButton5.ForeColor = System.Drawing.Color.Black
-        Me.buttonKostenButton5.Image = CType(resources.GetObject("buttonKostenButton5.Image"), System.Drawing.Image)
-        Me.buttonKostenButton5.Location = New System.Drawing.Point(71, 55)
-        Me.buttonKostenButton5.Name = "buttonKostenButton5"
-        Me.buttonKostenButton5.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
-        Me.buttonKostenButton5.Size = New System.Drawing.Size(40, 27)
-        Me.buttonKostenButton5.TabIndex = 19
-        Me.ToolTipKosten2.SetToolTip(Me.buttonKostenButton5, "Zusätzliche Kostenrechnung hinzufügen")
-        Me.buttonKostenButton5.UseVisualStyleBackColor = False
+        Me.buttonZusRechnungNeu.BackColor = System.Drawing.Color.FromArgb(CType(CType(234, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(223, Byte), Integer))
+        Me.buttonZusRechnungNeu.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.buttonZusRechnungNeu.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.buttonZusRechnungNeu.ForeColor = System.Drawing.Color.Black
+        Me.buttonZusRechnungNeu.Image = CType(resources.GetObject("buttonZusRechnungNeu.Image"), System.Drawing.Image)
+        Me.buttonZusRechnungNeu.Location = New System.Drawing.Point(71, 55)
+        Me.buttonZusRechnungNeu.Name = "buttonZusRechnungNeu"
+        Me.buttonZusRechnungNeu.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
+        Me.buttonZusRechnungNeu.Size = New System.Drawing.Size(40, 27)
+        Me.buttonZusRechnungNeu.TabIndex = 19
+        Me.ToolTipKosten2.SetToolTip(Me.buttonZusRechnungNeu, "Zusätzliche Kostenrechnung hinzufügen")
+        Me.buttonZusRechnungNeu.UseVisualStyleBackColor = False
         '
         'picZusRechnungen1
         '
@@ -1162,21 +1162,21 @@ Partial Class Seite7
         Me.ToolTipKosten.SetToolTip(Me.picZusRechnungen1, "Alle zusätzlich erstellten" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Kostenrechnungen wurden beglichen.")
         Me.picZusRechnungen1.Visible = False
         '
-        'buttonKostenButton6
+        'buttonZusRechnungEntfernen
         '
-        Me.buttonKostenButton6.BackColor = System.Drawing.Color.FromArgb(CType(CType(249, Byte), Integer), CType(CType(233, Byte), Integer), CType(CType(227, Byte), Integer))
-        Me.buttonKostenButton6.Enabled = False
-        Me.buttonKostenButton6.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.buttonKostenButton6.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.buttonKostenButton6.ForeColor = System.Drawing.Color.Black
-        Me.buttonKostenButton6.Image = CType(resources.GetObject("buttonKostenButton6.Image"), System.Drawing.Image)
-        Me.buttonKostenButton6.Location = New System.Drawing.Point(117, 55)
-        Me.buttonKostenButton6.Name = "buttonKostenButton6"
-        Me.buttonKostenButton6.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
-        Me.buttonKostenButton6.Size = New System.Drawing.Size(40, 27)
-        Me.buttonKostenButton6.TabIndex = 20
-        Me.ToolTipKosten2.SetToolTip(Me.buttonKostenButton6, "Die ausgewählte zusätzliche Kostenrechnung entfernen")
-        Me.buttonKostenButton6.UseVisualStyleBackColor = False
+        Me.buttonZusRechnungEntfernen.BackColor = System.Drawing.Color.FromArgb(CType(CType(249, Byte), Integer), CType(CType(233, Byte), Integer), CType(CType(227, Byte), Integer))
+        Me.buttonZusRechnungEntfernen.Enabled = False
+        Me.buttonZusRechnungEntfernen.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.buttonZusRechnungEntfernen.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.buttonZusRechnungEntfernen.ForeColor = System.Drawing.Color.Black
+        Me.buttonZusRechnungEntfernen.Image = CType(resources.GetObject("buttonZusRechnungEntfernen.Image"), System.Drawing.Image)
+        Me.buttonZusRechnungEntfernen.Location = New System.Drawing.Point(117, 55)
+        Me.buttonZusRechnungEntfernen.Name = "buttonZusRechnungEntfernen"
+        Me.buttonZusRechnungEntfernen.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
+        Me.buttonZusRechnungEntfernen.Size = New System.Drawing.Size(40, 27)
+        Me.buttonZusRechnungEntfernen.TabIndex = 20
+        Me.ToolTipKosten2.SetToolTip(Me.buttonZusRechnungEntfernen, "Die ausgewählte zusätzliche Kostenrechnung entfernen")
+        Me.buttonZusRechnungEntfernen.UseVisualStyleBackColor = False
         '
         'buttonZusRechnungBearbeiten
         '
@@ -1381,12 +1381,12 @@ Partial Class Seite7
     Friend WithEvents picZusRechnungen2 As System.Windows.Forms.PictureBox
     Friend WithEvents ToolTipKosten2 As System.Windows.Forms.ToolTip
     Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
-    Friend WithEvents buttonKostenButton1 As System.Windows.Forms.Button
-    Friend WithEvents buttonKostenButton2 As System.Windows.Forms.Button
-    Friend WithEvents buttonKostenButton3 As System.Windows.Forms.Button
-    Friend WithEvents buttonKostenButton4 As System.Windows.Forms.Button
-    Friend WithEvents buttonKostenButton5 As System.Windows.Forms.Button
-    Friend WithEvents buttonKostenButton6 As System.Windows.Forms.Button
+    Friend WithEvents buttonZahlungNeu As System.Windows.Forms.Button
+    Friend WithEvents buttonZahlungEntfernen As System.Windows.Forms.Button
+    Friend WithEvents buttonOrdnungsgeldNeu As System.Windows.Forms.Button
+    Friend WithEvents buttonOrdnungsgeldEntfernen As System.Windows.Forms.Button
+    Friend WithEvents buttonZusRechnungNeu As System.Windows.Forms.Button
+    Friend WithEvents buttonZusRechnungEntfernen As System.Windows.Forms.Button
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
     Friend WithEvents Panel3 As System.Windows.Forms.Panel

@@ -115,37 +115,37 @@ Partial Public Class Seite7
     ''' Eine neue Zahlung ist zunächst ein Vorschuss von p1 an die Schiedsperson auf die
     ''' Haupt-Kostenrechnung.
     ''' </summary>
-    Private Sub Zahlung_Click(ByVal sender As Object, ByVal e As EventArgs) Handles buttonKostenButton1.Click, buttonKostenButton2.Click, buttonZahlungBearbeiten.Click
+    Private Sub Zahlung_Click(ByVal sender As Object, ByVal e As EventArgs) Handles buttonZahlungNeu.Click, buttonZahlungEntfernen.Click, buttonZahlungBearbeiten.Click
         Dim Zahlung As New CuFASDokumentVerfahrenFinanzenZahlung
         Zahlung.IDZahlung = NeueID(IDBereich.Zahlungen, CuFASVerfahren)
         Zahlung.Datum = Date.Today
         Zahlung.ZahlerID = "p1"
         Zahlung.EmpfaengerID = "p0"
         Zahlung.RechnungID = "r0"
-        Eintrag_Click(sender, buttonKostenButton1, buttonKostenButton2, CuFASVerfahren.Verfahren.Finanzen.Zahlung, comboZahlungen, ZahlungListe, Zahlung, ZahlungBearbeiten)
+        Eintrag_Click(sender, buttonZahlungNeu, buttonZahlungEntfernen, CuFASVerfahren.Verfahren.Finanzen.Zahlung, comboZahlungen, ZahlungListe, Zahlung, ZahlungBearbeiten)
     End Sub
 
     ''' <summary>
     ''' Ein neues Ordnungsgeld richtet sich zunächst gegen p2 zum Termin des Protokolls.
     ''' </summary>
-    Private Sub Ordnungsgeld_Click(ByVal sender As Object, ByVal e As EventArgs) Handles buttonKostenButton3.Click, buttonKostenButton4.Click, buttonOrdnungsgeldBearbeiten.Click
+    Private Sub Ordnungsgeld_Click(ByVal sender As Object, ByVal e As EventArgs) Handles buttonOrdnungsgeldNeu.Click, buttonOrdnungsgeldEntfernen.Click, buttonOrdnungsgeldBearbeiten.Click
         Dim Ordnungsgeld As New CuFASDokumentVerfahrenFinanzenOrdnungsgeld
         Ordnungsgeld.IDOrdnungsgeld = NeueID(IDBereich.RechnungenOG, CuFASVerfahren)
         Ordnungsgeld.Datum = Date.Today
         Ordnungsgeld.SchuldnerID = "p2"
         Ordnungsgeld.TerminID = CuFASVerfahren.Verfahren.Protokoll.TerminID
-        Eintrag_Click(sender, buttonKostenButton3, buttonKostenButton4, CuFASVerfahren.Verfahren.Finanzen.Ordnungsgeld, comboOrdnungsgelder, OrdnungsgeldListe, Ordnungsgeld, OrdnungsgeldBearbeiten)
+        Eintrag_Click(sender, buttonOrdnungsgeldNeu, buttonOrdnungsgeldEntfernen, CuFASVerfahren.Verfahren.Finanzen.Ordnungsgeld, comboOrdnungsgelder, OrdnungsgeldListe, Ordnungsgeld, OrdnungsgeldBearbeiten)
     End Sub
 
     ''' <summary>
     ''' Eine neue zusätzliche Kostenrechnung geht zunächst an p1.
     ''' </summary>
-    Private Sub Rechnung_Click(ByVal sender As Object, ByVal e As EventArgs) Handles buttonKostenButton5.Click, buttonKostenButton6.Click, buttonZusRechnungBearbeiten.Click
+    Private Sub Rechnung_Click(ByVal sender As Object, ByVal e As EventArgs) Handles buttonZusRechnungNeu.Click, buttonZusRechnungEntfernen.Click, buttonZusRechnungBearbeiten.Click
         Dim Rechnung As New CuFASDokumentVerfahrenFinanzenRechnung
         Rechnung.IDRechnung = NeueID(IDBereich.RechnungenOG, CuFASVerfahren)
         Rechnung.Datum = Date.Today
         Rechnung.SchuldnerID = "p1"
-        Eintrag_Click(sender, buttonKostenButton5, buttonKostenButton6, CuFASVerfahren.Verfahren.Finanzen.Rechnung, comboZusRechnungen, RechnungListe, Rechnung, RechnungBearbeiten)
+        Eintrag_Click(sender, buttonZusRechnungNeu, buttonZusRechnungEntfernen, CuFASVerfahren.Verfahren.Finanzen.Rechnung, comboZusRechnungen, RechnungListe, Rechnung, RechnungBearbeiten)
     End Sub
 
 #End Region
@@ -199,12 +199,12 @@ Partial Public Class Seite7
                     picOrdnungsgelder2.Visible = True
                 End If
                 buttonOrdnungsgeldBearbeiten.Enabled = True
-                buttonKostenButton4.Enabled = True
+                buttonOrdnungsgeldEntfernen.Enabled = True
             Else
                 picOrdnungsgelder1.Visible = False
                 picOrdnungsgelder2.Visible = False
                 buttonOrdnungsgeldBearbeiten.Enabled = False
-                buttonKostenButton4.Enabled = False
+                buttonOrdnungsgeldEntfernen.Enabled = False
             End If
         End If
         ' The tooltip is set after the selection so that it shows the selected entry's text.
@@ -342,12 +342,12 @@ Partial Public Class Seite7
                 picZusRechnungen2.Visible = True
             End If
             buttonZusRechnungBearbeiten.Enabled = True
-            buttonKostenButton6.Enabled = True
+            buttonZusRechnungEntfernen.Enabled = True
         Else
             picZusRechnungen1.Visible = False
             picZusRechnungen2.Visible = False
             buttonZusRechnungBearbeiten.Enabled = False
-            buttonKostenButton6.Enabled = False
+            buttonZusRechnungEntfernen.Enabled = False
         End If
         ToolTipKosten2.SetToolTip(comboZusRechnungen, comboZusRechnungen.Text)
     End Sub
@@ -376,7 +376,7 @@ Partial Public Class Seite7
         ' Wie bei den Ordnungsgeldern ist der letzte Eintrag gewählt.
         If comboZahlungen.Items.Count > 0 Then comboZahlungen.SelectedIndex = comboZahlungen.Items.Count - 1
         buttonZahlungBearbeiten.Enabled = (comboZahlungen.Items.Count > 0)
-        buttonKostenButton2.Enabled = (comboZahlungen.Items.Count > 0)
+        buttonZahlungEntfernen.Enabled = (comboZahlungen.Items.Count > 0)
         ToolTipKosten2.SetToolTip(comboZahlungen, comboZahlungen.Text)
     End Sub
 

@@ -105,7 +105,7 @@ Public Class KostenTests
                                             Dialog.comboTyp.SelectedIndex = Typ
                                             Dialog.txtKassenbuch.Text = "K7"
                                         End Sub)
-            Seite.buttonKostenButton1.PerformClick()
+            Seite.buttonZahlungNeu.PerformClick()
             Assert.Equal({"z0"}, CuFASVerfahren.Verfahren.Finanzen.Zahlung.Select(Function(z) z.IDZahlung))
             Assert.Equal("80,00", Seite.txtVorschussAntrag.Text)
             Assert.True(Seite.buttonZahlungBearbeiten.Enabled)
@@ -129,9 +129,9 @@ Public Class KostenTests
         Assert.Equal(1, Seite.comboZahlungen.Items.Count)
         Assert.Equal("50,00", Seite.txtZahlungAntrag.Text)
 
-        Seite.buttonKostenButton2.PerformClick()
+        Seite.buttonZahlungEntfernen.PerformClick()
         Assert.Empty(CuFASVerfahren.Verfahren.Finanzen.Zahlung)
-        Assert.Equal({0, False}, {Seite.comboZahlungen.Items.Count, Seite.buttonKostenButton2.Enabled})
+        Assert.Equal({0, False}, {Seite.comboZahlungen.Items.Count, Seite.buttonZahlungEntfernen.Enabled})
     End Sub
 
     <Fact>
@@ -144,7 +144,7 @@ Public Class KostenTests
                                             CType(F, OrdnungsgeldBearbeiten).txtBetrag.Text = "25,00"
                                             CType(F, OrdnungsgeldBearbeiten).checkAufgehoben.Checked = Aufgehoben
                                         End Sub)
-            Seite.buttonKostenButton3.PerformClick()
+            Seite.buttonOrdnungsgeldNeu.PerformClick()
             Assert.Equal({"r1"}, Seite.OrdnungsgeldListe.Select(Function(o) o.IDOrdnungsgeld))
             Assert.True(Seite.picOrdnungsgelder2.Visible)
             Assert.Equal("Gegen Frau Musterfrau wurde wegen Nichterscheinens ein Ordnungsgeld in Höhe von 25,00 EUR festgesetzt.", CuFASVerfahren.Verfahren.Protokoll.Vermerk2.Value)
@@ -154,7 +154,7 @@ Public Class KostenTests
             Assert.True(CuFASVerfahren.Verfahren.Finanzen.Ordnungsgeld(0).Aufgehoben)
             Assert.Equal("", CuFASVerfahren.Verfahren.Protokoll.Vermerk2.Value)
         End Using
-        Seite.buttonKostenButton4.PerformClick()
+        Seite.buttonOrdnungsgeldEntfernen.PerformClick()
         Assert.Empty(CuFASVerfahren.Verfahren.Finanzen.Ordnungsgeld)
         Assert.False(Seite.buttonOrdnungsgeldBearbeiten.Enabled)
     End Sub
@@ -167,7 +167,7 @@ Public Class KostenTests
                                             CType(F, RechnungBearbeiten).txtSeiten.Text = "2"
                                             CType(F, RechnungBearbeiten).txtPorto.Text = Porto
                                         End Sub)
-            Seite.buttonKostenButton5.PerformClick()
+            Seite.buttonZusRechnungNeu.PerformClick()
             Assert.Equal(5.0F, Seite.RechnungListe.Single().Tag)
             Assert.True(Seite.picZusRechnungen2.Visible)
 
@@ -177,7 +177,7 @@ Public Class KostenTests
         End Using
         Assert.Equal("r1", Seite.RechnungListe(0).IDRechnung)
         Assert.Equal("20,00", Seite.txtKostenGesamt.Text)
-        Seite.buttonKostenButton6.PerformClick()
+        Seite.buttonZusRechnungEntfernen.PerformClick()
         Assert.Equal({"r0"}, CuFASVerfahren.Verfahren.Finanzen.Rechnung.Select(Function(r) r.IDRechnung))
         Assert.Equal(0, Seite.comboZusRechnungen.Items.Count)
     End Sub
