@@ -25,7 +25,7 @@ Partial Module AllgemeineFunktionen
         Dim strNamen As String()
         Dim strBenutzerPerson As String = ""
         Dim strGegenPerson As String = ""
-        Dim strProtokolldatei As String = ""
+        Dim strFehlermeldung As String = ""
 
         Try
             ' The 1.x files were written in the Windows code page 1252, the ANSI code page of the
@@ -43,7 +43,7 @@ Partial Module AllgemeineFunktionen
 
         Catch
             blnImportOK = False
-            strProtokolldatei = "Beim Einlesen der von Ihnen ausgewählten Datei »" & Path.GetFileName(Datei) & "« ist ein unbekannter Fehler aufgetreten." & vbNewLine & vbNewLine & "(Fehlercode: B1)"
+            strFehlermeldung = "Beim Einlesen der von Ihnen ausgewählten Datei »" & Path.GetFileName(Datei) & "« ist ein unbekannter Fehler aufgetreten." & vbNewLine & vbNewLine & "(Fehlercode: B1)"
 
         End Try
 
@@ -52,13 +52,13 @@ Partial Module AllgemeineFunktionen
         ' the array, entry 0 was already read and the B1 text stays.
         If Not lesStrZeile(0) = "CuFAS-NRW-Datei" Then
             blnImportOK = False
-            strProtokolldatei = "Beim Einlesen der von Ihnen ausgewählten Datei »" & Path.GetFileName(Datei) & "« ist ein unbekannter Fehler aufgetreten." & vbNewLine & vbNewLine & "(Fehlercode: B2)"
+            strFehlermeldung = "Beim Einlesen der von Ihnen ausgewählten Datei »" & Path.GetFileName(Datei) & "« ist ein unbekannter Fehler aufgetreten." & vbNewLine & vbNewLine & "(Fehlercode: B2)"
         End If
 
         If blnImportOK Then
-            Dim strCuFAS2Verfahren As New CuFASDokument
+            Dim NeuesDokument As New CuFASDokument
 
-            With strCuFAS2Verfahren
+            With NeuesDokument
                 ' Marks the document as converted, using the running version and the time of
                 ' conversion in dd.MM.yyyy HH:mm:ss form.
                 .Erstellt = "CuFAS " & My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & " (konvertiert)/ " & Format(Date.Now, "dd.MM.yyyy HH:mm:ss")
@@ -83,7 +83,7 @@ Partial Module AllgemeineFunktionen
                 ' Entry 3 is compared with the number 1: "1" gives Zivilrecht and any other number
                 ' gives Strafrecht. Empty or non-numeric text cannot be converted, so it throws
                 ' and ends as code B3.
-                With strCuFAS2Verfahren
+                With NeuesDokument
                     'Schiedsmann
                     If Trim(lesStrZeile(3)) = 1 Then .Verfahren.Rechtsform = CuFASDokumentVerfahrenRechtsform.Zivilrecht Else .Verfahren.Rechtsform = CuFASDokumentVerfahrenRechtsform.Strafrecht
                     .Verfahren.Geschaeftsnummer = Trim(lesStrZeile(187))
@@ -167,7 +167,7 @@ Partial Module AllgemeineFunktionen
                     ' for the first person. Entries 200 and 212 are not read.
                     If Trim(lesStrZeile(202)) = "1" Then
                         .Verfahren.Antragspartei.Add(New CuFASDokumentVerfahrenPerson)
-                        .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).IDPerson = NeueID(IDBereich.Personen, strCuFAS2Verfahren)
+                        .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).IDPerson = NeueID(IDBereich.Personen, NeuesDokument)
                         .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).Typ = PersonTyp.Hauptperson
                         If Trim(lesStrZeile(203)) = "Frau" Then .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).Anrede = PersonAnrede.Frau Else .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).Anrede = PersonAnrede.Herr
                         .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).Vorname = Trim(lesStrZeile(204))
@@ -190,7 +190,7 @@ Partial Module AllgemeineFunktionen
                         ' legitimation. Here Anrede is Frau for "1", whereas the main persons use
                         ' the text "Frau".
                         .Verfahren.Antragspartei.Add(New CuFASDokumentVerfahrenPerson)
-                        .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).IDPerson = NeueID(IDBereich.Personen, strCuFAS2Verfahren)
+                        .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).IDPerson = NeueID(IDBereich.Personen, NeuesDokument)
                         .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).Typ = PersonTyp.GesetzlicherVertreter
                         .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).Bevollmaechtigt = True
                         If Trim(lesStrZeile(45)) = "1" Then .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).Anrede = PersonAnrede.Frau Else .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).Anrede = PersonAnrede.Herr
@@ -216,7 +216,7 @@ Partial Module AllgemeineFunktionen
                         ' shifted to entries 52 to 58. Witness, expert and interpreter follow at
                         ' 59–65, 66–72 and 73–79. The opponent side repeats the pattern at 80–114.
                         .Verfahren.Antragspartei.Add(New CuFASDokumentVerfahrenPerson)
-                        .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).IDPerson = NeueID(IDBereich.Personen, strCuFAS2Verfahren)
+                        .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).IDPerson = NeueID(IDBereich.Personen, NeuesDokument)
                         .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).Typ = PersonTyp.Anwalt
                         If Trim(lesStrZeile(52)) = "1" Then .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).Anrede = PersonAnrede.Frau Else .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).Anrede = PersonAnrede.Herr
                         .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).Vorname = Trim(lesStrZeile(53))
@@ -231,7 +231,7 @@ Partial Module AllgemeineFunktionen
                     'Zeugen Antragspartei
                     If Not (Trim(lesStrZeile(60)) = "" And Trim(lesStrZeile(61)) = "" And Trim(lesStrZeile(64)) = "") Then
                         .Verfahren.Antragspartei.Add(New CuFASDokumentVerfahrenPerson)
-                        .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).IDPerson = NeueID(IDBereich.Personen, strCuFAS2Verfahren)
+                        .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).IDPerson = NeueID(IDBereich.Personen, NeuesDokument)
                         .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).Typ = PersonTyp.Zeuge
                         If Trim(lesStrZeile(59)) = "1" Then .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).Anrede = PersonAnrede.Frau Else .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).Anrede = PersonAnrede.Herr
                         .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).Vorname = Trim(lesStrZeile(60))
@@ -245,7 +245,7 @@ Partial Module AllgemeineFunktionen
                     'Sachverständige Antragspartei
                     If Not (Trim(lesStrZeile(67)) = "" And Trim(lesStrZeile(68)) = "" And Trim(lesStrZeile(71)) = "") Then
                         .Verfahren.Antragspartei.Add(New CuFASDokumentVerfahrenPerson)
-                        .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).IDPerson = NeueID(IDBereich.Personen, strCuFAS2Verfahren)
+                        .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).IDPerson = NeueID(IDBereich.Personen, NeuesDokument)
                         .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).Typ = PersonTyp.Sachverstaendiger
                         If Trim(lesStrZeile(66)) = "1" Then .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).Anrede = PersonAnrede.Frau Else .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).Anrede = PersonAnrede.Herr
                         .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).Vorname = Trim(lesStrZeile(67))
@@ -259,7 +259,7 @@ Partial Module AllgemeineFunktionen
                     'Dolmetscher Antragspartei
                     If Not (Trim(lesStrZeile(74)) = "" And Trim(lesStrZeile(75)) = "" And Trim(lesStrZeile(78)) = "") Then
                         .Verfahren.Antragspartei.Add(New CuFASDokumentVerfahrenPerson)
-                        .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).IDPerson = NeueID(IDBereich.Personen, strCuFAS2Verfahren)
+                        .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).IDPerson = NeueID(IDBereich.Personen, NeuesDokument)
                         .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).Typ = PersonTyp.Dolmetscher
                         If Trim(lesStrZeile(73)) = "1" Then .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).Anrede = PersonAnrede.Frau Else .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).Anrede = PersonAnrede.Herr
                         .Verfahren.Antragspartei(.Verfahren.Antragspartei.Count - 1).Vorname = Trim(lesStrZeile(74))
@@ -288,7 +288,7 @@ Partial Module AllgemeineFunktionen
                     If Trim(lesStrZeile(227)) = "1" Then
 
                         .Verfahren.Gegenpartei.Add(New CuFASDokumentVerfahrenPerson)
-                        .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).IDPerson = NeueID(IDBereich.Personen, strCuFAS2Verfahren)
+                        .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).IDPerson = NeueID(IDBereich.Personen, NeuesDokument)
                         .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).Typ = PersonTyp.Hauptperson
                         If Trim(lesStrZeile(228)) = "Frau" Then .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).Anrede = PersonAnrede.Frau Else .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).Anrede = PersonAnrede.Herr
                         .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).Vorname = Trim(lesStrZeile(229))
@@ -305,7 +305,7 @@ Partial Module AllgemeineFunktionen
                     'Gesetzlicher Vertreter Antraggegner
                     If Not (Trim(lesStrZeile(81)) = "" And Trim(lesStrZeile(82)) = "" And Trim(lesStrZeile(85)) = "") Then
                         .Verfahren.Gegenpartei.Add(New CuFASDokumentVerfahrenPerson)
-                        .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).IDPerson = NeueID(IDBereich.Personen, strCuFAS2Verfahren)
+                        .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).IDPerson = NeueID(IDBereich.Personen, NeuesDokument)
                         .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).Typ = PersonTyp.GesetzlicherVertreter
                         .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).Bevollmaechtigt = True
                         If Trim(lesStrZeile(80)) = "1" Then .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).Anrede = PersonAnrede.Frau Else .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).Anrede = PersonAnrede.Herr
@@ -327,7 +327,7 @@ Partial Module AllgemeineFunktionen
                     'Anwalt Antraggegner
                     If Not (Trim(lesStrZeile(88)) = "" And Trim(lesStrZeile(89)) = "" And Trim(lesStrZeile(92)) = "") Then
                         .Verfahren.Gegenpartei.Add(New CuFASDokumentVerfahrenPerson)
-                        .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).IDPerson = NeueID(IDBereich.Personen, strCuFAS2Verfahren)
+                        .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).IDPerson = NeueID(IDBereich.Personen, NeuesDokument)
                         .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).Typ = PersonTyp.Anwalt
                         If Trim(lesStrZeile(87)) = "1" Then .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).Anrede = PersonAnrede.Frau Else .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).Anrede = PersonAnrede.Herr
                         .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).Vorname = Trim(lesStrZeile(88))
@@ -341,7 +341,7 @@ Partial Module AllgemeineFunktionen
                     'Zeugen Antraggegner
                     If Not (Trim(lesStrZeile(95)) = "" And Trim(lesStrZeile(96)) = "" And Trim(lesStrZeile(99)) = "") Then
                         .Verfahren.Gegenpartei.Add(New CuFASDokumentVerfahrenPerson)
-                        .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).IDPerson = NeueID(IDBereich.Personen, strCuFAS2Verfahren)
+                        .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).IDPerson = NeueID(IDBereich.Personen, NeuesDokument)
                         .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).Typ = PersonTyp.Zeuge
                         If Trim(lesStrZeile(94)) = "1" Then .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).Anrede = PersonAnrede.Frau Else .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).Anrede = PersonAnrede.Herr
                         .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).Vorname = Trim(lesStrZeile(95))
@@ -355,7 +355,7 @@ Partial Module AllgemeineFunktionen
                     'Sachverständige Antraggegner
                     If Not (Trim(lesStrZeile(102)) = "" And Trim(lesStrZeile(103)) = "" And Trim(lesStrZeile(106)) = "") Then
                         .Verfahren.Gegenpartei.Add(New CuFASDokumentVerfahrenPerson)
-                        .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).IDPerson = NeueID(IDBereich.Personen, strCuFAS2Verfahren)
+                        .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).IDPerson = NeueID(IDBereich.Personen, NeuesDokument)
                         .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).Typ = PersonTyp.Sachverstaendiger
                         If Trim(lesStrZeile(101)) = "1" Then .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).Anrede = PersonAnrede.Frau Else .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).Anrede = PersonAnrede.Herr
                         .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).Vorname = Trim(lesStrZeile(102))
@@ -369,7 +369,7 @@ Partial Module AllgemeineFunktionen
                     'Dolmetscher Antraggegner
                     If Not (Trim(lesStrZeile(109)) = "" And Trim(lesStrZeile(110)) = "" And Trim(lesStrZeile(113)) = "") Then
                         .Verfahren.Gegenpartei.Add(New CuFASDokumentVerfahrenPerson)
-                        .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).IDPerson = NeueID(IDBereich.Personen, strCuFAS2Verfahren)
+                        .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).IDPerson = NeueID(IDBereich.Personen, NeuesDokument)
                         .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).Typ = PersonTyp.Dolmetscher
                         If Trim(lesStrZeile(108)) = "1" Then .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).Anrede = PersonAnrede.Frau Else .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).Anrede = PersonAnrede.Herr
                         .Verfahren.Gegenpartei(.Verfahren.Gegenpartei.Count - 1).Vorname = Trim(lesStrZeile(109))
@@ -648,7 +648,7 @@ Partial Module AllgemeineFunktionen
                     'Evtl. weiterer Vorschussbetrag
                     If Not (Trim(lesStrZeile(215)) = "0" Or Trim(lesStrZeile(215)) = "") Then
                         .Verfahren.Finanzen.Zahlung.Add(New CuFASDokumentVerfahrenFinanzenZahlung)
-                        .Verfahren.Finanzen.Zahlung(.Verfahren.Finanzen.Zahlung.Count - 1).IDZahlung = NeueID(IDBereich.Zahlungen, strCuFAS2Verfahren)
+                        .Verfahren.Finanzen.Zahlung(.Verfahren.Finanzen.Zahlung.Count - 1).IDZahlung = NeueID(IDBereich.Zahlungen, NeuesDokument)
                         .Verfahren.Finanzen.Zahlung(.Verfahren.Finanzen.Zahlung.Count - 1).RechnungID = "r0"
                         .Verfahren.Finanzen.Zahlung(.Verfahren.Finanzen.Zahlung.Count - 1).ZahlungTyp = CuFASDokumentVerfahrenFinanzenZahlungZahlungTyp.Vorschuss
                         .Verfahren.Finanzen.Zahlung(.Verfahren.Finanzen.Zahlung.Count - 1).Value = WandleBetragZurueck(Trim(lesStrZeile(215)))
@@ -667,7 +667,7 @@ Partial Module AllgemeineFunktionen
                             ' gets at most one fine. Here an empty entry and "0" both mean no
                             ' fine. The debtor is always p2.
                             .Verfahren.Finanzen.Ordnungsgeld.Add(New CuFASDokumentVerfahrenFinanzenOrdnungsgeld)
-                            .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).IDOrdnungsgeld = NeueID(IDBereich.RechnungenOG, strCuFAS2Verfahren)
+                            .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).IDOrdnungsgeld = NeueID(IDBereich.RechnungenOG, NeuesDokument)
                             .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).SchuldnerID = "p2"
                             .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).TerminID = "t0"
                             .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).Value = WandleBetragZurueck(Trim(lesStrZeile(30)))
@@ -682,7 +682,7 @@ Partial Module AllgemeineFunktionen
                             End If
                         ElseIf Not (Trim(lesStrZeile(32)) = "0" Or Trim(lesStrZeile(32)) = "") Then
                             .Verfahren.Finanzen.Ordnungsgeld.Add(New CuFASDokumentVerfahrenFinanzenOrdnungsgeld)
-                            .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).IDOrdnungsgeld = NeueID(IDBereich.RechnungenOG, strCuFAS2Verfahren)
+                            .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).IDOrdnungsgeld = NeueID(IDBereich.RechnungenOG, NeuesDokument)
                             .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).SchuldnerID = "p2"
                             .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).TerminID = "t0"
                             .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).Value = WandleBetragZurueck(Trim(lesStrZeile(32)))
@@ -699,7 +699,7 @@ Partial Module AllgemeineFunktionen
                         If .Verfahren.Termine.Count > 1 Then
                             If Not (Trim(lesStrZeile(31)) = "0" Or Trim(lesStrZeile(31)) = "") Then
                                 .Verfahren.Finanzen.Ordnungsgeld.Add(New CuFASDokumentVerfahrenFinanzenOrdnungsgeld)
-                                .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).IDOrdnungsgeld = NeueID(IDBereich.RechnungenOG, strCuFAS2Verfahren)
+                                .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).IDOrdnungsgeld = NeueID(IDBereich.RechnungenOG, NeuesDokument)
                                 .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).SchuldnerID = "p2"
                                 .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).TerminID = "t1"
                                 .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).Value = WandleBetragZurueck(Trim(lesStrZeile(31)))
@@ -711,7 +711,7 @@ Partial Module AllgemeineFunktionen
                                 End If
                             ElseIf Not (Trim(lesStrZeile(33)) = "0" Or Trim(lesStrZeile(33)) = "") Then
                                 .Verfahren.Finanzen.Ordnungsgeld.Add(New CuFASDokumentVerfahrenFinanzenOrdnungsgeld)
-                                .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).IDOrdnungsgeld = NeueID(IDBereich.RechnungenOG, strCuFAS2Verfahren)
+                                .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).IDOrdnungsgeld = NeueID(IDBereich.RechnungenOG, NeuesDokument)
                                 .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).SchuldnerID = "p2"
                                 .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).TerminID = "t1"
                                 .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).Value = WandleBetragZurueck(Trim(lesStrZeile(33)))
@@ -735,7 +735,7 @@ Partial Module AllgemeineFunktionen
                         ' is read.
                         For i = 1 To CInt(Trim(lesStrZeile(131)))
                             .Formulardruck.Antrag.Add(New CuFASDokumentFormulardruckAntrag)
-                            .Formulardruck.Antrag(.Formulardruck.Antrag.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Antrag(.Formulardruck.Antrag.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             .Formulardruck.Antrag(.Formulardruck.Antrag.Count - 1).Abschrift = False
                             .Formulardruck.Antrag(.Formulardruck.Antrag.Count - 1).DatumUhrzeitDruck = .Verfahren.Antrag.Datum
                             .Formulardruck.Antrag(.Formulardruck.Antrag.Count - 1).inKostenrechnung = True
@@ -745,7 +745,7 @@ Partial Module AllgemeineFunktionen
                     ElseIf Not Trim(lesStrZeile(132)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(132)))
                             .Formulardruck.Antrag.Add(New CuFASDokumentFormulardruckAntrag)
-                            .Formulardruck.Antrag(.Formulardruck.Antrag.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Antrag(.Formulardruck.Antrag.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             .Formulardruck.Antrag(.Formulardruck.Antrag.Count - 1).Abschrift = False
                             .Formulardruck.Antrag(.Formulardruck.Antrag.Count - 1).DatumUhrzeitDruck = .Verfahren.Antrag.Datum
                             .Formulardruck.Antrag(.Formulardruck.Antrag.Count - 1).inKostenrechnung = True
@@ -758,7 +758,7 @@ Partial Module AllgemeineFunktionen
                     If Not Trim(lesStrZeile(133)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(133)))
                             .Formulardruck.Ladung.Add(New CuFASDokumentFormulardruckLadung)
-                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             ' The remembered legal representative takes precedence; p1 is used
                             ' only when none was remembered. Of entries 133, 137 and 141, only the
                             ' first non-zero count is imported. They give 1, 2 and 3 pages, and
@@ -774,7 +774,7 @@ Partial Module AllgemeineFunktionen
                     ElseIf Not Trim(lesStrZeile(137)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(137)))
                             .Formulardruck.Ladung.Add(New CuFASDokumentFormulardruckLadung)
-                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             If strBenutzerPerson = "" Then .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).AdressatID = "p1" Else .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).AdressatID = strBenutzerPerson
                             .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).DatumUhrzeitDruck = .Verfahren.Antrag.Datum
                             .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).inKostenrechnung = True
@@ -786,7 +786,7 @@ Partial Module AllgemeineFunktionen
                     ElseIf Not Trim(lesStrZeile(141)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(141)))
                             .Formulardruck.Ladung.Add(New CuFASDokumentFormulardruckLadung)
-                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             If strBenutzerPerson = "" Then .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).AdressatID = "p1" Else .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).AdressatID = strBenutzerPerson
                             .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).DatumUhrzeitDruck = .Verfahren.Antrag.Datum
                             .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).inKostenrechnung = True
@@ -800,7 +800,7 @@ Partial Module AllgemeineFunktionen
                     If Not Trim(lesStrZeile(134)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(134)))
                             .Formulardruck.Ladung.Add(New CuFASDokumentFormulardruckLadung)
-                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             ' FindTyp is set directly before each search that uses
                             ' SuchePersonenTyp, and every block repeats that pairing; keep the two
                             ' lines together. FindLast returns the last main person of the side.
@@ -818,7 +818,7 @@ Partial Module AllgemeineFunktionen
                     ElseIf Not Trim(lesStrZeile(138)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(138)))
                             .Formulardruck.Ladung.Add(New CuFASDokumentFormulardruckLadung)
-                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             Praedikate.FindTyp = PersonTyp.Hauptperson
                             .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).AdressatID = .Verfahren.Antragspartei.FindLast(AddressOf Praedikate.SuchePersonenTyp).IDPerson
                             .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).DatumUhrzeitDruck = .Verfahren.Antrag.Datum
@@ -831,7 +831,7 @@ Partial Module AllgemeineFunktionen
                     ElseIf Not Trim(lesStrZeile(142)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(142)))
                             .Formulardruck.Ladung.Add(New CuFASDokumentFormulardruckLadung)
-                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             Praedikate.FindTyp = PersonTyp.Hauptperson
                             .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).AdressatID = .Verfahren.Antragspartei.FindLast(AddressOf Praedikate.SuchePersonenTyp).IDPerson
                             .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).DatumUhrzeitDruck = .Verfahren.Antrag.Datum
@@ -846,7 +846,7 @@ Partial Module AllgemeineFunktionen
                     If Not Trim(lesStrZeile(145)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(145)))
                             .Formulardruck.Ladung.Add(New CuFASDokumentFormulardruckLadung)
-                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             Praedikate.FindTyp = PersonTyp.Zeuge
                             ' Find returns the first person of the requested type on this side. If
                             ' no such person was imported, the result is Nothing and reading
@@ -865,7 +865,7 @@ Partial Module AllgemeineFunktionen
                     If Not Trim(lesStrZeile(146)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(146)))
                             .Formulardruck.Ladung.Add(New CuFASDokumentFormulardruckLadung)
-                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             Praedikate.FindTyp = PersonTyp.Sachverstaendiger
                             .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).AdressatID = .Verfahren.Antragspartei.Find(AddressOf Praedikate.SuchePersonenTyp).IDPerson
                             .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).DatumUhrzeitDruck = .Verfahren.Antrag.Datum
@@ -879,7 +879,7 @@ Partial Module AllgemeineFunktionen
                     If Not Trim(lesStrZeile(147)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(147)))
                             .Formulardruck.Ladung.Add(New CuFASDokumentFormulardruckLadung)
-                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             Praedikate.FindTyp = PersonTyp.Dolmetscher
                             .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).AdressatID = .Verfahren.Antragspartei.Find(AddressOf Praedikate.SuchePersonenTyp).IDPerson
                             .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).DatumUhrzeitDruck = .Verfahren.Antrag.Datum
@@ -895,7 +895,7 @@ Partial Module AllgemeineFunktionen
                     If Not Trim(lesStrZeile(135)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(135)))
                             .Formulardruck.Ladung.Add(New CuFASDokumentFormulardruckLadung)
-                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             ' The remembered legal representative takes precedence; p2 is used
                             ' only when none was remembered. Of entries 135, 139 and 143, only the
                             ' first non-zero count is imported.
@@ -910,7 +910,7 @@ Partial Module AllgemeineFunktionen
                     ElseIf Not Trim(lesStrZeile(139)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(139)))
                             .Formulardruck.Ladung.Add(New CuFASDokumentFormulardruckLadung)
-                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             If strGegenPerson = "" Then .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).AdressatID = "p2" Else .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).AdressatID = strGegenPerson
                             .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).DatumUhrzeitDruck = .Verfahren.Antrag.Datum
                             .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).inKostenrechnung = True
@@ -922,7 +922,7 @@ Partial Module AllgemeineFunktionen
                     ElseIf Not Trim(lesStrZeile(143)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(143)))
                             .Formulardruck.Ladung.Add(New CuFASDokumentFormulardruckLadung)
-                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             If strGegenPerson = "" Then .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).AdressatID = "p2" Else .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).AdressatID = strGegenPerson
                             .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).DatumUhrzeitDruck = .Verfahren.Antrag.Datum
                             .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).inKostenrechnung = True
@@ -936,7 +936,7 @@ Partial Module AllgemeineFunktionen
                     If Not Trim(lesStrZeile(136)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(136)))
                             .Formulardruck.Ladung.Add(New CuFASDokumentFormulardruckLadung)
-                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             Praedikate.FindTyp = PersonTyp.Hauptperson
                             .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).AdressatID = .Verfahren.Gegenpartei.FindLast(AddressOf Praedikate.SuchePersonenTyp).IDPerson
                             .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).DatumUhrzeitDruck = .Verfahren.Antrag.Datum
@@ -949,7 +949,7 @@ Partial Module AllgemeineFunktionen
                     ElseIf Not Trim(lesStrZeile(140)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(140)))
                             .Formulardruck.Ladung.Add(New CuFASDokumentFormulardruckLadung)
-                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             Praedikate.FindTyp = PersonTyp.Hauptperson
                             .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).AdressatID = .Verfahren.Gegenpartei.FindLast(AddressOf Praedikate.SuchePersonenTyp).IDPerson
                             .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).DatumUhrzeitDruck = .Verfahren.Antrag.Datum
@@ -962,7 +962,7 @@ Partial Module AllgemeineFunktionen
                     ElseIf Not Trim(lesStrZeile(144)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(144)))
                             .Formulardruck.Ladung.Add(New CuFASDokumentFormulardruckLadung)
-                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             Praedikate.FindTyp = PersonTyp.Hauptperson
                             .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).AdressatID = .Verfahren.Gegenpartei.FindLast(AddressOf Praedikate.SuchePersonenTyp).IDPerson
                             .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).DatumUhrzeitDruck = .Verfahren.Antrag.Datum
@@ -978,7 +978,7 @@ Partial Module AllgemeineFunktionen
                     If Not Trim(lesStrZeile(148)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(148)))
                             .Formulardruck.Ladung.Add(New CuFASDokumentFormulardruckLadung)
-                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             Praedikate.FindTyp = PersonTyp.Zeuge
                             .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).AdressatID = .Verfahren.Gegenpartei.Find(AddressOf Praedikate.SuchePersonenTyp).IDPerson
                             .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).DatumUhrzeitDruck = .Verfahren.Antrag.Datum
@@ -993,7 +993,7 @@ Partial Module AllgemeineFunktionen
                     If Not Trim(lesStrZeile(149)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(149)))
                             .Formulardruck.Ladung.Add(New CuFASDokumentFormulardruckLadung)
-                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             Praedikate.FindTyp = PersonTyp.Sachverstaendiger
                             .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).AdressatID = .Verfahren.Gegenpartei.Find(AddressOf Praedikate.SuchePersonenTyp).IDPerson
                             .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).DatumUhrzeitDruck = .Verfahren.Antrag.Datum
@@ -1007,7 +1007,7 @@ Partial Module AllgemeineFunktionen
                     If Not Trim(lesStrZeile(150)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(150)))
                             .Formulardruck.Ladung.Add(New CuFASDokumentFormulardruckLadung)
-                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             Praedikate.FindTyp = PersonTyp.Dolmetscher
                             .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).AdressatID = .Verfahren.Gegenpartei.Find(AddressOf Praedikate.SuchePersonenTyp).IDPerson
                             .Formulardruck.Ladung(.Formulardruck.Ladung.Count - 1).DatumUhrzeitDruck = .Verfahren.Antrag.Datum
@@ -1023,7 +1023,7 @@ Partial Module AllgemeineFunktionen
                     If Not Trim(lesStrZeile(151)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(151)))
                             .Formulardruck.Terminverlegung.Add(New CuFASDokumentFormulardruckTerminverlegung)
-                            .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).AdressatID = "p1"
                             ' Postponement notices are dated with hearing t0, so any non-zero
                             ' count here requires a hearing. This group always goes to p1, even
@@ -1038,7 +1038,7 @@ Partial Module AllgemeineFunktionen
                     If Not Trim(lesStrZeile(152)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(152)))
                             .Formulardruck.Terminverlegung.Add(New CuFASDokumentFormulardruckTerminverlegung)
-                            .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             Praedikate.FindTyp = PersonTyp.Hauptperson
                             .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).AdressatID = .Verfahren.Antragspartei.FindLast(AddressOf Praedikate.SuchePersonenTyp).IDPerson
                             .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(0).DatumUhrzeit.Date
@@ -1053,7 +1053,7 @@ Partial Module AllgemeineFunktionen
                     If Not Trim(lesStrZeile(155)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(155)))
                             .Formulardruck.Terminverlegung.Add(New CuFASDokumentFormulardruckTerminverlegung)
-                            .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             Praedikate.FindTyp = PersonTyp.Zeuge
                             .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).AdressatID = .Verfahren.Antragspartei.Find(AddressOf Praedikate.SuchePersonenTyp).IDPerson
                             .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(0).DatumUhrzeit.Date
@@ -1068,7 +1068,7 @@ Partial Module AllgemeineFunktionen
                     If Not Trim(lesStrZeile(156)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(156)))
                             .Formulardruck.Terminverlegung.Add(New CuFASDokumentFormulardruckTerminverlegung)
-                            .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             Praedikate.FindTyp = PersonTyp.Sachverstaendiger
                             .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).AdressatID = .Verfahren.Antragspartei.Find(AddressOf Praedikate.SuchePersonenTyp).IDPerson
                             .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(0).DatumUhrzeit.Date
@@ -1081,7 +1081,7 @@ Partial Module AllgemeineFunktionen
                     If Not Trim(lesStrZeile(157)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(157)))
                             .Formulardruck.Terminverlegung.Add(New CuFASDokumentFormulardruckTerminverlegung)
-                            .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             Praedikate.FindTyp = PersonTyp.Dolmetscher
                             .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).AdressatID = .Verfahren.Antragspartei.Find(AddressOf Praedikate.SuchePersonenTyp).IDPerson
                             .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(0).DatumUhrzeit.Date
@@ -1095,7 +1095,7 @@ Partial Module AllgemeineFunktionen
                     If Not Trim(lesStrZeile(153)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(153)))
                             .Formulardruck.Terminverlegung.Add(New CuFASDokumentFormulardruckTerminverlegung)
-                            .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             ' This group always goes to p2, even when a legal representative was
                             ' remembered, and is dated with hearing t0.
                             .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).AdressatID = "p2"
@@ -1109,7 +1109,7 @@ Partial Module AllgemeineFunktionen
                     If Not Trim(lesStrZeile(154)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(154)))
                             .Formulardruck.Terminverlegung.Add(New CuFASDokumentFormulardruckTerminverlegung)
-                            .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             Praedikate.FindTyp = PersonTyp.Hauptperson
                             .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).AdressatID = .Verfahren.Gegenpartei.FindLast(AddressOf Praedikate.SuchePersonenTyp).IDPerson
                             .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(0).DatumUhrzeit.Date
@@ -1122,7 +1122,7 @@ Partial Module AllgemeineFunktionen
                     If Not Trim(lesStrZeile(158)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(158)))
                             .Formulardruck.Terminverlegung.Add(New CuFASDokumentFormulardruckTerminverlegung)
-                            .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             Praedikate.FindTyp = PersonTyp.Zeuge
                             .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).AdressatID = .Verfahren.Gegenpartei.Find(AddressOf Praedikate.SuchePersonenTyp).IDPerson
                             .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(0).DatumUhrzeit.Date
@@ -1135,7 +1135,7 @@ Partial Module AllgemeineFunktionen
                     If Not Trim(lesStrZeile(159)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(159)))
                             .Formulardruck.Terminverlegung.Add(New CuFASDokumentFormulardruckTerminverlegung)
-                            .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             Praedikate.FindTyp = PersonTyp.Sachverstaendiger
                             .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).AdressatID = .Verfahren.Gegenpartei.Find(AddressOf Praedikate.SuchePersonenTyp).IDPerson
                             .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(0).DatumUhrzeit.Date
@@ -1147,7 +1147,7 @@ Partial Module AllgemeineFunktionen
                     If Not Trim(lesStrZeile(160)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(160)))
                             .Formulardruck.Terminverlegung.Add(New CuFASDokumentFormulardruckTerminverlegung)
-                            .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             Praedikate.FindTyp = PersonTyp.Dolmetscher
                             .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).AdressatID = .Verfahren.Gegenpartei.Find(AddressOf Praedikate.SuchePersonenTyp).IDPerson
                             .Formulardruck.Terminverlegung(.Formulardruck.Terminverlegung.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(0).DatumUhrzeit.Date
@@ -1163,7 +1163,7 @@ Partial Module AllgemeineFunktionen
                         For i = 1 To CInt(Trim(lesStrZeile(164)))
                             .Formulardruck.Protokoll.Add(New CuFASDokumentFormulardruckProtokoll)
 
-                            .Formulardruck.Protokoll(.Formulardruck.Protokoll.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Protokoll(.Formulardruck.Protokoll.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
 
                             'Termin
                             Dim LetzerTermin As Integer
@@ -1190,7 +1190,7 @@ Partial Module AllgemeineFunktionen
                         For i = 1 To CInt(Trim(lesStrZeile(165)))
                             .Formulardruck.Protokoll.Add(New CuFASDokumentFormulardruckProtokoll)
 
-                            .Formulardruck.Protokoll(.Formulardruck.Protokoll.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Protokoll(.Formulardruck.Protokoll.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
 
                             'Schicke irgendeine Partei mit ID p1 bis p9
                             Praedikate.FindString = "p" & i
@@ -1219,7 +1219,7 @@ Partial Module AllgemeineFunktionen
                         For i = 1 To CInt(Trim(lesStrZeile(166)))
                             .Formulardruck.Protokoll.Add(New CuFASDokumentFormulardruckProtokoll)
 
-                            .Formulardruck.Protokoll(.Formulardruck.Protokoll.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Protokoll(.Formulardruck.Protokoll.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
 
                             'Schicke irgendeine Partei mit ID p1 bis p9
                             Praedikate.FindString = "p" & i
@@ -1244,7 +1244,7 @@ Partial Module AllgemeineFunktionen
                     If Not Trim(lesStrZeile(167)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(167)))
                             .Formulardruck.ErfolglosSuehne.Add(New CuFASDokumentFormulardruckErfolglosSuehne)
-                            .Formulardruck.ErfolglosSuehne(.Formulardruck.ErfolglosSuehne.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.ErfolglosSuehne(.Formulardruck.ErfolglosSuehne.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
 
                             'Termin
                             Dim LetzerTermin As Integer
@@ -1267,7 +1267,7 @@ Partial Module AllgemeineFunktionen
                     If Not Trim(lesStrZeile(168)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(168)))
                             .Formulardruck.Kostenrechnung.Add(New CuFASDokumentFormulardruckKostenrechnung)
-                            .Formulardruck.Kostenrechnung(.Formulardruck.Kostenrechnung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Kostenrechnung(.Formulardruck.Kostenrechnung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             Dim LetzerTermin As Integer
                             LetzerTermin = Nothing
                             If Not .Verfahren.Protokoll.ErsterTerminID = "" Then LetzerTermin = 1
@@ -1288,7 +1288,7 @@ Partial Module AllgemeineFunktionen
                     If Not Trim(lesStrZeile(169)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(169)))
                             .Formulardruck.Kostenrechnung.Add(New CuFASDokumentFormulardruckKostenrechnung)
-                            .Formulardruck.Kostenrechnung(.Formulardruck.Kostenrechnung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Kostenrechnung(.Formulardruck.Kostenrechnung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             Dim LetzerTermin As Integer
                             LetzerTermin = Nothing
                             If Not .Verfahren.Protokoll.ErsterTerminID = "" Then LetzerTermin = 1
@@ -1306,7 +1306,7 @@ Partial Module AllgemeineFunktionen
                     If Not Trim(lesStrZeile(170)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(170)))
                             .Formulardruck.Kostenrechnung.Add(New CuFASDokumentFormulardruckKostenrechnung)
-                            .Formulardruck.Kostenrechnung(.Formulardruck.Kostenrechnung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.Kostenrechnung(.Formulardruck.Kostenrechnung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             Dim LetzerTermin As Integer
                             LetzerTermin = Nothing
                             If Not .Verfahren.Protokoll.ErsterTerminID = "" Then LetzerTermin = 1
@@ -1336,7 +1336,7 @@ Partial Module AllgemeineFunktionen
                     If Not Trim(lesStrZeile(161)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(161)))
                             .Formulardruck.VorschussForderung.Add(New CuFASDokumentFormulardruckVorschussForderung)
-                            .Formulardruck.VorschussForderung(.Formulardruck.VorschussForderung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.VorschussForderung(.Formulardruck.VorschussForderung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             .Formulardruck.VorschussForderung(.Formulardruck.VorschussForderung.Count - 1).AdressatID = "p1"
                             Praedikate.FindZTyp = CuFASDokumentVerfahrenFinanzenZahlungZahlungTyp.Vorschuss
                             If .Verfahren.Finanzen.Zahlung.Exists(AddressOf Praedikate.SucheZahlungTyp) Then
@@ -1361,7 +1361,7 @@ Partial Module AllgemeineFunktionen
                         If .Verfahren.Finanzen.Zahlung.Exists(AddressOf Praedikate.SucheZahlungTyp) Then
                             For i = 1 To CInt(Trim(lesStrZeile(162)))
                                 .Formulardruck.Quittung.Add(New CuFASDokumentFormulardruckQuittung)
-                                .Formulardruck.Quittung(.Formulardruck.Quittung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                                .Formulardruck.Quittung(.Formulardruck.Quittung.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                                 .Formulardruck.Quittung(.Formulardruck.Quittung.Count - 1).DatumUhrzeitDruck = .Verfahren.Antrag.Datum
                                 .Formulardruck.Quittung(.Formulardruck.Quittung.Count - 1).inKostenrechnung = True
                                 .Formulardruck.Quittung(.Formulardruck.Quittung.Count - 1).Seiten = 1
@@ -1383,7 +1383,7 @@ Partial Module AllgemeineFunktionen
                     If Not Trim(lesStrZeile(171)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(171)))
                             .Formulardruck.BescheidOrdnungsgeld.Add(New CuFASDokumentFormulardruckBescheidOrdnungsgeld)
-                            .Formulardruck.BescheidOrdnungsgeld(.Formulardruck.BescheidOrdnungsgeld.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.BescheidOrdnungsgeld(.Formulardruck.BescheidOrdnungsgeld.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             .Formulardruck.BescheidOrdnungsgeld(.Formulardruck.BescheidOrdnungsgeld.Count - 1).BescheidTyp = CuFASDokumentFormulardruckBescheidOrdnungsgeldBescheidTyp.Urschrift
                             ' Decision i is linked to fine i−1, and extra decisions fall back to
                             ' the first fine. With no fine imported at all, reading
@@ -1409,7 +1409,7 @@ Partial Module AllgemeineFunktionen
                     If Not Trim(lesStrZeile(172)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(172)))
                             .Formulardruck.PZU.Add(New CuFASDokumentFormulardruckPZU)
-                            .Formulardruck.PZU(.Formulardruck.PZU.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.PZU(.Formulardruck.PZU.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             Praedikate.FindTyp = PersonTyp.Hauptperson
                             Dim pers As New List(Of CuFASDokumentVerfahrenPerson)
                             pers = .Verfahren.Antragspartei.FindAll(AddressOf Praedikate.SuchePersonenTyp)
@@ -1435,7 +1435,7 @@ Partial Module AllgemeineFunktionen
                     If Not Trim(lesStrZeile(163)) = "0" Then
                         For i = 1 To CInt(Trim(lesStrZeile(163)))
                             .Formulardruck.BestaetigungBehoerden.Add(New CuFASDokumentFormulardruckBestaetigungBehoerden)
-                            .Formulardruck.BestaetigungBehoerden(.Formulardruck.BestaetigungBehoerden.Count - 1).IDDruck = NeueID(IDBereich.Drucke, strCuFAS2Verfahren)
+                            .Formulardruck.BestaetigungBehoerden(.Formulardruck.BestaetigungBehoerden.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             ' The certificate for authorities always concerns p2.
                             .Formulardruck.BestaetigungBehoerden(.Formulardruck.BestaetigungBehoerden.Count - 1).BetreffendePersonID = "p2"
                             .Formulardruck.BestaetigungBehoerden(.Formulardruck.BestaetigungBehoerden.Count - 1).DatumUhrzeitDruck = .Verfahren.Antrag.Datum
@@ -1449,7 +1449,7 @@ Partial Module AllgemeineFunktionen
                 ' to the Catch first, so the case held in CuFASVerfahren is replaced only by a
                 ' fully built conversion, never by a half-filled one.
                 CuFASVerfahren = Nothing
-                CuFASVerfahren = strCuFAS2Verfahren
+                CuFASVerfahren = NeuesDokument
 
                 ' The converted case is not linked to the imported file, and the other global
                 ' flags are reset. This matches the notice below that the case has not yet been
@@ -1472,17 +1472,17 @@ Partial Module AllgemeineFunktionen
                 ' index or a person not found. The partly built document is dropped, and the open
                 ' case stays as it was.
                 blnImportOK = False
-                strProtokolldatei = "Der Inhalt der von Ihnen ausgewählten CuFAS-Verfahrensdatei »" & Path.GetFileName(Datei) & "« entspricht nicht dem Format für Verfahrensdateien. Entweder wurde die Datei manuell verändert, oder es handelt sich nicht um eine CuFAS-Verfahrensdatei." & vbNewLine & vbNewLine & "(Fehlercode: B3)"
+                strFehlermeldung = "Der Inhalt der von Ihnen ausgewählten CuFAS-Verfahrensdatei »" & Path.GetFileName(Datei) & "« entspricht nicht dem Format für Verfahrensdateien. Entweder wurde die Datei manuell verändert, oder es handelt sich nicht um eine CuFAS-Verfahrensdatei." & vbNewLine & vbNewLine & "(Fehlercode: B3)"
             End Try
 
         End If
 
-        ' One error dialog serves codes B1, B2 and B3; strProtokolldatei holds the text of the
+        ' One error dialog serves codes B1, B2 and B3; strFehlermeldung holds the text of the
         ' last failure recorded.
         If Not blnImportOK Then
             With Infofenster
                 .WindowType = Infofenster.Fenstertyp.Fehler
-                .AddInfoItem("Fehler beim Öffnen der Verfahrensdatei", strProtokolldatei, "", "")
+                .AddInfoItem("Fehler beim Öffnen der Verfahrensdatei", strFehlermeldung, "", "")
                 .checkInfoOption.Visible = False
                 .ConfigureButtons("OK", "", "")
                 .ShowDialog()
