@@ -1464,7 +1464,6 @@ Partial Module AllgemeineFunktionen
                     .checkInfoOption.Visible = False
                     .ConfigureButtons("OK", "", "")
                     .ShowDialog()
-                    Dim InfoAntwort As InfoRueckgabe = .UserReturns
                 End With
 
             Catch
@@ -1486,7 +1485,6 @@ Partial Module AllgemeineFunktionen
                 .checkInfoOption.Visible = False
                 .ConfigureButtons("OK", "", "")
                 .ShowDialog()
-                Dim InfoAntwort As InfoRueckgabe = .UserReturns
             End With
         End If
         ' True only after the converted case has replaced CuFASVerfahren and the conversion notice

@@ -26,7 +26,6 @@ Public Class InfoCuFAS
                 .checkInfoOption.Visible = False
                 .ConfigureButtons("OK", "", "")
                 .ShowDialog()
-                Dim Rückkopplung As AllgemeineFunktionen.InfoRueckgabe = .UserReturns
             End With
         End Try
 
