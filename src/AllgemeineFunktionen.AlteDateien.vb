@@ -1411,8 +1411,7 @@ Partial Module AllgemeineFunktionen
                             .Formulardruck.PZU.Add(New CuFASDokumentFormulardruckPZU)
                             .Formulardruck.PZU(.Formulardruck.PZU.Count - 1).IDDruck = NeueID(IDBereich.Drucke, NeuesDokument)
                             Praedikate.FindTyp = PersonTyp.Hauptperson
-                            Dim pers As New List(Of CuFASDokumentVerfahrenPerson)
-                            pers = .Verfahren.Antragspartei.FindAll(AddressOf Praedikate.SuchePersonenTyp)
+                            Dim pers As List(Of CuFASDokumentVerfahrenPerson) = .Verfahren.Antragspartei.FindAll(AddressOf Praedikate.SuchePersonenTyp)
                             pers.AddRange(.Verfahren.Gegenpartei.FindAll(AddressOf Praedikate.SuchePersonenTyp))
                             ' pers lists the main persons of the applicant side first, then those
                             ' of the opposing side, each in list order. Delivery i goes to
