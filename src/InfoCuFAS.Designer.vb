@@ -31,7 +31,7 @@ Partial Class InfoCuFAS
         Me.lblVersion = New System.Windows.Forms.Label
         Me.lblDatum = New System.Windows.Forms.Label
         Me.lblCuFAS = New System.Windows.Forms.Label
-        Me.LinkLabel1 = New System.Windows.Forms.LinkLabel
+        Me.lblWeblink = New System.Windows.Forms.LinkLabel
         Me.buttonNetSpell = New System.Windows.Forms.Button
         CType(Me.picLogo, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -114,16 +114,16 @@ Partial Class InfoCuFAS
             "der Schiedsperson" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "in Nordrhein-Westfalen"
         Me.lblCuFAS.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'LinkLabel1
+        'lblWeblink
         '
-        Me.LinkLabel1.AutoSize = True
-        Me.LinkLabel1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LinkLabel1.Location = New System.Drawing.Point(89, 303)
-        Me.LinkLabel1.Name = "LinkLabel1"
-        Me.LinkLabel1.Size = New System.Drawing.Size(87, 13)
-        Me.LinkLabel1.TabIndex = 7
-        Me.LinkLabel1.TabStop = True
-        Me.LinkLabel1.Text = "www.formular-hilfe.example"
+        Me.lblWeblink.AutoSize = True
+        Me.lblWeblink.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblWeblink.Location = New System.Drawing.Point(89, 303)
+        Me.lblWeblink.Name = "lblWeblink"
+        Me.lblWeblink.Size = New System.Drawing.Size(87, 13)
+        Me.lblWeblink.TabIndex = 7
+        Me.lblWeblink.TabStop = True
+        Me.lblWeblink.Text = "www.formular-hilfe.example"
         '
         'buttonNetSpell
         '
@@ -143,7 +143,7 @@ Partial Class InfoCuFAS
         Me.CancelButton = Me.buttonOK
         Me.ClientSize = New System.Drawing.Size(264, 359)
         Me.ControlBox = False
-        Me.Controls.Add(Me.LinkLabel1)
+        Me.Controls.Add(Me.lblWeblink)
         Me.Controls.Add(Me.lblCuFAS)
         Me.Controls.Add(Me.lblCopyright)
         Me.Controls.Add(Me.lblDatum)
@@ -174,7 +174,7 @@ Partial Class InfoCuFAS
     Friend WithEvents lblVersion As System.Windows.Forms.Label
     Friend WithEvents lblDatum As System.Windows.Forms.Label
     Friend WithEvents lblCuFAS As System.Windows.Forms.Label
-    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblWeblink As System.Windows.Forms.LinkLabel
     Friend WithEvents buttonNetSpell As System.Windows.Forms.Button
 
 End Class

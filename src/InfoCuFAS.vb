@@ -15,7 +15,7 @@ Public Class InfoCuFAS
         lblCopyright.Text = My.Application.Info.Copyright & "." & vbCrLf & "Alle Rechte vorbehalten. All rights reserved."
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+    Private Sub lblWeblink_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblWeblink.LinkClicked
         Try
             ' Any failure to start the default browser lands in the catch-all below.
             Process.Start("http://www.formular-hilfe.example/")
