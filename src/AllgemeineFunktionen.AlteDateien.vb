@@ -49,7 +49,7 @@ Partial Module AllgemeineFunktionen
 
         ' This check also runs after a read failure. If nothing was stored, entry 0 is Nothing and
         ' compares as an empty string, so the B2 text replaces the B1 text. If the file overflowed
-        ' the array, entry 0 was already read and the B1 text stays.
+        ' the array, entry 0 was already read, and the B1 text stays when it is the header.
         If Not lesStrZeile(0) = "CuFAS-NRW-Datei" Then
             blnImportOK = False
             strFehlermeldung = "Beim Einlesen der von Ihnen ausgewählten Datei »" & Path.GetFileName(Datei) & "« ist ein unbekannter Fehler aufgetreten." & vbNewLine & vbNewLine & "(Fehlercode: B2)"
