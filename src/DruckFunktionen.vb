@@ -1213,7 +1213,7 @@ Module DruckFunktionen
                         Or AktuellerTermin.VerschobenerTermin.Adresse.PLZ <> "" _
                         Or AktuellerTermin.VerschobenerTermin.Adresse.Ort <> "" Then
                         AdresseTest = AktuellerTermin.VerschobenerTermin.Adresse
-                        FehlerText = "»" & CStr(AktuellerTermin.Tag) & ". Termin (verschoben), alternativer Verhandlungsort: "
+                        FehlerText = "»" & AktuellerTermin.Tag & ". Termin (verschoben), alternativer Verhandlungsort: "
                         FehlerText2 = "im Hauptfenster, Seite »Termine«"
                     End If
                 Else
@@ -1223,7 +1223,7 @@ Module DruckFunktionen
                         Or AktuellerTermin.Adresse.PLZ <> "" _
                         Or AktuellerTermin.Adresse.Ort <> "" Then
                         AdresseTest = AktuellerTermin.Adresse
-                        FehlerText = "»" & CStr(AktuellerTermin.Tag) & ". Termin, alternativer Verhandlungsort: "
+                        FehlerText = "»" & AktuellerTermin.Tag & ". Termin, alternativer Verhandlungsort: "
                         FehlerText2 = "im Hauptfenster, Seite »Termine«"
                     End If
                 End If
