@@ -828,50 +828,50 @@ Module DruckFunktionen
         Select Case ZuTesten
             Case FehlerTest.Amtsdaten ' Amtsdaten; Unterpunkt bei Fehlertext beschreiben; -> Beginn
                 If CuFASVerfahren.Amtsdaten.Schiedsperson.Vorname = "" Then
-                    Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                    n1.Fehlertext1 = "»Schiedsperson: Vorname(n)«"
-                    n1.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
+                    Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                    Fehler.Fehlertext1 = "»Schiedsperson: Vorname(n)«"
+                    Fehler.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
                     ' FindString must be set to the new text before Exists, because
                     ' SucheFehlertext reads it. The same order holds for every entry below.
-                    Praedikate.FindString = n1.Fehlertext1
-                    If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                    Praedikate.FindString = Fehler.Fehlertext1
+                    If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                 End If
                 If CuFASVerfahren.Amtsdaten.Schiedsperson.Name = "" Then
-                    Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                    n1.Fehlertext1 = "»Schiedsperson: Name«"
-                    n1.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
-                    Praedikate.FindString = n1.Fehlertext1
-                    If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                    Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                    Fehler.Fehlertext1 = "»Schiedsperson: Name«"
+                    Fehler.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
+                    Praedikate.FindString = Fehler.Fehlertext1
+                    If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                 End If
                 If Variante <> 2 Then
                     If CuFASVerfahren.Amtsdaten.Schiedsperson.Adresse.Strasse = "" Then
-                        Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                        n1.Fehlertext1 = "»Schiedsperson: Straße, Hausnr. (Postfach)«"
-                        n1.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
-                        Praedikate.FindString = n1.Fehlertext1
-                        If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                        Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                        Fehler.Fehlertext1 = "»Schiedsperson: Straße, Hausnr. (Postfach)«"
+                        Fehler.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
+                        Praedikate.FindString = Fehler.Fehlertext1
+                        If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                     End If
                     If CuFASVerfahren.Amtsdaten.Schiedsperson.Adresse.PLZ = "" Then
-                        Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                        n1.Fehlertext1 = "»Schiedsperson: PLZ«"
-                        n1.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
-                        Praedikate.FindString = n1.Fehlertext1
-                        If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                        Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                        Fehler.Fehlertext1 = "»Schiedsperson: PLZ«"
+                        Fehler.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
+                        Praedikate.FindString = Fehler.Fehlertext1
+                        If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                     End If
                     If CuFASVerfahren.Amtsdaten.Schiedsperson.Adresse.Ort = "" Then
-                        Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                        n1.Fehlertext1 = "»Schiedsperson: Ort«"
-                        n1.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
-                        Praedikate.FindString = n1.Fehlertext1
-                        If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                        Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                        Fehler.Fehlertext1 = "»Schiedsperson: Ort«"
+                        Fehler.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
+                        Praedikate.FindString = Fehler.Fehlertext1
+                        If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                     End If
                     If Variante <> 1 Then
                         If CuFASVerfahren.Amtsdaten.Schiedsperson.Rufnummern.Telefon = "" Then
-                            Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                            n1.Fehlertext1 = "»Schiedsperson: Telefon«"
-                            n1.Fehlertext2 = "ín den Programmeinstellungen, Seite »Amtsdaten«"
-                            Praedikate.FindString = n1.Fehlertext1
-                            If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                            Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                            Fehler.Fehlertext1 = "»Schiedsperson: Telefon«"
+                            Fehler.Fehlertext2 = "ín den Programmeinstellungen, Seite »Amtsdaten«"
+                            Praedikate.FindString = Fehler.Fehlertext1
+                            If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                         End If
                     End If ' Variante 1 bzw. Die anderen Angabe, hier: Nur GN prüfen
                 End If ' Variante 2 = Hauptseite
@@ -883,11 +883,11 @@ Module DruckFunktionen
                     ' The Geschäftsnummer is reported as missing only when one of its two parts is
                     ' missing as well. With both parts present it is derived below instead.
                     If CuFASVerfahren.Verfahren.Vorblattnummer = "" Or CuFASVerfahren.Verfahren.Protokollnummer = "" Then
-                        Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                        n1.Fehlertext1 = "»Geschäftsnummer«"
-                        n1.Fehlertext2 = "im Hauptfenster, Seite »Verfahren«"
-                        Praedikate.FindString = n1.Fehlertext1
-                        If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                        Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                        Fehler.Fehlertext1 = "»Geschäftsnummer«"
+                        Fehler.Fehlertext2 = "im Hauptfenster, Seite »Verfahren«"
+                        Praedikate.FindString = Fehler.Fehlertext1
+                        If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                     Else
                         ' When the Geschäftsnummer is empty but both Vorblattnummer and
                         ' Protokollnummer exist, no error is listed. Instead the number is built
@@ -903,30 +903,30 @@ Module DruckFunktionen
                 ' 2. "Vorblattnummer"
                 If Variante <> 1 Then
                     If CuFASVerfahren.Verfahren.Vorblattnummer = "" Then
-                        Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                        n1.Fehlertext1 = "»Vorblattnummer«"
-                        n1.Fehlertext2 = "im Hauptfenster, Seite »Verfahren«"
-                        Praedikate.FindString = n1.Fehlertext1
-                        If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                        Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                        Fehler.Fehlertext1 = "»Vorblattnummer«"
+                        Fehler.Fehlertext2 = "im Hauptfenster, Seite »Verfahren«"
+                        Praedikate.FindString = Fehler.Fehlertext1
+                        If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                     End If
                 End If
             Case FehlerTest.ProtoNummern ' Hauptseite 2; Unterpunkt bei Fehlertext beschreiben; -> Beginn
                 ' 3. "Protokollnummer"
                 If CuFASVerfahren.Verfahren.Protokollnummer = "" Then
-                    Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                    n1.Fehlertext1 = "»Protokollnummer«"
-                    n1.Fehlertext2 = "im Hauptfenster, Seite »Verfahren«"
-                    Praedikate.FindString = n1.Fehlertext1
-                    If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                    Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                    Fehler.Fehlertext1 = "»Protokollnummer«"
+                    Fehler.Fehlertext2 = "im Hauptfenster, Seite »Verfahren«"
+                    Praedikate.FindString = Fehler.Fehlertext1
+                    If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                 End If
                 If Variante <> 1 Then
                     ' 16. "Lfd. Protokollseite"
                     If CuFASVerfahren.Verfahren.Protokollseite = "" Then
-                        Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                        n1.Fehlertext1 = "»lfd. Protokollseite«"
-                        n1.Fehlertext2 = "im Hauptfenster, Seite »Verfahren«"
-                        Praedikate.FindString = n1.Fehlertext1
-                        If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                        Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                        Fehler.Fehlertext1 = "»lfd. Protokollseite«"
+                        Fehler.Fehlertext2 = "im Hauptfenster, Seite »Verfahren«"
+                        Praedikate.FindString = Fehler.Fehlertext1
+                        If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                     End If
                 End If
             Case FehlerTest.Antragspartei, FehlerTest.Gegenpartei ' Hauptseite 3, Beteiligte; -> Beginn
@@ -968,22 +968,22 @@ Module DruckFunktionen
                                     Case PersonAnrede.Herr, PersonAnrede.Frau : TempText = "Vorname(n)"
                                     Case PersonAnrede.Eheleute : TempText = "Vorname(n) Ehemann"
                                 End Select
-                                Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
+                                Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
                                 ' The type label here is always formulated with Anrede Herr,
                                 ' whatever the person's own Anrede. Tag tells apart persons of the
                                 ' same type.
-                                n1.Fehlertext1 = "»" & Partei.AlsText & ": " & FormulierePersonenTypen(.Typ, PersonAnrede.Herr, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": " & TempText & "«"
-                                n1.Fehlertext2 = "im Hauptfenster, Seite »" & Partei.AlsText & "«"
-                                Praedikate.FindString = n1.Fehlertext1
-                                If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                                Fehler.Fehlertext1 = "»" & Partei.AlsText & ": " & FormulierePersonenTypen(.Typ, PersonAnrede.Herr, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": " & TempText & "«"
+                                Fehler.Fehlertext2 = "im Hauptfenster, Seite »" & Partei.AlsText & "«"
+                                Praedikate.FindString = Fehler.Fehlertext1
+                                If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                             End If
                             ' 5. "Antragspartei": "Vorname2(ehefrau)" - Zwingend für Eheleute, sonst leer
                             If .Vorname2 = "" And .Anrede = PersonAnrede.Eheleute Then
-                                Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                                n1.Fehlertext1 = "»" & Partei.AlsText & ": " & FormulierePersonenTypen(.Typ, PersonAnrede.Herr, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": Vorname(n) Ehefrau«"
-                                n1.Fehlertext2 = "im Hauptfenster, Seite »" & Partei.AlsText & "«"
-                                Praedikate.FindString = n1.Fehlertext1
-                                If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                                Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                                Fehler.Fehlertext1 = "»" & Partei.AlsText & ": " & FormulierePersonenTypen(.Typ, PersonAnrede.Herr, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": Vorname(n) Ehefrau«"
+                                Fehler.Fehlertext2 = "im Hauptfenster, Seite »" & Partei.AlsText & "«"
+                                Praedikate.FindString = Fehler.Fehlertext1
+                                If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                             End If
                             '6. "Antragspartei": "Name"
                             If .Name = "" Then
@@ -994,35 +994,35 @@ Module DruckFunktionen
                                     Case PersonAnrede.Eheleute : TempText = "Name Ehemann"
                                     Case PersonAnrede.Firma : TempText = "Name der Firma/Organisation"
                                 End Select
-                                Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                                n1.Fehlertext1 = "»" & Partei.AlsText & ": " & FormulierePersonenTypen(.Typ, PersonAnrede.Herr, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": " & TempText & "«"
-                                n1.Fehlertext2 = "im Hauptfenster, Seite »" & Partei.AlsText & "«"
-                                Praedikate.FindString = n1.Fehlertext1
-                                If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                                Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                                Fehler.Fehlertext1 = "»" & Partei.AlsText & ": " & FormulierePersonenTypen(.Typ, PersonAnrede.Herr, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": " & TempText & "«"
+                                Fehler.Fehlertext2 = "im Hauptfenster, Seite »" & Partei.AlsText & "«"
+                                Praedikate.FindString = Fehler.Fehlertext1
+                                If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                             End If
                             '7. "Antragspartei": "Adresse" - "Straße"
                             If .Adresse.Strasse = "" Then
-                                Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                                n1.Fehlertext1 = "»" & Partei.AlsText & ": " & FormulierePersonenTypen(.Typ, PersonAnrede.Herr, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": Straße, Hausnummer«"
-                                n1.Fehlertext2 = "im Hauptfenster, Seite »" & Partei.AlsText & "«"
-                                Praedikate.FindString = n1.Fehlertext1
-                                If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                                Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                                Fehler.Fehlertext1 = "»" & Partei.AlsText & ": " & FormulierePersonenTypen(.Typ, PersonAnrede.Herr, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": Straße, Hausnummer«"
+                                Fehler.Fehlertext2 = "im Hauptfenster, Seite »" & Partei.AlsText & "«"
+                                Praedikate.FindString = Fehler.Fehlertext1
+                                If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                             End If
                             '8. "Antragspartei": "Adresse" - "PLZ"
                             If .Adresse.PLZ = "" Then
-                                Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                                n1.Fehlertext1 = "»" & Partei.AlsText & ": " & FormulierePersonenTypen(.Typ, PersonAnrede.Herr, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": PLZ«"
-                                n1.Fehlertext2 = "im Hauptfenster, Seite »" & Partei.AlsText & "«"
-                                Praedikate.FindString = n1.Fehlertext1
-                                If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                                Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                                Fehler.Fehlertext1 = "»" & Partei.AlsText & ": " & FormulierePersonenTypen(.Typ, PersonAnrede.Herr, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": PLZ«"
+                                Fehler.Fehlertext2 = "im Hauptfenster, Seite »" & Partei.AlsText & "«"
+                                Praedikate.FindString = Fehler.Fehlertext1
+                                If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                             End If
                             '9. "Antragspartei": "Adresse" - "Ort"
                             If .Adresse.Ort = "" Then
-                                Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                                n1.Fehlertext1 = "»" & Partei.AlsText & ": " & FormulierePersonenTypen(.Typ, PersonAnrede.Herr, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": Ort«"
-                                n1.Fehlertext2 = "im Hauptfenster, Seite »" & Partei.AlsText & "«"
-                                Praedikate.FindString = n1.Fehlertext1
-                                If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                                Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                                Fehler.Fehlertext1 = "»" & Partei.AlsText & ": " & FormulierePersonenTypen(.Typ, PersonAnrede.Herr, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": Ort«"
+                                Fehler.Fehlertext2 = "im Hauptfenster, Seite »" & Partei.AlsText & "«"
+                                Praedikate.FindString = Fehler.Fehlertext1
+                                If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                             End If
                         End If
                     End With
@@ -1030,20 +1030,20 @@ Module DruckFunktionen
             Case FehlerTest.Antrag ' Hauptseite 4, Antrag; Unterpunkt bei Fehlertext beschreiben; -> Beginn
                 '14. "Antrag": "Klagegrund/-gründe"
                 If CuFASVerfahren.Verfahren.Antrag.Klagegrund = "" Then
-                    Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                    n1.Fehlertext1 = "»Klagegrund/-gründe«"
-                    n1.Fehlertext2 = "im Hauptfenster, Seite »Antrag«"
-                    Praedikate.FindString = n1.Fehlertext1
-                    If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                    Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                    Fehler.Fehlertext1 = "»Klagegrund/-gründe«"
+                    Fehler.Fehlertext2 = "im Hauptfenster, Seite »Antrag«"
+                    Praedikate.FindString = Fehler.Fehlertext1
+                    If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                 End If
                 '15. "Antrag": "Ich erhebe folgenden Anspruch und beantrage"
                 If Variante <> 1 Then
                     If CuFASVerfahren.Verfahren.Antrag.Text = "" Then
-                        Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                        n1.Fehlertext1 = "»Ich erhebe folgenden Anspruch und beantrage« (Antragstext)"
-                        n1.Fehlertext2 = "im Hauptfenster, Seite »Antrag«"
-                        Praedikate.FindString = n1.Fehlertext1
-                        If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                        Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                        Fehler.Fehlertext1 = "»Ich erhebe folgenden Anspruch und beantrage« (Antragstext)"
+                        Fehler.Fehlertext2 = "im Hauptfenster, Seite »Antrag«"
+                        Praedikate.FindString = Fehler.Fehlertext1
+                        If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                     End If
                 End If
             Case FehlerTest.Adressfeld ' Adressfeld; Unterpunkt bei Fehlertext beschreiben; -> Beginn
@@ -1056,19 +1056,19 @@ Module DruckFunktionen
                                 Case PersonAnrede.Herr, PersonAnrede.Frau : TempText = "Vorname(n)"
                                 Case PersonAnrede.Eheleute : TempText = "Vorname(n) Ehemann"
                             End Select
-                            Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                            n1.Fehlertext1 = "»" & AllgemeineFunktionen.InWelcherPartei(.IDPerson).AlsText & ": " & FormulierePersonenTypen(.Typ, .Anrede, AllgemeineFunktionen.InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": " & TempText & "«"
-                            n1.Fehlertext2 = "im Hauptfenster, Seite »" & AllgemeineFunktionen.InWelcherPartei(.IDPerson).AlsText & "«"
-                            Praedikate.FindString = n1.Fehlertext1
-                            If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                            Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                            Fehler.Fehlertext1 = "»" & AllgemeineFunktionen.InWelcherPartei(.IDPerson).AlsText & ": " & FormulierePersonenTypen(.Typ, .Anrede, AllgemeineFunktionen.InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": " & TempText & "«"
+                            Fehler.Fehlertext2 = "im Hauptfenster, Seite »" & AllgemeineFunktionen.InWelcherPartei(.IDPerson).AlsText & "«"
+                            Praedikate.FindString = Fehler.Fehlertext1
+                            If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                         End If
                         '11. "Adressfeld": "Vorname2(ehefrau)"
                         If .Vorname2 = "" And .Anrede = PersonAnrede.Eheleute Then
-                            Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                            n1.Fehlertext1 = "»" & InWelcherPartei(.IDPerson).AlsText & ": " & FormulierePersonenTypen(.Typ, .Anrede, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": Vorname(n) Ehefrau«"
-                            n1.Fehlertext2 = "im Hauptfenster, Seite »" & InWelcherPartei(.IDPerson).AlsText & "«"
-                            Praedikate.FindString = n1.Fehlertext1
-                            If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                            Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                            Fehler.Fehlertext1 = "»" & InWelcherPartei(.IDPerson).AlsText & ": " & FormulierePersonenTypen(.Typ, .Anrede, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": Vorname(n) Ehefrau«"
+                            Fehler.Fehlertext2 = "im Hauptfenster, Seite »" & InWelcherPartei(.IDPerson).AlsText & "«"
+                            Praedikate.FindString = Fehler.Fehlertext1
+                            If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                         End If
                         '12. "Adressfeld": "Name"
                         If .Name = "" Then
@@ -1077,35 +1077,35 @@ Module DruckFunktionen
                                 Case PersonAnrede.Eheleute : TempText = "Name Ehemann"
                                 Case PersonAnrede.Firma : TempText = "Name der Firma/Organisation"
                             End Select
-                            Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                            n1.Fehlertext1 = "»" & InWelcherPartei(.IDPerson).AlsText & ": " & FormulierePersonenTypen(.Typ, .Anrede, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": " & TempText & "«"
-                            n1.Fehlertext2 = "im Hauptfenster, Seite »" & InWelcherPartei(.IDPerson).AlsText & "«"
-                            Praedikate.FindString = n1.Fehlertext1
-                            If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                            Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                            Fehler.Fehlertext1 = "»" & InWelcherPartei(.IDPerson).AlsText & ": " & FormulierePersonenTypen(.Typ, .Anrede, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": " & TempText & "«"
+                            Fehler.Fehlertext2 = "im Hauptfenster, Seite »" & InWelcherPartei(.IDPerson).AlsText & "«"
+                            Praedikate.FindString = Fehler.Fehlertext1
+                            If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                         End If
                         '13. "Adressfeld": "Adresse" - "Straße"
                         If .Adresse.Strasse = "" Then
-                            Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                            n1.Fehlertext1 = "»" & AllgemeineFunktionen.InWelcherPartei(.IDPerson).AlsText & ": " & AllgemeineFunktionen.FormulierePersonenTypen(.Typ, .Anrede, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": Straße, Hausnummer«"
-                            n1.Fehlertext2 = "im Hauptfenster, Seite »" & AllgemeineFunktionen.InWelcherPartei(.IDPerson).AlsText & "«"
-                            Praedikate.FindString = n1.Fehlertext1
-                            If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                            Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                            Fehler.Fehlertext1 = "»" & AllgemeineFunktionen.InWelcherPartei(.IDPerson).AlsText & ": " & AllgemeineFunktionen.FormulierePersonenTypen(.Typ, .Anrede, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": Straße, Hausnummer«"
+                            Fehler.Fehlertext2 = "im Hauptfenster, Seite »" & AllgemeineFunktionen.InWelcherPartei(.IDPerson).AlsText & "«"
+                            Praedikate.FindString = Fehler.Fehlertext1
+                            If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                         End If
                         '14. "Adressfeld": "Adresse" - "PLZ"
                         If .Adresse.PLZ = "" Then
-                            Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                            n1.Fehlertext1 = "»" & AllgemeineFunktionen.InWelcherPartei(.IDPerson).AlsText & ": " & AllgemeineFunktionen.FormulierePersonenTypen(.Typ, .Anrede, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": PLZ«"
-                            n1.Fehlertext2 = "im Hauptfenster, Seite »" & AllgemeineFunktionen.InWelcherPartei(.IDPerson).AlsText & "«"
-                            Praedikate.FindString = n1.Fehlertext1
-                            If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                            Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                            Fehler.Fehlertext1 = "»" & AllgemeineFunktionen.InWelcherPartei(.IDPerson).AlsText & ": " & AllgemeineFunktionen.FormulierePersonenTypen(.Typ, .Anrede, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": PLZ«"
+                            Fehler.Fehlertext2 = "im Hauptfenster, Seite »" & AllgemeineFunktionen.InWelcherPartei(.IDPerson).AlsText & "«"
+                            Praedikate.FindString = Fehler.Fehlertext1
+                            If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                         End If
                         '14. "Adressfeld": "Adresse" - "Ort"
                         If .Adresse.Ort = "" Then
-                            Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                            n1.Fehlertext1 = "»" & AllgemeineFunktionen.InWelcherPartei(.IDPerson).AlsText & ": " & AllgemeineFunktionen.FormulierePersonenTypen(.Typ, .Anrede, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": Ort«"
-                            n1.Fehlertext2 = "im Hauptfenster, Seite »" & AllgemeineFunktionen.InWelcherPartei(.IDPerson).AlsText & "«"
-                            Praedikate.FindString = n1.Fehlertext1
-                            If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                            Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                            Fehler.Fehlertext1 = "»" & AllgemeineFunktionen.InWelcherPartei(.IDPerson).AlsText & ": " & AllgemeineFunktionen.FormulierePersonenTypen(.Typ, .Anrede, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": Ort«"
+                            Fehler.Fehlertext2 = "im Hauptfenster, Seite »" & AllgemeineFunktionen.InWelcherPartei(.IDPerson).AlsText & "«"
+                            Praedikate.FindString = Fehler.Fehlertext1
+                            If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                         End If
                     End With
                 End If
@@ -1131,19 +1131,19 @@ Module DruckFunktionen
                                 Case PersonAnrede.Herr, PersonAnrede.Frau : TempText = "Vorname(n)"
                                 Case PersonAnrede.Eheleute : TempText = "Vorname(n) Ehemann"
                             End Select
-                            Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                            n1.Fehlertext1 = "»Antragspartei: " & FormulierePersonenTypen(.Typ, .Anrede, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": " & TempText & "«"
-                            n1.Fehlertext2 = "im Hauptfenster, Seite »Antragspartei«"
-                            Praedikate.FindString = n1.Fehlertext1
-                            If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                            Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                            Fehler.Fehlertext1 = "»Antragspartei: " & FormulierePersonenTypen(.Typ, .Anrede, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": " & TempText & "«"
+                            Fehler.Fehlertext2 = "im Hauptfenster, Seite »Antragspartei«"
+                            Praedikate.FindString = Fehler.Fehlertext1
+                            If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                         End If
                         ' 5. "Antragspartei": "Vorname2(ehefrau)" - Zwingend für Eheleute, sonst leer
                         If .Vorname2 = "" And .Anrede = PersonAnrede.Eheleute Then
-                            Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                            n1.Fehlertext1 = "»Antragspartei: " & FormulierePersonenTypen(.Typ, .Anrede, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": Vorname(n) Ehefrau«"
-                            n1.Fehlertext2 = "im Hauptfenster, Seite »Antragspartei«"
-                            Praedikate.FindString = n1.Fehlertext1
-                            If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                            Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                            Fehler.Fehlertext1 = "»Antragspartei: " & FormulierePersonenTypen(.Typ, .Anrede, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": Vorname(n) Ehefrau«"
+                            Fehler.Fehlertext2 = "im Hauptfenster, Seite »Antragspartei«"
+                            Praedikate.FindString = Fehler.Fehlertext1
+                            If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                         End If
                         '6. "Antragspartei": "Name"
                         If .Name = "" Then
@@ -1152,11 +1152,11 @@ Module DruckFunktionen
                                 Case PersonAnrede.Eheleute : TempText = "Name Ehemann"
                                 Case PersonAnrede.Firma : TempText = "Name der Firma/Organisation"
                             End Select
-                            Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                            n1.Fehlertext1 = "»Antragspartei: " & FormulierePersonenTypen(.Typ, .Anrede, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": " & TempText & "«"
-                            n1.Fehlertext2 = "im Hauptfenster, Seite »Antragspartei«"
-                            Praedikate.FindString = n1.Fehlertext1
-                            If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                            Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                            Fehler.Fehlertext1 = "»Antragspartei: " & FormulierePersonenTypen(.Typ, .Anrede, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": " & TempText & "«"
+                            Fehler.Fehlertext2 = "im Hauptfenster, Seite »Antragspartei«"
+                            Praedikate.FindString = Fehler.Fehlertext1
+                            If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                         End If
                     End With
                 Next
@@ -1176,22 +1176,22 @@ Module DruckFunktionen
                                 Case PersonAnrede.Eheleute : TempText = "Name Ehemann"
                                 Case PersonAnrede.Firma : TempText = "Name der Firma/Organisation"
                             End Select
-                            Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                            n1.Fehlertext1 = "»" & InWelcherPartei(.IDPerson).AlsText & ": " & FormulierePersonenTypen(.Typ, .Anrede, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": " & TempText & "«"
-                            n1.Fehlertext2 = "im Hauptfenster, Seite »" & InWelcherPartei(.IDPerson).AlsText & "«"
-                            Praedikate.FindString = n1.Fehlertext1
-                            If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                            Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                            Fehler.Fehlertext1 = "»" & InWelcherPartei(.IDPerson).AlsText & ": " & FormulierePersonenTypen(.Typ, .Anrede, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": " & TempText & "«"
+                            Fehler.Fehlertext2 = "im Hauptfenster, Seite »" & InWelcherPartei(.IDPerson).AlsText & "«"
+                            Praedikate.FindString = Fehler.Fehlertext1
+                            If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                         End If
                     End With
                 Next
             Case FehlerTest.Termin ' Termin, -> Beginn
                 ' At least one hearing date must exist.
                 If CuFASVerfahren.Verfahren.Termine.Count = 0 Then
-                    Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                    n1.Fehlertext1 = "»Verhandlungstermin«"
-                    n1.Fehlertext2 = "im Hauptfenster, Seite »Termine«"
-                    Praedikate.FindString = n1.Fehlertext1
-                    If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                    Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                    Fehler.Fehlertext1 = "»Verhandlungstermin«"
+                    Fehler.Fehlertext2 = "im Hauptfenster, Seite »Termine«"
+                    Praedikate.FindString = Fehler.Fehlertext1
+                    If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                 End If
             ' Checks the hearing location of the term given by ElementID.
             Case FehlerTest.Verhandlungsort
@@ -1245,27 +1245,27 @@ Module DruckFunktionen
                     With AdresseTest
                         ' "Straße"
                         If .Strasse = "" Then
-                            Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                            n1.Fehlertext1 = FehlerText & "Straße, Hausnummer«"
-                            n1.Fehlertext2 = FehlerText2
-                            Praedikate.FindString = n1.Fehlertext1
-                            If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                            Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                            Fehler.Fehlertext1 = FehlerText & "Straße, Hausnummer«"
+                            Fehler.Fehlertext2 = FehlerText2
+                            Praedikate.FindString = Fehler.Fehlertext1
+                            If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                         End If
                         ' "PLZ"
                         If .PLZ = "" Then
-                            Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                            n1.Fehlertext1 = FehlerText & "PLZ«"
-                            n1.Fehlertext2 = FehlerText2
-                            Praedikate.FindString = n1.Fehlertext1
-                            If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                            Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                            Fehler.Fehlertext1 = FehlerText & "PLZ«"
+                            Fehler.Fehlertext2 = FehlerText2
+                            Praedikate.FindString = Fehler.Fehlertext1
+                            If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                         End If
                         ' "Ort"
                         If .Ort = "" Then
-                            Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                            n1.Fehlertext1 = FehlerText & "Ort«"
-                            n1.Fehlertext2 = FehlerText2
-                            Praedikate.FindString = n1.Fehlertext1
-                            If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                            Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                            Fehler.Fehlertext1 = FehlerText & "Ort«"
+                            Fehler.Fehlertext2 = FehlerText2
+                            Praedikate.FindString = Fehler.Fehlertext1
+                            If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                         End If
                     End With
                 End If
@@ -1282,19 +1282,19 @@ Module DruckFunktionen
                                     Case PersonAnrede.Herr, PersonAnrede.Frau : TempText = "Vorname(n)"
                                     Case PersonAnrede.Eheleute : TempText = "Vorname(n) Ehemann"
                                 End Select
-                                Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                                n1.Fehlertext1 = "»" & AllgemeineFunktionen.InWelcherPartei(.IDPerson).AlsText & ": " & FormulierePersonenTypen(.Typ, .Anrede, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": " & TempText & "«"
-                                n1.Fehlertext2 = "im Hauptfenster, Seite »" & AllgemeineFunktionen.InWelcherPartei(.IDPerson).AlsText & "«"
-                                Praedikate.FindString = n1.Fehlertext1
-                                If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                                Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                                Fehler.Fehlertext1 = "»" & AllgemeineFunktionen.InWelcherPartei(.IDPerson).AlsText & ": " & FormulierePersonenTypen(.Typ, .Anrede, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": " & TempText & "«"
+                                Fehler.Fehlertext2 = "im Hauptfenster, Seite »" & AllgemeineFunktionen.InWelcherPartei(.IDPerson).AlsText & "«"
+                                Praedikate.FindString = Fehler.Fehlertext1
+                                If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                             End If
                             ' 5. "Antragspartei": "Vorname2(ehefrau)" - Zwingend für Eheleute, sonst leer
                             If .Vorname2 = "" And .Anrede = PersonAnrede.Eheleute Then
-                                Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                                n1.Fehlertext1 = "»" & AllgemeineFunktionen.InWelcherPartei(.IDPerson).AlsText & ": " & FormulierePersonenTypen(.Typ, .Anrede, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": Vorname(n) Ehefrau«"
-                                n1.Fehlertext2 = "im Hauptfenster, Seite »" & AllgemeineFunktionen.InWelcherPartei(.IDPerson).AlsText & "«"
-                                Praedikate.FindString = n1.Fehlertext1
-                                If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                                Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                                Fehler.Fehlertext1 = "»" & AllgemeineFunktionen.InWelcherPartei(.IDPerson).AlsText & ": " & FormulierePersonenTypen(.Typ, .Anrede, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": Vorname(n) Ehefrau«"
+                                Fehler.Fehlertext2 = "im Hauptfenster, Seite »" & AllgemeineFunktionen.InWelcherPartei(.IDPerson).AlsText & "«"
+                                Praedikate.FindString = Fehler.Fehlertext1
+                                If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                             End If
                             '6. "Antragspartei": "Name"
                             If .Name = "" Then
@@ -1303,140 +1303,140 @@ Module DruckFunktionen
                                     Case PersonAnrede.Eheleute : TempText = "Name Ehemann"
                                     Case PersonAnrede.Firma : TempText = "Name der Firma/Organisation"
                                 End Select
-                                Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                                n1.Fehlertext1 = "»" & AllgemeineFunktionen.InWelcherPartei(.IDPerson).AlsText & ": " & FormulierePersonenTypen(.Typ, .Anrede, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": " & TempText & "«"
-                                n1.Fehlertext2 = "im Hauptfenster, Seite »" & AllgemeineFunktionen.InWelcherPartei(.IDPerson).AlsText & "«"
-                                Praedikate.FindString = n1.Fehlertext1
-                                If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                                Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                                Fehler.Fehlertext1 = "»" & AllgemeineFunktionen.InWelcherPartei(.IDPerson).AlsText & ": " & FormulierePersonenTypen(.Typ, .Anrede, InWelcherPartei(.IDPerson).AlsTyp, , True) & " " & .Tag & ": " & TempText & "«"
+                                Fehler.Fehlertext2 = "im Hauptfenster, Seite »" & AllgemeineFunktionen.InWelcherPartei(.IDPerson).AlsText & "«"
+                                Praedikate.FindString = Fehler.Fehlertext1
+                                If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                             End If
                         End If
                     End If
                 End With
             Case FehlerTest.Protokoll
                 If CuFASVerfahren.Verfahren.Protokoll.Text = "" Then
-                    Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                    n1.Fehlertext1 = "»Verhandlungsverlauf / Protokoll« (Protokolltext)"
-                    n1.Fehlertext2 = "im Hauptfenster, Seite »Protokoll«"
-                    Praedikate.FindString = n1.Fehlertext1
-                    If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                    Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                    Fehler.Fehlertext1 = "»Verhandlungsverlauf / Protokoll« (Protokolltext)"
+                    Fehler.Fehlertext2 = "im Hauptfenster, Seite »Protokoll«"
+                    Praedikate.FindString = Fehler.Fehlertext1
+                    If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                 End If
             Case FehlerTest.Bankdaten
                 ' Either an IBAN or the older account number is enough. With neither, IBAN is
                 ' reported. With an account number but no IBAN, bank name and BLZ are required as
                 ' well. A filled IBAN passes without further checks.
                 If CuFASVerfahren.Amtsdaten.Schiedsperson.Bankverbindung.Konto = "" And CuFASVerfahren.Amtsdaten.Schiedsperson.Bankverbindung.IBAN = "" Then
-                    Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                    n1.Fehlertext1 = "»IBAN«"
-                    n1.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
-                    Praedikate.FindString = n1.Fehlertext1
-                    If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                    Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                    Fehler.Fehlertext1 = "»IBAN«"
+                    Fehler.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
+                    Praedikate.FindString = Fehler.Fehlertext1
+                    If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                 ElseIf CuFASVerfahren.Amtsdaten.Schiedsperson.Bankverbindung.Konto <> "" And CuFASVerfahren.Amtsdaten.Schiedsperson.Bankverbindung.IBAN = "" Then
                     If CuFASVerfahren.Amtsdaten.Schiedsperson.Bankverbindung.Bank = "" Then
-                        Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                        n1.Fehlertext1 = "»Geldinstitut«"
-                        n1.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
-                        Praedikate.FindString = n1.Fehlertext1
-                        If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                        Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                        Fehler.Fehlertext1 = "»Geldinstitut«"
+                        Fehler.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
+                        Praedikate.FindString = Fehler.Fehlertext1
+                        If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                     End If
                     If CuFASVerfahren.Amtsdaten.Schiedsperson.Bankverbindung.BLZ = "" Then
-                        Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                        n1.Fehlertext1 = "»Bankleitzahl«"
-                        n1.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
-                        Praedikate.FindString = n1.Fehlertext1
-                        If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                        Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                        Fehler.Fehlertext1 = "»Bankleitzahl«"
+                        Fehler.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
+                        Praedikate.FindString = Fehler.Fehlertext1
+                        If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                     End If
                 ElseIf CuFASVerfahren.Amtsdaten.Schiedsperson.Bankverbindung.Konto = "" And CuFASVerfahren.Amtsdaten.Schiedsperson.Bankverbindung.IBAN = "" And CuFASVerfahren.Amtsdaten.Schiedsperson.Bankverbindung.BIC = "" And CuFASVerfahren.Amtsdaten.Schiedsperson.Bankverbindung.BLZ <> "" Then
-                    Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                    n1.Fehlertext1 = "»Kontonummer«"
-                    n1.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
-                    Praedikate.FindString = n1.Fehlertext1
-                    If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                    Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                    Fehler.Fehlertext1 = "»Kontonummer«"
+                    Fehler.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
+                    Praedikate.FindString = Fehler.Fehlertext1
+                    If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                 ElseIf CuFASVerfahren.Amtsdaten.Schiedsperson.Bankverbindung.Konto = "" And CuFASVerfahren.Amtsdaten.Schiedsperson.Bankverbindung.IBAN = "" And CuFASVerfahren.Amtsdaten.Schiedsperson.Bankverbindung.BIC <> "" And CuFASVerfahren.Amtsdaten.Schiedsperson.Bankverbindung.BLZ = "" Then
-                    Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                    n1.Fehlertext1 = "»IBAN«"
-                    n1.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
-                    Praedikate.FindString = n1.Fehlertext1
-                    If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                    Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                    Fehler.Fehlertext1 = "»IBAN«"
+                    Fehler.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
+                    Praedikate.FindString = Fehler.Fehlertext1
+                    If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                 End If
             Case FehlerTest.Verfahrensende
                 ' Year 1 means the end date was never set.
                 If CuFASVerfahren.Verfahren.DatumVerfahrensende.Year = "1" Then
-                    Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                    n1.Fehlertext1 = "»Verfahren beendet«"
-                    n1.Fehlertext2 = "im Hauptfenster, Seite »Verfahren«"
-                    Praedikate.FindString = n1.Fehlertext1
-                    If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                    Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                    Fehler.Fehlertext1 = "»Verfahren beendet«"
+                    Fehler.Fehlertext2 = "im Hauptfenster, Seite »Verfahren«"
+                    Praedikate.FindString = Fehler.Fehlertext1
+                    If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                 End If
             Case FehlerTest.Gericht ' Gericht & Verhandlungsort; -> Beginn
                 '17. "Zuständiges Amtsgericht": "Name"
                 If CuFASVerfahren.Amtsdaten.Gericht.Name = "" Then
-                    Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                    n1.Fehlertext1 = "»Zuständiges Amtsgericht: Name«"
-                    n1.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
-                    Praedikate.FindString = n1.Fehlertext1
-                    If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                    Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                    Fehler.Fehlertext1 = "»Zuständiges Amtsgericht: Name«"
+                    Fehler.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
+                    Praedikate.FindString = Fehler.Fehlertext1
+                    If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                 End If
                 '18. "Zuständiges Amtsgericht": "Adresse" - "Straße"
                 If Variante <> 1 Then
                     ' Variante 1 checks only the court's name; otherwise street, PLZ and Ort are
                     ' required as well.
                     If CuFASVerfahren.Amtsdaten.Gericht.Adresse.Strasse = "" Then
-                        Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                        n1.Fehlertext1 = "»Zuständiges Amtsgericht: Straße, Hausnr. (Postfach)«"
-                        n1.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
-                        Praedikate.FindString = n1.Fehlertext1
-                        If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                        Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                        Fehler.Fehlertext1 = "»Zuständiges Amtsgericht: Straße, Hausnr. (Postfach)«"
+                        Fehler.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
+                        Praedikate.FindString = Fehler.Fehlertext1
+                        If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                     End If
                     '19. "Zuständiges Amtsgericht": "Adresse" - "PLZ"
                     If CuFASVerfahren.Amtsdaten.Gericht.Adresse.PLZ = "" Then
-                        Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                        n1.Fehlertext1 = "»Zuständiges Amtsgericht: PLZ«"
-                        n1.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
-                        Praedikate.FindString = n1.Fehlertext1
-                        If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                        Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                        Fehler.Fehlertext1 = "»Zuständiges Amtsgericht: PLZ«"
+                        Fehler.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
+                        Praedikate.FindString = Fehler.Fehlertext1
+                        If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                     End If
                     '20. "Zuständiges Amtsgericht": "Adresse" - "Ort"
                     If CuFASVerfahren.Amtsdaten.Gericht.Adresse.Ort = "" Then
-                        Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                        n1.Fehlertext1 = "»Zuständiges Amtsgericht: Ort«"
-                        n1.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
-                        Praedikate.FindString = n1.Fehlertext1
-                        If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                        Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                        Fehler.Fehlertext1 = "»Zuständiges Amtsgericht: Ort«"
+                        Fehler.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
+                        Praedikate.FindString = Fehler.Fehlertext1
+                        If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                     End If
                 End If ' Variante
             Case FehlerTest.Kommune
                 '21. "Stadt-/Gemeindeverwaltung": "Name"
                 If CuFASVerfahren.Amtsdaten.Kommune.Name = "" Then
-                    Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                    n1.Fehlertext1 = "»Stadt-/Gemeindeverwaltung: Name«"
-                    n1.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
-                    Praedikate.FindString = n1.Fehlertext1
-                    If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                    Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                    Fehler.Fehlertext1 = "»Stadt-/Gemeindeverwaltung: Name«"
+                    Fehler.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
+                    Praedikate.FindString = Fehler.Fehlertext1
+                    If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                 End If
                 '22. "Stadt-/Gemeindeverwaltung": "Adresse" - "Straße"
                 If Variante <> 1 Then
                     If CuFASVerfahren.Amtsdaten.Kommune.Adresse.Strasse = "" Then
-                        Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                        n1.Fehlertext1 = "»Stadt-/Gemeindeverwaltung: Straße, Hausnr. (Postfach)«"
-                        n1.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
-                        Praedikate.FindString = n1.Fehlertext1
-                        If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                        Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                        Fehler.Fehlertext1 = "»Stadt-/Gemeindeverwaltung: Straße, Hausnr. (Postfach)«"
+                        Fehler.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
+                        Praedikate.FindString = Fehler.Fehlertext1
+                        If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                     End If
                     ' 23. "Stadt-/Gemeindeverwaltung": "Adresse" - "PLZ"
                     If CuFASVerfahren.Amtsdaten.Kommune.Adresse.PLZ = "" Then
-                        Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                        n1.Fehlertext1 = "»Stadt-/Gemeindeverwaltung: PLZ«"
-                        n1.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
-                        Praedikate.FindString = n1.Fehlertext1
-                        If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                        Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                        Fehler.Fehlertext1 = "»Stadt-/Gemeindeverwaltung: PLZ«"
+                        Fehler.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
+                        Praedikate.FindString = Fehler.Fehlertext1
+                        If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                     End If
                     '24. "Stadt-/Gemeindeverwaltung": "Adresse" - "Ort"
                     If CuFASVerfahren.Amtsdaten.Kommune.Adresse.Ort = "" Then
-                        Dim n1 As New AllgemeineFunktionen.FehlerRueckgabe
-                        n1.Fehlertext1 = "»Stadt-/Gemeindeverwaltung: Ort«"
-                        n1.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
-                        Praedikate.FindString = n1.Fehlertext1
-                        If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(n1)
+                        Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
+                        Fehler.Fehlertext1 = "»Stadt-/Gemeindeverwaltung: Ort«"
+                        Fehler.Fehlertext2 = "in den Programmeinstellungen, Seite »Amtsdaten«"
+                        Praedikate.FindString = Fehler.Fehlertext1
+                        If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                     End If
                 End If ' Variante
         End Select ' Ende Select Pruefe
