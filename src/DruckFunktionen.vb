@@ -661,40 +661,40 @@ Module DruckFunktionen
     ''' pattern, with a trailing comma. Without a main person the result is empty.
     ''' </summary>
     Function DruckFormAufAntragVon() As String
-        Dim LazyCounter As Integer
+        Dim Zaehler As Integer
         Dim Hauptpersonen As New List(Of CuFASDokumentVerfahrenPerson)
         Dim SuchStringListe As New List(Of CuFASDokumentVerfahrenPerson)
         Dim VertraeterListe As New List(Of CuFASDokumentVerfahrenPerson)
         Dim Ausgabe As String = ""
-        For LazyCounter = 0 To CuFASVerfahren.Verfahren.Antragspartei.Count - 1
-            If CuFASVerfahren.Verfahren.Antragspartei(LazyCounter).Typ = PersonTyp.Hauptperson Then Hauptpersonen.Add(CuFASVerfahren.Verfahren.Antragspartei(LazyCounter))
+        For Zaehler = 0 To CuFASVerfahren.Verfahren.Antragspartei.Count - 1
+            If CuFASVerfahren.Verfahren.Antragspartei(Zaehler).Typ = PersonTyp.Hauptperson Then Hauptpersonen.Add(CuFASVerfahren.Verfahren.Antragspartei(Zaehler))
         Next
-        For LazyCounter = 0 To Hauptpersonen.Count - 1
-            If LazyCounter = 0 Then
-                Ausgabe = AllgemeineFunktionen.FormulierePerson(Hauptpersonen(LazyCounter).IDPerson, AnredeFormulierung.vonOhneVon, False)
-            ElseIf LazyCounter < Hauptpersonen.Count - 1 Then
-                Ausgabe = Ausgabe & ", " & AllgemeineFunktionen.FormulierePerson(Hauptpersonen(LazyCounter).IDPerson, AnredeFormulierung.vonOhneVon, False)
-            ElseIf LazyCounter = Hauptpersonen.Count - 1 Then
-                Ausgabe = Ausgabe & " und " & AllgemeineFunktionen.FormulierePerson(Hauptpersonen(LazyCounter).IDPerson, AnredeFormulierung.vonOhneVon, False)
+        For Zaehler = 0 To Hauptpersonen.Count - 1
+            If Zaehler = 0 Then
+                Ausgabe = AllgemeineFunktionen.FormulierePerson(Hauptpersonen(Zaehler).IDPerson, AnredeFormulierung.vonOhneVon, False)
+            ElseIf Zaehler < Hauptpersonen.Count - 1 Then
+                Ausgabe = Ausgabe & ", " & AllgemeineFunktionen.FormulierePerson(Hauptpersonen(Zaehler).IDPerson, AnredeFormulierung.vonOhneVon, False)
+            ElseIf Zaehler = Hauptpersonen.Count - 1 Then
+                Ausgabe = Ausgabe & " und " & AllgemeineFunktionen.FormulierePerson(Hauptpersonen(Zaehler).IDPerson, AnredeFormulierung.vonOhneVon, False)
             End If
             ' Representatives are gathered for every main person, so the same one can come up more
             ' than once.
-            VertraeterListe.AddRange(AllgemeineFunktionen.HatVertreter(Hauptpersonen(LazyCounter).IDPerson))
+            VertraeterListe.AddRange(AllgemeineFunktionen.HatVertreter(Hauptpersonen(Zaehler).IDPerson))
         Next
-        For LazyCounter = 0 To VertraeterListe.Count - 1
+        For Zaehler = 0 To VertraeterListe.Count - 1
             ' Keeps only the first occurrence of each IDPerson, so a representative of several
             ' persons is named once, in order of first appearance.
-            Praedikate.FindString = VertraeterListe(LazyCounter).IDPerson
-            If Not SuchStringListe.Exists(AddressOf Praedikate.SuchePersonID) Then SuchStringListe.Add(VertraeterListe(LazyCounter))
+            Praedikate.FindString = VertraeterListe(Zaehler).IDPerson
+            If Not SuchStringListe.Exists(AddressOf Praedikate.SuchePersonID) Then SuchStringListe.Add(VertraeterListe(Zaehler))
         Next
         If SuchStringListe.Count > 0 Then
-            For LazyCounter = 0 To SuchStringListe.Count - 1
-                If LazyCounter = 0 Then
-                    Ausgabe = Ausgabe & ", gesetzlich vertreten von " & AllgemeineFunktionen.FormulierePerson(SuchStringListe(LazyCounter).IDPerson, AnredeFormulierung.vonOhneVon, False)
-                ElseIf LazyCounter < SuchStringListe.Count - 1 Then
-                    Ausgabe = Ausgabe & ", " & AllgemeineFunktionen.FormulierePerson(SuchStringListe(LazyCounter).IDPerson, AnredeFormulierung.vonOhneVon, False)
-                ElseIf LazyCounter = SuchStringListe.Count - 1 Then
-                    Ausgabe = Ausgabe & " und " & AllgemeineFunktionen.FormulierePerson(SuchStringListe(LazyCounter).IDPerson, AnredeFormulierung.vonOhneVon, False)
+            For Zaehler = 0 To SuchStringListe.Count - 1
+                If Zaehler = 0 Then
+                    Ausgabe = Ausgabe & ", gesetzlich vertreten von " & AllgemeineFunktionen.FormulierePerson(SuchStringListe(Zaehler).IDPerson, AnredeFormulierung.vonOhneVon, False)
+                ElseIf Zaehler < SuchStringListe.Count - 1 Then
+                    Ausgabe = Ausgabe & ", " & AllgemeineFunktionen.FormulierePerson(SuchStringListe(Zaehler).IDPerson, AnredeFormulierung.vonOhneVon, False)
+                ElseIf Zaehler = SuchStringListe.Count - 1 Then
+                    Ausgabe = Ausgabe & " und " & AllgemeineFunktionen.FormulierePerson(SuchStringListe(Zaehler).IDPerson, AnredeFormulierung.vonOhneVon, False)
                 End If
             Next
             ' The trailing comma is added only when representatives were named, closing the
@@ -709,44 +709,44 @@ Module DruckFunktionen
     ''' surnames appear once. With no main person, only the suffix in parentheses is returned.
     ''' </summary>
     Function DruckFormAgegenB(Optional ByVal Antragsgegner As Boolean = False) As String
-        Dim LazyCounter As Integer
+        Dim Zaehler As Integer
         Dim Hauptpersonen As New List(Of CuFASDokumentVerfahrenPerson)
         Dim TempText As String = ""
         Dim Ausgabe As String = ""
         Select Case Antragsgegner
             Case False
-                For LazyCounter = 0 To CuFASVerfahren.Verfahren.Antragspartei.Count - 1
-                    If CuFASVerfahren.Verfahren.Antragspartei(LazyCounter).Typ = PersonTyp.Hauptperson Then Hauptpersonen.Add(CuFASVerfahren.Verfahren.Antragspartei(LazyCounter))
+                For Zaehler = 0 To CuFASVerfahren.Verfahren.Antragspartei.Count - 1
+                    If CuFASVerfahren.Verfahren.Antragspartei(Zaehler).Typ = PersonTyp.Hauptperson Then Hauptpersonen.Add(CuFASVerfahren.Verfahren.Antragspartei(Zaehler))
                 Next
-                For LazyCounter = 0 To Hauptpersonen.Count - 1
-                    TempText = Hauptpersonen(LazyCounter).Name
-                    If Hauptpersonen(LazyCounter).Anrede = PersonAnrede.Eheleute And Hauptpersonen(LazyCounter).Name2 <> Hauptpersonen(LazyCounter).Name Then
-                        TempText &= "/" & Hauptpersonen(LazyCounter).Name2
+                For Zaehler = 0 To Hauptpersonen.Count - 1
+                    TempText = Hauptpersonen(Zaehler).Name
+                    If Hauptpersonen(Zaehler).Anrede = PersonAnrede.Eheleute And Hauptpersonen(Zaehler).Name2 <> Hauptpersonen(Zaehler).Name Then
+                        TempText &= "/" & Hauptpersonen(Zaehler).Name2
                     End If
-                    If LazyCounter = 0 Then
+                    If Zaehler = 0 Then
                         Ausgabe = TempText
-                    ElseIf LazyCounter < Hauptpersonen.Count - 1 Then
+                    ElseIf Zaehler < Hauptpersonen.Count - 1 Then
                         Ausgabe = Ausgabe & ", " & TempText
-                    ElseIf LazyCounter = Hauptpersonen.Count - 1 Then
+                    ElseIf Zaehler = Hauptpersonen.Count - 1 Then
                         Ausgabe = Ausgabe & " und " & TempText
                     End If
                 Next
                 Ausgabe &= " (Antragspartei)"
             Case True
                 Hauptpersonen.Clear()
-                For LazyCounter = 0 To CuFASVerfahren.Verfahren.Gegenpartei.Count - 1
-                    If CuFASVerfahren.Verfahren.Gegenpartei(LazyCounter).Typ = PersonTyp.Hauptperson Then Hauptpersonen.Add(CuFASVerfahren.Verfahren.Gegenpartei(LazyCounter))
+                For Zaehler = 0 To CuFASVerfahren.Verfahren.Gegenpartei.Count - 1
+                    If CuFASVerfahren.Verfahren.Gegenpartei(Zaehler).Typ = PersonTyp.Hauptperson Then Hauptpersonen.Add(CuFASVerfahren.Verfahren.Gegenpartei(Zaehler))
                 Next
-                For LazyCounter = 0 To Hauptpersonen.Count - 1
-                    TempText = Hauptpersonen(LazyCounter).Name
-                    If Hauptpersonen(LazyCounter).Anrede = PersonAnrede.Eheleute And Hauptpersonen(LazyCounter).Name2 <> Hauptpersonen(LazyCounter).Name Then
-                        TempText &= "/" & Hauptpersonen(LazyCounter).Name2
+                For Zaehler = 0 To Hauptpersonen.Count - 1
+                    TempText = Hauptpersonen(Zaehler).Name
+                    If Hauptpersonen(Zaehler).Anrede = PersonAnrede.Eheleute And Hauptpersonen(Zaehler).Name2 <> Hauptpersonen(Zaehler).Name Then
+                        TempText &= "/" & Hauptpersonen(Zaehler).Name2
                     End If
-                    If LazyCounter = 0 Then
+                    If Zaehler = 0 Then
                         Ausgabe &= TempText
-                    ElseIf LazyCounter < Hauptpersonen.Count - 1 Then
+                    ElseIf Zaehler < Hauptpersonen.Count - 1 Then
                         Ausgabe = Ausgabe & ", " & TempText
-                    ElseIf LazyCounter = Hauptpersonen.Count - 1 Then
+                    ElseIf Zaehler = Hauptpersonen.Count - 1 Then
                         Ausgabe = Ausgabe & " und " & TempText
                     End If
                 Next
@@ -956,8 +956,8 @@ Module DruckFunktionen
                     End Select
                     TempParteiListe.AddRange(Partei.AlsListe.FindAll(AddressOf Praedikate.SuchePersonenTyp))
                 Next
-                For LazyCounter As Integer = 0 To TempParteiListe.Count - 1
-                    With TempParteiListe.Item(LazyCounter)
+                For Zaehler As Integer = 0 To TempParteiListe.Count - 1
+                    With TempParteiListe.Item(Zaehler)
                         ' Lawyers without power of attorney are not checked. Below, firms need no
                         ' first name, while Eheleute need both the husband's (Vorname) and the
                         ' wife's (Vorname2).
@@ -1123,8 +1123,8 @@ Module DruckFunktionen
                     End Select
                     Personen.AddRange(AllgemeineFunktionen.CuFASVerfahren.Verfahren.Antragspartei.FindAll(AddressOf Praedikate.SuchePersonenTyp))
                 Next
-                For LazyCounter As Integer = 0 To Personen.Count - 1
-                    With Personen.Item(LazyCounter)
+                For Zaehler As Integer = 0 To Personen.Count - 1
+                    With Personen.Item(Zaehler)
                         ' 4. "Antragspartei": "Vorname" - formuliert
                         If .Vorname = "" And .Anrede <> PersonAnrede.Firma Then
                             Select Case .Anrede
@@ -1167,8 +1167,8 @@ Module DruckFunktionen
                 Praedikate.FindTyp = PersonTyp.Hauptperson
                 Personen.AddRange(AllgemeineFunktionen.CuFASVerfahren.Verfahren.Antragspartei.FindAll(AddressOf Praedikate.SuchePersonenTyp))
                 Personen.AddRange(AllgemeineFunktionen.CuFASVerfahren.Verfahren.Gegenpartei.FindAll(AddressOf Praedikate.SuchePersonenTyp))
-                For LazyCounter As Integer = 0 To Personen.Count - 1
-                    With Personen.Item(LazyCounter)
+                For Zaehler As Integer = 0 To Personen.Count - 1
+                    With Personen.Item(Zaehler)
                         '6. "Antragspartei" bzw. "Gegenpartei": "Name"
                         If .Name = "" Then
                             Select Case .Anrede
