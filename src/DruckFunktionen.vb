@@ -377,7 +377,7 @@ Module DruckFunktionen
     ''' box, the label at the bottom, and the closing 5 mm above the box.
     ''' </summary>
     Sub KastenUnterschrift(ByVal gr As System.Drawing.Graphics, ByVal Verfasser As Unterschrift, Optional ByVal UnterschriftName As String = "", Optional ByVal Grussformel As Boolean = False, Optional ByVal Datum As String = "", Optional ByVal ObereKante As Single = 260)
-        Dim StiftJusitz As New Pen(Brushes.Black, 0.25)
+        Dim Stift As New Pen(Brushes.Black, 0.25)
         Dim Schrift As New Font("Arial", 6)
         Dim SchriftEinrueckung As New Font("Arial", 8)
         Dim SchriftGruss As New Font("Arial", 10)
@@ -385,7 +385,7 @@ Module DruckFunktionen
         With gr
             .PageUnit = GraphicsUnit.Millimeter
             ' Rahmen
-            .DrawRectangle(StiftJusitz, 12, ObereKante, 90, 20)
+            .DrawRectangle(Stift, 12, ObereKante, 90, 20)
             ' Unterschrift
             If Verfasser = Unterschrift.Individuell Then TempName = UnterschriftName
             If Verfasser = Unterschrift.Schiedsperson Then
@@ -446,7 +446,7 @@ Module DruckFunktionen
     ''' </summary>
     Function DruckAktenzeichen(ByVal gr As System.Drawing.Graphics, Optional ByVal Briefkopf As Boolean = False) As Single
         Dim Anwaelte As New List(Of CuFASDokumentVerfahrenPerson)
-        Dim AnwaeltName As String = ""
+        Dim Kanzlei As String = ""
         Dim TempText As String = ""
         Dim Zaehler As Integer
         Dim Startposition As Single = 56
@@ -460,15 +460,15 @@ Module DruckFunktionen
         Anwaelte.Sort(AddressOf Praedikate.SortiereNachName)
         For Zaehler = 0 To Anwaelte.Count - 1
             If Anwaelte(Zaehler).Aktenzeichen <> "" Then
-                AnwaeltName = ""
+                Kanzlei = ""
                 ' Name2 holds the firm name; when present it is added as "(Kanzlei …)".
                 If Trim(Anwaelte(Zaehler).Name2) <> "" Then
-                    AnwaeltName = " (Kanzlei " & Trim(Anwaelte(Zaehler).Name2) & ")"
+                    Kanzlei = " (Kanzlei " & Trim(Anwaelte(Zaehler).Name2) & ")"
                 End If
                 If Anwaelte(Zaehler).Anrede = PersonAnrede.Frau Then
-                    TempText &= "RAin " & Anwaelte(Zaehler).Vorname & " " & Anwaelte(Zaehler).Name & AnwaeltName & ": Az. " & Anwaelte(Zaehler).Aktenzeichen
+                    TempText &= "RAin " & Anwaelte(Zaehler).Vorname & " " & Anwaelte(Zaehler).Name & Kanzlei & ": Az. " & Anwaelte(Zaehler).Aktenzeichen
                 Else
-                    TempText &= "RA " & Anwaelte(Zaehler).Vorname & " " & Anwaelte(Zaehler).Name & AnwaeltName & ": Az. " & Anwaelte(Zaehler).Aktenzeichen
+                    TempText &= "RA " & Anwaelte(Zaehler).Vorname & " " & Anwaelte(Zaehler).Name & Kanzlei & ": Az. " & Anwaelte(Zaehler).Aktenzeichen
                 End If
                 If Zaehler <> (Anwaelte.Count - 1) Then
                     TempText &= vbNewLine
@@ -575,7 +575,7 @@ Module DruckFunktionen
                         End If
                     End If
                 Case Else
-                    If [Akkusativ] Then
+                    If Akkusativ Then
                         TempText = AllgemeineFunktionen.FormulierePerson(.IDPerson, AnredeFormulierung.Empfaenger, False, True)
                     Else
                         TempText = AllgemeineFunktionen.FormulierePerson(.IDPerson, AnredeFormulierung.Normal, False, True)
@@ -663,8 +663,8 @@ Module DruckFunktionen
     Function DruckFormAufAntragVon() As String
         Dim Zaehler As Integer
         Dim Hauptpersonen As New List(Of CuFASDokumentVerfahrenPerson)
-        Dim SuchStringListe As New List(Of CuFASDokumentVerfahrenPerson)
-        Dim VertraeterListe As New List(Of CuFASDokumentVerfahrenPerson)
+        Dim EindeutigeVertreter As New List(Of CuFASDokumentVerfahrenPerson)
+        Dim VertreterListe As New List(Of CuFASDokumentVerfahrenPerson)
         Dim Ausgabe As String = ""
         For Zaehler = 0 To CuFASVerfahren.Verfahren.Antragspartei.Count - 1
             If CuFASVerfahren.Verfahren.Antragspartei(Zaehler).Typ = PersonTyp.Hauptperson Then Hauptpersonen.Add(CuFASVerfahren.Verfahren.Antragspartei(Zaehler))
@@ -679,22 +679,22 @@ Module DruckFunktionen
             End If
             ' Representatives are gathered for every main person, so the same one can come up more
             ' than once.
-            VertraeterListe.AddRange(AllgemeineFunktionen.HatVertreter(Hauptpersonen(Zaehler).IDPerson))
+            VertreterListe.AddRange(AllgemeineFunktionen.HatVertreter(Hauptpersonen(Zaehler).IDPerson))
         Next
-        For Zaehler = 0 To VertraeterListe.Count - 1
+        For Zaehler = 0 To VertreterListe.Count - 1
             ' Keeps only the first occurrence of each IDPerson, so a representative of several
             ' persons is named once, in order of first appearance.
-            Praedikate.FindString = VertraeterListe(Zaehler).IDPerson
-            If Not SuchStringListe.Exists(AddressOf Praedikate.SuchePersonID) Then SuchStringListe.Add(VertraeterListe(Zaehler))
+            Praedikate.FindString = VertreterListe(Zaehler).IDPerson
+            If Not EindeutigeVertreter.Exists(AddressOf Praedikate.SuchePersonID) Then EindeutigeVertreter.Add(VertreterListe(Zaehler))
         Next
-        If SuchStringListe.Count > 0 Then
-            For Zaehler = 0 To SuchStringListe.Count - 1
+        If EindeutigeVertreter.Count > 0 Then
+            For Zaehler = 0 To EindeutigeVertreter.Count - 1
                 If Zaehler = 0 Then
-                    Ausgabe = Ausgabe & ", gesetzlich vertreten von " & AllgemeineFunktionen.FormulierePerson(SuchStringListe(Zaehler).IDPerson, AnredeFormulierung.vonOhneVon, False)
-                ElseIf Zaehler < SuchStringListe.Count - 1 Then
-                    Ausgabe = Ausgabe & ", " & AllgemeineFunktionen.FormulierePerson(SuchStringListe(Zaehler).IDPerson, AnredeFormulierung.vonOhneVon, False)
-                ElseIf Zaehler = SuchStringListe.Count - 1 Then
-                    Ausgabe = Ausgabe & " und " & AllgemeineFunktionen.FormulierePerson(SuchStringListe(Zaehler).IDPerson, AnredeFormulierung.vonOhneVon, False)
+                    Ausgabe = Ausgabe & ", gesetzlich vertreten von " & AllgemeineFunktionen.FormulierePerson(EindeutigeVertreter(Zaehler).IDPerson, AnredeFormulierung.vonOhneVon, False)
+                ElseIf Zaehler < EindeutigeVertreter.Count - 1 Then
+                    Ausgabe = Ausgabe & ", " & AllgemeineFunktionen.FormulierePerson(EindeutigeVertreter(Zaehler).IDPerson, AnredeFormulierung.vonOhneVon, False)
+                ElseIf Zaehler = EindeutigeVertreter.Count - 1 Then
+                    Ausgabe = Ausgabe & " und " & AllgemeineFunktionen.FormulierePerson(EindeutigeVertreter(Zaehler).IDPerson, AnredeFormulierung.vonOhneVon, False)
                 End If
             Next
             ' The trailing comma is added only when representatives were named, closing the
