@@ -873,7 +873,7 @@ Module DruckFunktionen
                             Praedikate.FindString = Fehler.Fehlertext1
                             If Not Fehlerliste.Exists(AddressOf Praedikate.SucheFehlertext) Then Fehlerliste.Add(Fehler)
                         End If
-                    End If ' Variante 1 bzw. Die anderen Angabe, hier: Nur GN prüfen
+                    End If ' Variante 1: Telefon nicht prüfen
                 End If ' Variante 2 = Hauptseite
             Case FehlerTest.VerfahrensNummern ' Hauptseite 1; Unterpunkt bei Fehlertext beschreiben; -> Beginn
                 ' 1. „Geschaeftsnummer“ – wenn nicht vorhanden: 
