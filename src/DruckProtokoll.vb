@@ -56,7 +56,7 @@ Public Class DruckProtokoll
     Protected Overrides Sub DruckeSeite(e As PrintPageEventArgs)
         Dim g As Graphics = e.Graphics
         Dim FontFett As New Font("Arial", 10, FontStyle.Bold)
-        Dim Urschrift As Boolean = comboTyp.SelectedIndex = 0
+        Dim Urschrift As Boolean = comboTyp.SelectedIndex = CuFASDokumentFormulardruckProtokollTyp.Urschrift
         Dim Unterschriften As Single = If(Urschrift, 235, 260)
         Dim Oben As Single = If(SeitenGesamt = 1, 36, 12)
         Dim Y As Single = Oben + 24
@@ -95,9 +95,9 @@ Public Class DruckProtokoll
             KastenUnterschrift(g, Unterschrift.Individuell, "Unterschrift Gegenpartei", False, "", Unterschriften)
             g.TranslateTransform(-96, 0)
         Else
-            TextKasten(g, If(comboTyp.SelectedIndex = 1, "Die Übereinstimmung dieser Abschrift mit der Urschrift wird beglaubigt. Abschrift für ", "Vorstehende Ausfertigung wird ") &
+            TextKasten(g, If(comboTyp.SelectedIndex = CuFASDokumentFormulardruckProtokollTyp.Abschrift, "Die Übereinstimmung dieser Abschrift mit der Urschrift wird beglaubigt. Abschrift für ", "Vorstehende Ausfertigung wird ") &
                        FormulierePerson(Empfaenger(comboEmpfaenger.SelectedIndex).IDPerson, AnredeFormulierung.Empfaenger) &
-                       If(comboTyp.SelectedIndex = 1, ".", " erteilt."), New Font("Arial", 10), Unterschriften - 12, 10, 10)
+                       If(comboTyp.SelectedIndex = CuFASDokumentFormulardruckProtokollTyp.Abschrift, ".", " erteilt."), New Font("Arial", 10), Unterschriften - 12, 10, 10)
         End If
         ' Die Urschrift unterschreibt die Schiedsperson am Tag der Verhandlung, Abschrift und
         ' Ausfertigung am Tag des Drucks.
