@@ -84,9 +84,9 @@ Partial Module AllgemeineFunktionen
                     ergebnis = "Sachverständige/r"
             End Select
         End If
-        ' Appends the party suffix to every type except the one with value 0, so Komplett has no
-        ' effect on that type.
-        If Komplett And (Typ <> 0) Then
+        ' Appends the party suffix to every type except Hauptperson, so Komplett has no effect on
+        ' that type.
+        If Komplett And (Typ <> PersonTyp.Hauptperson) Then
             If inPartei = Partei.Antragspartei Then ergebnis = ergebnis + " der Antragspartei" Else ergebnis = ergebnis + " der Gegenpartei"
         End If
 
@@ -251,7 +251,7 @@ Partial Module AllgemeineFunktionen
                             If .Name2 <> "" Then Zusatz = Zusatz + "geb. " + .Name2 + ", "
                             ' An unset Date has year 1, so a birthday left at its default is
                             ' skipped rather than printed as year 1.
-                            If .Geburtstag.Year <> CDbl("1") Then Zusatz = Zusatz + "geb. am " + CStr(.Geburtstag)
+                            If .Geburtstag.Year <> "1" Then Zusatz = Zusatz + "geb. am " + CStr(.Geburtstag)
                         End If
                         Zusatz = Trim(Zusatz)
                         ' Drops the trailing comma left when the birth name is present but the
