@@ -115,8 +115,6 @@ Partial Module AllgemeineFunktionen
         Dim Zusatz As String = ""
         Dim Adresse As String = ""
 
-        Dim tmp_Person As CuFASDokumentVerfahrenPerson
-
         ' "p0" stands for the arbitrator, whose data comes from the office data instead of the
         ' case's person list.
         If PersonID = "p0" Then
@@ -154,8 +152,7 @@ Partial Module AllgemeineFunktionen
                 If Adresse <> "" Then Formulierung = Formulierung + ", " + Trim(Adresse) + ","
             End If
         Else
-            tmp_Person = ErmittlePerson(PersonID)
-            With tmp_Person
+            With ErmittlePerson(PersonID)
                 If .Anrede = PersonAnrede.Herr Then
                     Select Case Anrede
                         Case AnredeFormulierung.Normal, AnredeFormulierung.Satzanfang
