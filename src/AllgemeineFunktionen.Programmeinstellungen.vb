@@ -122,9 +122,9 @@ Partial Module AllgemeineFunktionen
         If Not GetSetting("Cufas", "amtsdaten", "name", "") = "" Then
             ' The last space-separated word becomes the surname and the rest becomes the first
             ' names. Example: "Anna Maria Muster" gives Vorname "Anna Maria" and Name "Muster".
-            Dim _name() As String = Trim(GetSetting("Cufas", "amtsdaten", "name", "")).Split(" ")
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CuFAS2\Amtsdaten", "SchiedspersonVorname", Trim(String.Join(" ", _name, 0, _name.Length - 1)))
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CuFAS2\Amtsdaten", "SchiedspersonName", _name(_name.Length - 1))
+            Dim Namensteile() As String = Trim(GetSetting("Cufas", "amtsdaten", "name", "")).Split(" ")
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CuFAS2\Amtsdaten", "SchiedspersonVorname", Trim(String.Join(" ", Namensteile, 0, Namensteile.Length - 1)))
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CuFAS2\Amtsdaten", "SchiedspersonName", Namensteile(Namensteile.Length - 1))
         End If
         ' Anything other than "Frau", including a missing value, writes 0.
         If GetSetting("Cufas", "amtsdaten", "geschlecht", "") = "Frau" Then
@@ -199,16 +199,16 @@ Partial Module AllgemeineFunktionen
                                                              "AnzahlLetzteDateien", _
                                                              "4"))
         Dim Dateien(10) As String
-        Dim Datei1, i As Integer
+        Dim Eintraege, i As Integer
         Dim Ziel As Integer
         Dim Anfang As Integer = 6 'Position in DateiMenü, an der die letzten Dateien eingehängt werden
         Dim Tiefe As Integer = 1
 
         If Leeren = False Then
-            Datei1 = 0
+            Eintraege = 0
             If Not Datei = "" Then
-                Dateien(Datei1) = Datei
-                Datei1 = Datei1 + 1
+                Dateien(Eintraege) = Datei
+                Eintraege = Eintraege + 1
             End If
         End If
         For i = 1 To 8
@@ -223,10 +223,10 @@ Partial Module AllgemeineFunktionen
                 My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", _
                                               "LetzteDatei" & CStr(i), _
                                               Nothing) <> "") Then
-                Dateien(Datei1) = CStr(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", _
-                                                                      "LetzteDatei" & CStr(i), _
-                                                                      Nothing))
-                Datei1 = Datei1 + 1
+                Dateien(Eintraege) = CStr(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CuFAS2\Einstellungen", _
+                                                                         "LetzteDatei" & CStr(i), _
+                                                                         Nothing))
+                Eintraege = Eintraege + 1
             End If
             ' Every LetzteDatei1 to 8 value is deleted here, kept or not, so the stored list is
             ' rebuilt from Dateien below. With Leeren = True nothing is written back, so the
