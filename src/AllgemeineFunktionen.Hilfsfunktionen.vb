@@ -49,7 +49,6 @@ Partial Module AllgemeineFunktionen
                     .checkInfoOption.Visible = False
                     .ConfigureButtons("OK", "", "")
                     .ShowDialog()
-                    Dim Rueckgabe As InfoRueckgabe = .UserReturns
                 End With
                 ' False only when the copy failed. An existing file or a successful copy returns
                 ' True.
