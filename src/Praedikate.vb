@@ -112,8 +112,8 @@ Module Praedikate
         End If
     End Function
 
-    Public Function SucheRechnungID(ByVal og As CuFASDokumentVerfahrenFinanzenRechnung) As Boolean
-        If og.IDRechnung = FindString Then
+    Public Function SucheRechnungID(ByVal rechnung As CuFASDokumentVerfahrenFinanzenRechnung) As Boolean
+        If rechnung.IDRechnung = FindString Then
             Return True
         Else
 
