@@ -84,9 +84,9 @@ Partial Module AllgemeineFunktionen
                     ergebnis = "Sachverständige/r"
             End Select
         End If
-        ' Appends the party suffix to every type except the one with value 0, so Komplett has no
-        ' effect on that type.
-        If Komplett And (Typ <> 0) Then
+        ' Appends the party suffix to every type except Hauptperson, so Komplett has no effect on
+        ' that type.
+        If Komplett And (Typ <> PersonTyp.Hauptperson) Then
             If inPartei = Partei.Antragspartei Then ergebnis = ergebnis + " der Antragspartei" Else ergebnis = ergebnis + " der Gegenpartei"
         End If
 
@@ -114,8 +114,6 @@ Partial Module AllgemeineFunktionen
         Dim Formulierung As String = ""
         Dim Zusatz As String = ""
         Dim Adresse As String = ""
-
-        Dim tmp_Person As CuFASDokumentVerfahrenPerson
 
         ' "p0" stands for the arbitrator, whose data comes from the office data instead of the
         ' case's person list.
@@ -154,8 +152,7 @@ Partial Module AllgemeineFunktionen
                 If Adresse <> "" Then Formulierung = Formulierung + ", " + Trim(Adresse) + ","
             End If
         Else
-            tmp_Person = ErmittlePerson(PersonID)
-            With tmp_Person
+            With ErmittlePerson(PersonID)
                 If .Anrede = PersonAnrede.Herr Then
                     Select Case Anrede
                         Case AnredeFormulierung.Normal, AnredeFormulierung.Satzanfang
@@ -251,7 +248,7 @@ Partial Module AllgemeineFunktionen
                             If .Name2 <> "" Then Zusatz = Zusatz + "geb. " + .Name2 + ", "
                             ' An unset Date has year 1, so a birthday left at its default is
                             ' skipped rather than printed as year 1.
-                            If .Geburtstag.Year <> CDbl("1") Then Zusatz = Zusatz + "geb. am " + CStr(.Geburtstag)
+                            If .Geburtstag.Year <> "1" Then Zusatz = Zusatz + "geb. am " + CStr(.Geburtstag)
                         End If
                         Zusatz = Trim(Zusatz)
                         ' Drops the trailing comma left when the birth name is present but the
