@@ -42,12 +42,12 @@ Public Class DruckLadung
     ''' comboNachricht and comboTermine stands for LadungListe(i), NachrichtListe(i) and
     ''' TempTerminListe(i). Later code relies on these indexes matching.
     ''' </summary>
-    Private Sub DruckAntrag_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub DruckLadung_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'Variablendeklaration
 
         Dim i, r, j, k As Integer
-        Dim c As String
-        Dim ZweiterTermin As String = ""
+        Dim ArbeitsDrucker As String
+        Dim TerminDatum As String = ""
         Dim AktiveListe As New List(Of CuFASDokumentVerfahrenPerson)
         Dim AktiveListe2 As New List(Of CuFASDokumentVerfahrenPerson)
         Dim ParteiString As String = ""
@@ -62,11 +62,11 @@ Public Class DruckLadung
         If comboDrucker.Items.Count > 0 Then ' Voreingestellten Drucker auswählen
             ' The printer of the last real print (AktuellerDrucker, set in Druckjob_EndPrint) wins
             ' over the document's default.
-            If AktuellerDrucker <> "" Then c = AktuellerDrucker Else c = Druckjob.PrinterSettings.PrinterName
+            If AktuellerDrucker <> "" Then ArbeitsDrucker = AktuellerDrucker Else ArbeitsDrucker = Druckjob.PrinterSettings.PrinterName
 
             For i = 0 To comboDrucker.Items.Count - 1
-                If comboDrucker.Items(i).ToString = c Then
-                    comboDrucker.Text = c
+                If comboDrucker.Items(i).ToString = ArbeitsDrucker Then
+                    comboDrucker.Text = ArbeitsDrucker
                     Exit For
                 End If
             Next
@@ -91,14 +91,14 @@ Public Class DruckLadung
             ' Year 1 is the Date default, meaning no postponed date, so the original date is
             ' listed.
             If TempTerminListe(i).VerschobenerTermin.DatumUhrzeit.Year = "1" Then
-                ZweiterTermin = Format(TempTerminListe(i).DatumUhrzeit, "dd.MM.yyyy")
+                TerminDatum = Format(TempTerminListe(i).DatumUhrzeit, "dd.MM.yyyy")
             Else
-                ZweiterTermin = Format(TempTerminListe(i).VerschobenerTermin.DatumUhrzeit, "dd.MM.yyyy")
+                TerminDatum = Format(TempTerminListe(i).VerschobenerTermin.DatumUhrzeit, "dd.MM.yyyy")
             End If
 
             ' Text of the form "<date> | 3. Termin", where the number is the position in
             ' TempTerminListe plus 1.
-            comboTermine.Items.Add(ZweiterTermin & " | " & i + 1 & ". Termin")
+            comboTermine.Items.Add(TerminDatum & " | " & i + 1 & ". Termin")
         Next
         ' The latest date is preselected; with no dates the index becomes -1.
         comboTermine.SelectedIndex = comboTermine.Items.Count - 1
