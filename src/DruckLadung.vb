@@ -487,7 +487,7 @@ Public Class DruckLadung
         Dim FontFett As New Font("Arial", 10, FontStyle.Bold)
         Dim FontGross As New Font("Arial", 12, FontStyle.Bold)
         Dim FontKastenText As New Font("Arial", 8, FontStyle.Bold)
-        Dim Kurzbeschreibung As KastenRueckgabe
+        Dim Kasten As KastenRueckgabe
 
         Dim TempString As String = ""
         Dim ScheinString As String = ""
@@ -535,8 +535,8 @@ Public Class DruckLadung
                 Adressfeld(g, Adressat, checkVermerkPZU.Checked)
                 ' The file number's bottom Y plus a 2.5 mm gap.
                 LaufendesY = DruckAktenzeichen(g, True) + 2.5
-                Kurzbeschreibung = TextKasten(g, CuFASVerfahren.Amtsdaten.Schiedsperson.Adresse.Ort & ", " & Format(Date.Now, "dd.MM.yyyy"), FontNormal, LaufendesY, 10, 10, 15, 180, Ausrichtung.RechtsUnten, Ausrichtung.LinksOben)
-                LaufendesY += Kurzbeschreibung.KastenHoehe + 1
+                Kasten = TextKasten(g, CuFASVerfahren.Amtsdaten.Schiedsperson.Adresse.Ort & ", " & Format(Date.Now, "dd.MM.yyyy"), FontNormal, LaufendesY, 10, 10, 15, 180, Ausrichtung.RechtsUnten, Ausrichtung.LinksOben)
+                LaufendesY += Kasten.KastenHoehe + 1
             Else
                 KleinerKasten(g, False, False, False, 0, 285)
                 If radioLadung.Checked Then
@@ -604,9 +604,9 @@ Public Class DruckLadung
                 If RestText <> "" Then TempString = RestText Else TempString = DruckFormBriefanrede(Adressat)
                 ' Both height arguments are measured from LaufendesY. The first reaches the top of
                 ' the instruction block at 249 - HoeheSchein - 3 mm, the second the 277 mm limit.
-                Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
                 ' False ends the page, and the next call comes back to this same block.
-                If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 ' The gap is added only when something was printed.
                 If TempString <> "" Then LaufendesY += 4
             End If
@@ -617,76 +617,76 @@ Public Class DruckLadung
                 ' Wiederaufnahme im Zivilverfahren
                 If Zaehler < 2 Then
                     If RestText <> "" Then TempString = RestText Else TempString = "auf Antrag von"
-                    Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
                     ' This undoes the height Zaehlen will add, so the bold text of the next block
                     ' starts on the same line, right of this label (x 80 instead of 15).
-                    LaufendesY -= Kurzbeschreibung.KastenHoehe
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    LaufendesY -= Kasten.KastenHoehe
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 If Zaehler < 3 Then
                     If RestText <> "" Then TempString = RestText Else TempString = DruckFormAufAntragVon()
-                    Kurzbeschreibung = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 80, 115, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 80, 115, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 If Zaehler < 4 Then
                     If RestText <> "" Then TempString = RestText Else TempString = "habe ich das Verfahren in der Sache"
-                    Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    LaufendesY -= Kurzbeschreibung.KastenHoehe
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    LaufendesY -= Kasten.KastenHoehe
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 If Zaehler < 5 Then
                     If RestText <> "" Then TempString = RestText Else TempString = DruckFormAgegenB(False)
-                    Kurzbeschreibung = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 80, 115, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 80, 115, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 If Zaehler < 6 Then
                     If RestText <> "" Then TempString = RestText Else TempString = "gegen"
-                    Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    LaufendesY -= Kurzbeschreibung.KastenHoehe
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    LaufendesY -= Kasten.KastenHoehe
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 If Zaehler < 7 Then
                     If RestText <> "" Then TempString = RestText Else TempString = DruckFormAgegenB(True)
-                    Kurzbeschreibung = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 80, 115, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 80, 115, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                     LaufendesY += 2
                 End If
                 If Zaehler < 8 Then
                     If RestText <> "" Then TempString = RestText Else TempString = "wieder aufgenommen und den Termin zur Verhandlung anberaumt auf"
-                    Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 LaufendesY += 3
             ElseIf lblTermine1b.Visible And CuFASVerfahren.Verfahren.Rechtsform = CuFASDokumentVerfahrenRechtsform.Strafrecht Then
                 ' Zweiter Termin im Strafverfahren
                 If Zaehler < 2 Then
                     If RestText <> "" Then TempString = RestText Else TempString = "im Verfahren"
-                    Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
                     ' Net zero advance, so the bold case text follows on this line at x 55.
-                    LaufendesY -= Kurzbeschreibung.KastenHoehe
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    LaufendesY -= Kasten.KastenHoehe
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 If Zaehler < 3 Then
                     If RestText <> "" Then TempString = RestText Else TempString = DruckFormAgegenB(False)
-                    Kurzbeschreibung = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 55, 140, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 55, 140, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 If Zaehler < 4 Then
                     If RestText <> "" Then TempString = RestText Else TempString = "gegen"
-                    Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    LaufendesY -= Kurzbeschreibung.KastenHoehe
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    LaufendesY -= Kasten.KastenHoehe
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 If Zaehler < 5 Then
                     If RestText <> "" Then TempString = RestText Else TempString = DruckFormAgegenB(True)
-                    Kurzbeschreibung = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 55, 140, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 55, 140, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                     LaufendesY += 2
                 End If
                 If Zaehler < 6 Then
                     If RestText <> "" Then TempString = RestText Else TempString = "habe ich gemäß § 39 Abs. 3 SchAG NRW einen zweiten Termin zur Schlichtungsverhandlung anberaumt auf"
-                    Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 LaufendesY += 3
                 ' This branch ends at block 5, with Zaehler then at 6. Jumping to 8 lines it up
@@ -697,43 +697,43 @@ Public Class DruckLadung
                 ' Erster Termin
                 If Zaehler < 2 Then
                     If RestText <> "" Then TempString = RestText Else TempString = "auf Antrag von"
-                    Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
                     ' Same-line layout as above, with the bold text at x 55.
-                    LaufendesY -= Kurzbeschreibung.KastenHoehe
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    LaufendesY -= Kasten.KastenHoehe
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 If Zaehler < 3 Then
                     If RestText <> "" Then TempString = RestText Else TempString = DruckFormAufAntragVon()
-                    Kurzbeschreibung = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 55, 140, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 55, 140, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 If Zaehler < 4 Then
                     If RestText <> "" Then TempString = RestText Else TempString = "habe ich in der Sache"
-                    Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    LaufendesY -= Kurzbeschreibung.KastenHoehe
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    LaufendesY -= Kasten.KastenHoehe
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 If Zaehler < 5 Then
                     If RestText <> "" Then TempString = RestText Else TempString = DruckFormAgegenB(False)
-                    Kurzbeschreibung = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 55, 140, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 55, 140, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 If Zaehler < 6 Then
                     If RestText <> "" Then TempString = RestText Else TempString = "gegen"
-                    Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    LaufendesY -= Kurzbeschreibung.KastenHoehe
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    LaufendesY -= Kasten.KastenHoehe
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 If Zaehler < 7 Then
                     If RestText <> "" Then TempString = RestText Else TempString = DruckFormAgegenB(True)
-                    Kurzbeschreibung = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 55, 140, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 55, 140, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                     LaufendesY += 2
                 End If
                 If Zaehler < 8 Then
                     If RestText <> "" Then TempString = RestText Else TempString = "ein Schlichtungsverfahren eingeleitet und den Termin zur Verhandlung anberaumt auf"
-                    Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 LaufendesY += 3
             End If
@@ -792,8 +792,8 @@ Public Class DruckLadung
                             End If
                         End If
                     End If
-                    Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                     If TempString <> "" Then LaufendesY += 3
                 Else
                     ' Online-only hearings skip the block but still advance Zaehler, so the later
@@ -895,8 +895,8 @@ Public Class DruckLadung
                         End If
                     End If
                 End If
-                Kurzbeschreibung = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                Kasten = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 If TempString <> "" Then LaufendesY += 3
             End If
 
@@ -914,8 +914,8 @@ Public Class DruckLadung
                         End If
                         If AktuellerTermin.HinweisOnline <> "" Then TempString = TempString & vbCrLf & vbCrLf & AktuellerTermin.HinweisOnline
                     End If
-                    Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                     If TempString <> "" Then LaufendesY += 4
                 Else
                     ' Without an online part the block is skipped but still counted.
@@ -939,8 +939,8 @@ Public Class DruckLadung
                         End If
                         TempString = "Auf die in der Ladung zum 1. Verhandlungstermin (" & Format(ErsterTermin.DatumUhrzeit, "dd.MM.yyyy") & ") ausgeführten Rechtsfolgen eines unentschuldigten Ausbleibens weise ich erneut hin."
                     End If
-                    Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                     If TempString <> "" Then LaufendesY += 4
                 End If
             End If
@@ -968,8 +968,8 @@ Public Class DruckLadung
                         Next
                         TempString = OGText & " habe ich ein Ordnungsgeld gegen Sie festgesetzt. Der entsprechende Bescheid liegt dieser Ladung bei."
                     End If
-                    Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                     If TempString <> "" Then LaufendesY += 4
                 End If
             End If
