@@ -491,7 +491,7 @@ Public Class DruckLadung
 
         Dim TempString As String = ""
         Dim ScheinString As String = ""
-        Dim AusgabenText As Boolean = True ' Steuert, ob die Rechtsfolgenbelehrung für Beteiligte (True) oder für Zeugen und Sachverständige (False) gedruckt wird
+        Dim FuerBeteiligte As Boolean = True ' Steuert, ob die Rechtsfolgenbelehrung für Beteiligte (True) oder für Zeugen und Sachverständige (False) gedruckt wird
         Dim HoeheSchein As Single
         Dim HoeheTermin As Single
         Dim HoeheOrt As Single
@@ -510,7 +510,7 @@ Public Class DruckLadung
 
             ' Witnesses and experts get the short instructions and a different role sentence.
             If Adressat.Typ = PersonTyp.Zeuge Or Adressat.Typ = PersonTyp.Sachverstaendiger Then
-                AusgabenText = False
+                FuerBeteiligte = False
             End If
 
             ' All coordinates from here on are millimetres on an A4 portrait page.
@@ -549,7 +549,7 @@ Public Class DruckLadung
             End If
 
             ' Belehrungstext am Seitenende zusammenstellen
-            If radioLadung.Checked And AusgabenText Then
+            If radioLadung.Checked And FuerBeteiligte Then
                 Select Case CuFASVerfahren.Verfahren.Rechtsform
                     Case CuFASDokumentVerfahrenRechtsform.Zivilrecht
                         HoeheSchein = 23.5
@@ -576,7 +576,7 @@ Public Class DruckLadung
                             ScheinString = ScheinString & vbCrLf & vbCrLf & My.Resources.ladung_belehrung_dsgvo
                         End If
                 End Select
-            ElseIf radioLadung.Checked And Not AusgabenText Then
+            ElseIf radioLadung.Checked And Not FuerBeteiligte Then
                 HoeheSchein = 7
                 ScheinString = My.Resources.ladung_belehrung_sonstige
                 If Not lblTermine1b.Visible Then
@@ -859,7 +859,7 @@ Public Class DruckLadung
                 If RestText <> "" Then
                     TempString = RestText
                 Else
-                    If radioLadung.Checked And AusgabenText Then
+                    If radioLadung.Checked And FuerBeteiligte Then
                         PersonenTyp = ""
                         If Adressat.Anrede = PersonAnrede.Firma Then
                             If Adressat.Name2 = "" Then
@@ -881,7 +881,7 @@ Public Class DruckLadung
                             End If
                         End If
                         TempString = "Sie werden hierzu als " & PersonenTyp & " geladen."
-                    ElseIf radioLadung.Checked And Not AusgabenText Then
+                    ElseIf radioLadung.Checked And Not FuerBeteiligte Then
                         TempString = "Ich bitte Sie, als " & FormulierePersonenTypen(Adressat.Typ, Adressat.Anrede, Partei.Antragspartei, False, True) & " der " & InWelcherPartei(Adressat.IDPerson).AlsText & " an der Verhandlung teilzunehmen."
                     ElseIf radioNachricht.Checked Then
                         If Adressat.Typ = PersonTyp.Dolmetscher Then
@@ -925,7 +925,7 @@ Public Class DruckLadung
 
             ' Hinweis auf die Rechtsfolgen aus der ersten Ladung
             If Zaehler < 14 Then
-                If lblTermine1b.Visible And radioLadung.Checked And AusgabenText Then
+                If lblTermine1b.Visible And radioLadung.Checked And FuerBeteiligte Then
                     If RestText <> "" Then
                         TempString = RestText
                     Else
