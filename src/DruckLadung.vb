@@ -417,12 +417,8 @@ Public Class DruckLadung
     End Sub
 
     Private Sub buttonVorschau_Click(sender As Object, e As EventArgs) Handles buttonVorschau.Click
-        Dim FehlerGefunden As Boolean
-
         ErmittleVariablen()
-        FehlerGefunden = AngabenKontrolle(True)
-
-        If FehlerGefunden Then
+        If AngabenKontrolle(True) Then
             Me.Close()
             Me.Dispose()
         Else ' Dann eben zur Druckvorschau
