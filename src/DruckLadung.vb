@@ -90,7 +90,7 @@ Public Class DruckLadung
         For i = 0 To TempTerminListe.Count - 1
             ' Year 1 is the Date default, meaning no postponed date, so the original date is
             ' listed.
-            If TempTerminListe(i).VerschobenerTermin.DatumUhrzeit.Year = "1" Then
+            If TempTerminListe(i).VerschobenerTermin.DatumUhrzeit.Year = 1 Then
                 TerminDatum = Format(TempTerminListe(i).DatumUhrzeit, "dd.MM.yyyy")
             Else
                 TerminDatum = Format(TempTerminListe(i).VerschobenerTermin.DatumUhrzeit, "dd.MM.yyyy")
@@ -928,7 +928,7 @@ Public Class DruckLadung
                         ' A postponed date in year 1 was never set (the Date default), so the date
                         ' itself counts, otherwise its postponed date. comboTermine2 indexes match
                         ' TempTerminListe because ZweiteTerminliste copies items from index 0 on.
-                        If TempTerminListe(comboTermine2.SelectedIndex).VerschobenerTermin.DatumUhrzeit.Year = "1" Then
+                        If TempTerminListe(comboTermine2.SelectedIndex).VerschobenerTermin.DatumUhrzeit.Year = 1 Then
                             ErsterTermin = TempTerminListe(comboTermine2.SelectedIndex)
                         Else
                             ErsterTermin = TempTerminListe(comboTermine2.SelectedIndex).VerschobenerTermin
@@ -1117,7 +1117,7 @@ Public Class DruckLadung
         ' With no dates, AktuellerTermin keeps its previous value, initially an empty Termin.
         If TempTerminListe.Count > 0 Then
             ' Same year-1 rule as in Load.
-            If TempTerminListe(comboTermine.SelectedIndex).VerschobenerTermin.DatumUhrzeit.Year = "1" Then
+            If TempTerminListe(comboTermine.SelectedIndex).VerschobenerTermin.DatumUhrzeit.Year = 1 Then
                 AktuellerTermin = TempTerminListe(comboTermine.SelectedIndex)
             Else
                 AktuellerTermin = TempTerminListe(comboTermine.SelectedIndex).VerschobenerTermin
