@@ -464,8 +464,8 @@ Public Class DruckLadung
 
     ''' <summary>
     ''' Draws one page per call and keeps its place in fields. Zaehler is the next letter block to
-    ''' print: 0 is the salutation, 1–7 the opening text, 9 the date box, 10–11 the place, 12 the
-    ''' role sentence, 13 the online note, 14 the reminder and 15 the fine note. RestText holds the
+    ''' print: 0 is the salutation, 1–7 the opening text, 8 the date box, 9–10 the place, 11 the
+    ''' role sentence, 12 the online note, 13 the reminder and 14 the fine note. RestText holds the
     ''' unprinted tail of a block and LaufendesY the running Y in millimetres. Blocks below Zaehler
     ''' are skipped, so a later page resumes where the last one stopped.
     ''' </summary>
@@ -686,7 +686,7 @@ Public Class DruckLadung
                 End If
                 LaufendesY += 3
                 ' This branch ends at block 5, with Zaehler then at 6. Jumping to 8 lines it up
-                ' with the other branches, so block 9 (the date box) comes next under the same
+                ' with the other branches, so block 8 (the date box) comes next under the same
                 ' numbering. A later page that resumes past the date box keeps its place.
                 If Zaehler < 8 Then Zaehler = 8
             Else
