@@ -285,7 +285,7 @@ Public Class DruckJahresbericht
                 Druckjob.PrinterSettings.Copies = 1
                 ' Print and preview both force the same paper kind, portrait and one copy, so the
                 ' preview matches the printout.
-                Druckjob.DefaultPageSettings.PaperSize.RawKind = 9
+                Druckjob.DefaultPageSettings.PaperSize.RawKind = PaperKind.A4
                 Druckjob.DefaultPageSettings.Landscape = False
                 ' The hard margins are read after paper and orientation are fixed, so they belong
                 ' to the page that will actually be printed. InMM converts them to the millimetre
@@ -347,7 +347,7 @@ Public Class DruckJahresbericht
 
             ' Druck vorbereiten
             Druckjob.PrinterSettings.Copies = 1
-            Druckjob.DefaultPageSettings.PaperSize.RawKind = 9
+            Druckjob.DefaultPageSettings.PaperSize.RawKind = PaperKind.A4
             Druckjob.DefaultPageSettings.Landscape = False
 
             ' »Vorschau«-Fenster anzeigen
