@@ -110,7 +110,6 @@ Public Class DruckJahresbericht
                 .checkInfoOption.Visible = False
                 .ConfigureButtons("OK", "", "")
                 .ShowDialog()
-                Dim TempFehler As InfoRueckgabe = .UserReturns
             End With
         End If
 
@@ -276,7 +275,6 @@ Public Class DruckJahresbericht
                     .checkInfoOption.Visible = False
                     .ConfigureButtons("OK", "", "")
                     .ShowDialog()
-                    Dim TempFehler As InfoRueckgabe = .UserReturns
 
                 End With
 
