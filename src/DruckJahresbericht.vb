@@ -466,21 +466,21 @@ Public Class DruckJahresbericht
                 '
 
                 ' Alle Einträge zusammenrechnen
-                For Each rgb As BerichtElement In BerichtListe
+                For Each Eintrag As BerichtElement In BerichtListe
 
                     ' Each BerichtElement holds 0 or 1 in most counters, so summing over all files
                     ' gives the yearly counts. StrafOrdnungsgeld and Gebuehren add real amounts.
                     With UeberTemp
-                        .Zivil += rgb.Zivil
-                        .ZivilBeideErschienen += rgb.ZivilBeideErschienen
-                        .ZivilVergleich += rgb.ZivilVergleich
-                        .ZivilEineErschienen += rgb.ZivilEineErschienen
-                        .ZivilNichtDurchgefuehrt += rgb.ZivilNichtDurchgefuehrt
-                        .Straf += rgb.Straf
-                        .StrafBeideErschienen += rgb.StrafBeideErschienen
-                        .StrafVergleich += rgb.StrafVergleich
-                        .StrafOrdnungsgeld += rgb.StrafOrdnungsgeld
-                        .Gebuehren += rgb.Gebuehren
+                        .Zivil += Eintrag.Zivil
+                        .ZivilBeideErschienen += Eintrag.ZivilBeideErschienen
+                        .ZivilVergleich += Eintrag.ZivilVergleich
+                        .ZivilEineErschienen += Eintrag.ZivilEineErschienen
+                        .ZivilNichtDurchgefuehrt += Eintrag.ZivilNichtDurchgefuehrt
+                        .Straf += Eintrag.Straf
+                        .StrafBeideErschienen += Eintrag.StrafBeideErschienen
+                        .StrafVergleich += Eintrag.StrafVergleich
+                        .StrafOrdnungsgeld += Eintrag.StrafOrdnungsgeld
+                        .Gebuehren += Eintrag.Gebuehren
                         ' This is half of the running fee total, passed through FormatiereBetrag
                         ' and back through WandleBetragZurueck. It is overwritten on every pass,
                         ' so only the value after the last element is printed. With an empty list
@@ -1005,10 +1005,10 @@ Public Class DruckJahresbericht
         '
         ' Liste füllen
         '
-        For Each rgb As BerichtElement In BerichtListe
+        For Each Eintrag As BerichtElement In BerichtListe
             ' The list shows only file names, but its order and indices match BerichtListe
             ' exactly. buttonDateiEntfernen depends on that.
-            listDateien.Items.Add(System.IO.Path.GetFileName(rgb.Pfad))
+            listDateien.Items.Add(System.IO.Path.GetFileName(Eintrag.Pfad))
         Next
 
         '
