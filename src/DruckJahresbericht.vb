@@ -1160,7 +1160,7 @@ Public Class DruckJahresbericht
         Dim TempSerialBinde As New XmlSerializer(GetType(CuFASDokument))
         Dim TempLesen As System.IO.StreamReader
         Dim TempFehler As InfoRueckgabe
-        Dim TempPasswort, TempDatei As String, NeueZeile As String = ""
+        Dim TempPasswort, TempDatei As String, ErsteZeile As String = ""
 
         '
         ' Temporäre Variable anlegen
@@ -1190,7 +1190,7 @@ Public Class DruckJahresbericht
                 ' means an empty file. An old CuFAS header is rejected. The XML declaration marks
                 ' a plain file. Anything else is treated as encrypted and triggers the password
                 ' prompt.
-                NeueZeile = TempLesen.ReadLine
+                ErsteZeile = TempLesen.ReadLine
                 TempLesen.Close()
 
             Catch
@@ -1227,7 +1227,7 @@ Public Class DruckJahresbericht
                 '  Einlesen
                 ' #################################################################################
 
-                If NeueZeile = "" Then
+                If ErsteZeile = "" Then
 
                     '
                     ' Datei ist praktisch leer (also: leere Datei geöffnet --> Fehler melden)
@@ -1248,7 +1248,7 @@ Public Class DruckJahresbericht
 
                     OeffneDatei = False
 
-                ElseIf NeueZeile.StartsWith("CuFAS-NRW-Datei") Or NeueZeile.StartsWith("CuFAS-Datei/1.1") Then
+                ElseIf ErsteZeile.StartsWith("CuFAS-NRW-Datei") Or ErsteZeile.StartsWith("CuFAS-Datei/1.1") Then
 
                     '
                     ' Richtige Datei wurde geöffnet, aber mit einem alten Programm. Fehler melden.
@@ -1269,7 +1269,7 @@ Public Class DruckJahresbericht
 
                     OeffneDatei = False
 
-                ElseIf NeueZeile.StartsWith("<?xml version=""1.0"" encoding=""utf-8""?>") Then
+                ElseIf ErsteZeile.StartsWith("<?xml version=""1.0"" encoding=""utf-8""?>") Then
 
                     '
                     ' Unbekannte, aber valide XML-Datei. ==> Fehler melden, denn es kann sein
