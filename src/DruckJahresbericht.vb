@@ -110,7 +110,6 @@ Public Class DruckJahresbericht
                 .checkInfoOption.Visible = False
                 .ConfigureButtons("OK", "", "")
                 .ShowDialog()
-                Dim TempFehler As InfoRueckgabe = .UserReturns
             End With
         End If
 
@@ -276,7 +275,6 @@ Public Class DruckJahresbericht
                     .checkInfoOption.Visible = False
                     .ConfigureButtons("OK", "", "")
                     .ShowDialog()
-                    Dim TempFehler As InfoRueckgabe = .UserReturns
 
                 End With
 
@@ -285,7 +283,7 @@ Public Class DruckJahresbericht
                 Druckjob.PrinterSettings.Copies = 1
                 ' Print and preview both force the same paper kind, portrait and one copy, so the
                 ' preview matches the printout.
-                Druckjob.DefaultPageSettings.PaperSize.RawKind = 9
+                Druckjob.DefaultPageSettings.PaperSize.RawKind = PaperKind.A4
                 Druckjob.DefaultPageSettings.Landscape = False
                 ' The hard margins are read after paper and orientation are fixed, so they belong
                 ' to the page that will actually be printed. InMM converts them to the millimetre
@@ -347,7 +345,7 @@ Public Class DruckJahresbericht
 
             ' Druck vorbereiten
             Druckjob.PrinterSettings.Copies = 1
-            Druckjob.DefaultPageSettings.PaperSize.RawKind = 9
+            Druckjob.DefaultPageSettings.PaperSize.RawKind = PaperKind.A4
             Druckjob.DefaultPageSettings.Landscape = False
 
             ' »Vorschau«-Fenster anzeigen
@@ -468,21 +466,21 @@ Public Class DruckJahresbericht
                 '
 
                 ' Alle Einträge zusammenrechnen
-                For Each rgb As BerichtElement In BerichtListe
+                For Each Eintrag As BerichtElement In BerichtListe
 
                     ' Each BerichtElement holds 0 or 1 in most counters, so summing over all files
                     ' gives the yearly counts. StrafOrdnungsgeld and Gebuehren add real amounts.
                     With UeberTemp
-                        .Zivil += rgb.Zivil
-                        .ZivilBeideErschienen += rgb.ZivilBeideErschienen
-                        .ZivilVergleich += rgb.ZivilVergleich
-                        .ZivilEineErschienen += rgb.ZivilEineErschienen
-                        .ZivilNichtDurchgefuehrt += rgb.ZivilNichtDurchgefuehrt
-                        .Straf += rgb.Straf
-                        .StrafBeideErschienen += rgb.StrafBeideErschienen
-                        .StrafVergleich += rgb.StrafVergleich
-                        .StrafOrdnungsgeld += rgb.StrafOrdnungsgeld
-                        .Gebuehren += rgb.Gebuehren
+                        .Zivil += Eintrag.Zivil
+                        .ZivilBeideErschienen += Eintrag.ZivilBeideErschienen
+                        .ZivilVergleich += Eintrag.ZivilVergleich
+                        .ZivilEineErschienen += Eintrag.ZivilEineErschienen
+                        .ZivilNichtDurchgefuehrt += Eintrag.ZivilNichtDurchgefuehrt
+                        .Straf += Eintrag.Straf
+                        .StrafBeideErschienen += Eintrag.StrafBeideErschienen
+                        .StrafVergleich += Eintrag.StrafVergleich
+                        .StrafOrdnungsgeld += Eintrag.StrafOrdnungsgeld
+                        .Gebuehren += Eintrag.Gebuehren
                         ' This is half of the running fee total, passed through FormatiereBetrag
                         ' and back through WandleBetragZurueck. It is overwritten on every pass,
                         ' so only the value after the last element is printed. With an empty list
@@ -1007,10 +1005,10 @@ Public Class DruckJahresbericht
         '
         ' Liste füllen
         '
-        For Each rgb As BerichtElement In BerichtListe
+        For Each Eintrag As BerichtElement In BerichtListe
             ' The list shows only file names, but its order and indices match BerichtListe
             ' exactly. buttonDateiEntfernen depends on that.
-            listDateien.Items.Add(System.IO.Path.GetFileName(rgb.Pfad))
+            listDateien.Items.Add(System.IO.Path.GetFileName(Eintrag.Pfad))
         Next
 
         '
@@ -1162,7 +1160,7 @@ Public Class DruckJahresbericht
         Dim TempSerialBinde As New XmlSerializer(GetType(CuFASDokument))
         Dim TempLesen As System.IO.StreamReader
         Dim TempFehler As InfoRueckgabe
-        Dim TempPasswort, TempDatei As String, NeueZeile As String = ""
+        Dim TempPasswort, TempDatei As String, ErsteZeile As String = ""
 
         '
         ' Temporäre Variable anlegen
@@ -1192,7 +1190,7 @@ Public Class DruckJahresbericht
                 ' means an empty file. An old CuFAS header is rejected. The XML declaration marks
                 ' a plain file. Anything else is treated as encrypted and triggers the password
                 ' prompt.
-                NeueZeile = TempLesen.ReadLine
+                ErsteZeile = TempLesen.ReadLine
                 TempLesen.Close()
 
             Catch
@@ -1229,7 +1227,7 @@ Public Class DruckJahresbericht
                 '  Einlesen
                 ' #################################################################################
 
-                If NeueZeile = "" Then
+                If ErsteZeile = "" Then
 
                     '
                     ' Datei ist praktisch leer (also: leere Datei geöffnet --> Fehler melden)
@@ -1250,7 +1248,7 @@ Public Class DruckJahresbericht
 
                     OeffneDatei = False
 
-                ElseIf NeueZeile.StartsWith("CuFAS-NRW-Datei") Or NeueZeile.StartsWith("CuFAS-Datei/1.1") Then
+                ElseIf ErsteZeile.StartsWith("CuFAS-NRW-Datei") Or ErsteZeile.StartsWith("CuFAS-Datei/1.1") Then
 
                     '
                     ' Richtige Datei wurde geöffnet, aber mit einem alten Programm. Fehler melden.
@@ -1271,7 +1269,7 @@ Public Class DruckJahresbericht
 
                     OeffneDatei = False
 
-                ElseIf NeueZeile.StartsWith("<?xml version=""1.0"" encoding=""utf-8""?>") Then
+                ElseIf ErsteZeile.StartsWith("<?xml version=""1.0"" encoding=""utf-8""?>") Then
 
                     '
                     ' Unbekannte, aber valide XML-Datei. ==> Fehler melden, denn es kann sein

@@ -42,12 +42,12 @@ Public Class DruckLadung
     ''' comboNachricht and comboTermine stands for LadungListe(i), NachrichtListe(i) and
     ''' TempTerminListe(i). Later code relies on these indexes matching.
     ''' </summary>
-    Private Sub DruckAntrag_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub DruckLadung_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'Variablendeklaration
 
         Dim i, r, j, k As Integer
-        Dim c As String
-        Dim ZweiterTermin As String = ""
+        Dim ArbeitsDrucker As String
+        Dim TerminDatum As String = ""
         Dim AktiveListe As New List(Of CuFASDokumentVerfahrenPerson)
         Dim AktiveListe2 As New List(Of CuFASDokumentVerfahrenPerson)
         Dim ParteiString As String = ""
@@ -62,11 +62,11 @@ Public Class DruckLadung
         If comboDrucker.Items.Count > 0 Then ' Voreingestellten Drucker auswählen
             ' The printer of the last real print (AktuellerDrucker, set in Druckjob_EndPrint) wins
             ' over the document's default.
-            If AktuellerDrucker <> "" Then c = AktuellerDrucker Else c = Druckjob.PrinterSettings.PrinterName
+            If AktuellerDrucker <> "" Then ArbeitsDrucker = AktuellerDrucker Else ArbeitsDrucker = Druckjob.PrinterSettings.PrinterName
 
             For i = 0 To comboDrucker.Items.Count - 1
-                If comboDrucker.Items(i).ToString = c Then
-                    comboDrucker.Text = c
+                If comboDrucker.Items(i).ToString = ArbeitsDrucker Then
+                    comboDrucker.Text = ArbeitsDrucker
                     Exit For
                 End If
             Next
@@ -90,15 +90,15 @@ Public Class DruckLadung
         For i = 0 To TempTerminListe.Count - 1
             ' Year 1 is the Date default, meaning no postponed date, so the original date is
             ' listed.
-            If TempTerminListe(i).VerschobenerTermin.DatumUhrzeit.Year = "1" Then
-                ZweiterTermin = Format(TempTerminListe(i).DatumUhrzeit, "dd.MM.yyyy")
+            If TempTerminListe(i).VerschobenerTermin.DatumUhrzeit.Year = 1 Then
+                TerminDatum = Format(TempTerminListe(i).DatumUhrzeit, "dd.MM.yyyy")
             Else
-                ZweiterTermin = Format(TempTerminListe(i).VerschobenerTermin.DatumUhrzeit, "dd.MM.yyyy")
+                TerminDatum = Format(TempTerminListe(i).VerschobenerTermin.DatumUhrzeit, "dd.MM.yyyy")
             End If
 
             ' Text of the form "<date> | 3. Termin", where the number is the position in
             ' TempTerminListe plus 1.
-            comboTermine.Items.Add(ZweiterTermin & " | " & i + 1 & ". Termin")
+            comboTermine.Items.Add(TerminDatum & " | " & i + 1 & ". Termin")
         Next
         ' The latest date is preselected; with no dates the index becomes -1.
         comboTermine.SelectedIndex = comboTermine.Items.Count - 1
@@ -417,12 +417,8 @@ Public Class DruckLadung
     End Sub
 
     Private Sub buttonVorschau_Click(sender As Object, e As EventArgs) Handles buttonVorschau.Click
-        Dim FehlerGefunden As Boolean
-
         ErmittleVariablen()
-        FehlerGefunden = AngabenKontrolle(True)
-
-        If FehlerGefunden Then
+        If AngabenKontrolle(True) Then
             Me.Close()
             Me.Dispose()
         Else ' Dann eben zur Druckvorschau
@@ -468,8 +464,8 @@ Public Class DruckLadung
 
     ''' <summary>
     ''' Draws one page per call and keeps its place in fields. Zaehler is the next letter block to
-    ''' print: 0 is the salutation, 1–7 the opening text, 9 the date box, 10–11 the place, 12 the
-    ''' role sentence, 13 the online note, 14 the reminder and 15 the fine note. RestText holds the
+    ''' print: 0 is the salutation, 1–7 the opening text, 8 the date box, 9–10 the place, 11 the
+    ''' role sentence, 12 the online note, 13 the reminder and 14 the fine note. RestText holds the
     ''' unprinted tail of a block and LaufendesY the running Y in millimetres. Blocks below Zaehler
     ''' are skipped, so a later page resumes where the last one stopped.
     ''' </summary>
@@ -487,11 +483,11 @@ Public Class DruckLadung
         Dim FontFett As New Font("Arial", 10, FontStyle.Bold)
         Dim FontGross As New Font("Arial", 12, FontStyle.Bold)
         Dim FontKastenText As New Font("Arial", 8, FontStyle.Bold)
-        Dim Kurzbeschreibung As KastenRueckgabe
+        Dim Kasten As KastenRueckgabe
 
         Dim TempString As String = ""
         Dim ScheinString As String = ""
-        Dim AusgabenText As Boolean = True ' Steuert, ob die Rechtsfolgenbelehrung für Beteiligte (True) oder für Zeugen und Sachverständige (False) gedruckt wird
+        Dim FuerBeteiligte As Boolean = True ' Steuert, ob die Rechtsfolgenbelehrung für Beteiligte (True) oder für Zeugen und Sachverständige (False) gedruckt wird
         Dim HoeheSchein As Single
         Dim HoeheTermin As Single
         Dim HoeheOrt As Single
@@ -510,7 +506,7 @@ Public Class DruckLadung
 
             ' Witnesses and experts get the short instructions and a different role sentence.
             If Adressat.Typ = PersonTyp.Zeuge Or Adressat.Typ = PersonTyp.Sachverstaendiger Then
-                AusgabenText = False
+                FuerBeteiligte = False
             End If
 
             ' All coordinates from here on are millimetres on an A4 portrait page.
@@ -535,8 +531,8 @@ Public Class DruckLadung
                 Adressfeld(g, Adressat, checkVermerkPZU.Checked)
                 ' The file number's bottom Y plus a 2.5 mm gap.
                 LaufendesY = DruckAktenzeichen(g, True) + 2.5
-                Kurzbeschreibung = TextKasten(g, CuFASVerfahren.Amtsdaten.Schiedsperson.Adresse.Ort & ", " & Format(Date.Now, "dd.MM.yyyy"), FontNormal, LaufendesY, 10, 10, 15, 180, Ausrichtung.RechtsUnten, Ausrichtung.LinksOben)
-                LaufendesY += Kurzbeschreibung.KastenHoehe + 1
+                Kasten = TextKasten(g, CuFASVerfahren.Amtsdaten.Schiedsperson.Adresse.Ort & ", " & Format(Date.Now, "dd.MM.yyyy"), FontNormal, LaufendesY, 10, 10, 15, 180, Ausrichtung.RechtsUnten, Ausrichtung.LinksOben)
+                LaufendesY += Kasten.KastenHoehe + 1
             Else
                 KleinerKasten(g, False, False, False, 0, 285)
                 If radioLadung.Checked Then
@@ -549,7 +545,7 @@ Public Class DruckLadung
             End If
 
             ' Belehrungstext am Seitenende zusammenstellen
-            If radioLadung.Checked And AusgabenText Then
+            If radioLadung.Checked And FuerBeteiligte Then
                 Select Case CuFASVerfahren.Verfahren.Rechtsform
                     Case CuFASDokumentVerfahrenRechtsform.Zivilrecht
                         HoeheSchein = 23.5
@@ -576,7 +572,7 @@ Public Class DruckLadung
                             ScheinString = ScheinString & vbCrLf & vbCrLf & My.Resources.ladung_belehrung_dsgvo
                         End If
                 End Select
-            ElseIf radioLadung.Checked And Not AusgabenText Then
+            ElseIf radioLadung.Checked And Not FuerBeteiligte Then
                 HoeheSchein = 7
                 ScheinString = My.Resources.ladung_belehrung_sonstige
                 If Not lblTermine1b.Visible Then
@@ -604,9 +600,9 @@ Public Class DruckLadung
                 If RestText <> "" Then TempString = RestText Else TempString = DruckFormBriefanrede(Adressat)
                 ' Both height arguments are measured from LaufendesY. The first reaches the top of
                 ' the instruction block at 249 - HoeheSchein - 3 mm, the second the 277 mm limit.
-                Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
                 ' False ends the page, and the next call comes back to this same block.
-                If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 ' The gap is added only when something was printed.
                 If TempString <> "" Then LaufendesY += 4
             End If
@@ -617,123 +613,123 @@ Public Class DruckLadung
                 ' Wiederaufnahme im Zivilverfahren
                 If Zaehler < 2 Then
                     If RestText <> "" Then TempString = RestText Else TempString = "auf Antrag von"
-                    Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
                     ' This undoes the height Zaehlen will add, so the bold text of the next block
                     ' starts on the same line, right of this label (x 80 instead of 15).
-                    LaufendesY -= Kurzbeschreibung.KastenHoehe
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    LaufendesY -= Kasten.KastenHoehe
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 If Zaehler < 3 Then
                     If RestText <> "" Then TempString = RestText Else TempString = DruckFormAufAntragVon()
-                    Kurzbeschreibung = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 80, 115, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 80, 115, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 If Zaehler < 4 Then
                     If RestText <> "" Then TempString = RestText Else TempString = "habe ich das Verfahren in der Sache"
-                    Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    LaufendesY -= Kurzbeschreibung.KastenHoehe
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    LaufendesY -= Kasten.KastenHoehe
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 If Zaehler < 5 Then
                     If RestText <> "" Then TempString = RestText Else TempString = DruckFormAgegenB(False)
-                    Kurzbeschreibung = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 80, 115, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 80, 115, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 If Zaehler < 6 Then
                     If RestText <> "" Then TempString = RestText Else TempString = "gegen"
-                    Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    LaufendesY -= Kurzbeschreibung.KastenHoehe
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    LaufendesY -= Kasten.KastenHoehe
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 If Zaehler < 7 Then
                     If RestText <> "" Then TempString = RestText Else TempString = DruckFormAgegenB(True)
-                    Kurzbeschreibung = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 80, 115, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 80, 115, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                     LaufendesY += 2
                 End If
                 If Zaehler < 8 Then
                     If RestText <> "" Then TempString = RestText Else TempString = "wieder aufgenommen und den Termin zur Verhandlung anberaumt auf"
-                    Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 LaufendesY += 3
             ElseIf lblTermine1b.Visible And CuFASVerfahren.Verfahren.Rechtsform = CuFASDokumentVerfahrenRechtsform.Strafrecht Then
                 ' Zweiter Termin im Strafverfahren
                 If Zaehler < 2 Then
                     If RestText <> "" Then TempString = RestText Else TempString = "im Verfahren"
-                    Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
                     ' Net zero advance, so the bold case text follows on this line at x 55.
-                    LaufendesY -= Kurzbeschreibung.KastenHoehe
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    LaufendesY -= Kasten.KastenHoehe
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 If Zaehler < 3 Then
                     If RestText <> "" Then TempString = RestText Else TempString = DruckFormAgegenB(False)
-                    Kurzbeschreibung = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 55, 140, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 55, 140, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 If Zaehler < 4 Then
                     If RestText <> "" Then TempString = RestText Else TempString = "gegen"
-                    Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    LaufendesY -= Kurzbeschreibung.KastenHoehe
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    LaufendesY -= Kasten.KastenHoehe
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 If Zaehler < 5 Then
                     If RestText <> "" Then TempString = RestText Else TempString = DruckFormAgegenB(True)
-                    Kurzbeschreibung = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 55, 140, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 55, 140, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                     LaufendesY += 2
                 End If
                 If Zaehler < 6 Then
                     If RestText <> "" Then TempString = RestText Else TempString = "habe ich gemäß § 39 Abs. 3 SchAG NRW einen zweiten Termin zur Schlichtungsverhandlung anberaumt auf"
-                    Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 LaufendesY += 3
                 ' This branch ends at block 5, with Zaehler then at 6. Jumping to 8 lines it up
-                ' with the other branches, so block 9 (the date box) comes next under the same
+                ' with the other branches, so block 8 (the date box) comes next under the same
                 ' numbering. A later page that resumes past the date box keeps its place.
                 If Zaehler < 8 Then Zaehler = 8
             Else
                 ' Erster Termin
                 If Zaehler < 2 Then
                     If RestText <> "" Then TempString = RestText Else TempString = "auf Antrag von"
-                    Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
                     ' Same-line layout as above, with the bold text at x 55.
-                    LaufendesY -= Kurzbeschreibung.KastenHoehe
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    LaufendesY -= Kasten.KastenHoehe
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 If Zaehler < 3 Then
                     If RestText <> "" Then TempString = RestText Else TempString = DruckFormAufAntragVon()
-                    Kurzbeschreibung = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 55, 140, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 55, 140, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 If Zaehler < 4 Then
                     If RestText <> "" Then TempString = RestText Else TempString = "habe ich in der Sache"
-                    Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    LaufendesY -= Kurzbeschreibung.KastenHoehe
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    LaufendesY -= Kasten.KastenHoehe
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 If Zaehler < 5 Then
                     If RestText <> "" Then TempString = RestText Else TempString = DruckFormAgegenB(False)
-                    Kurzbeschreibung = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 55, 140, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 55, 140, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 If Zaehler < 6 Then
                     If RestText <> "" Then TempString = RestText Else TempString = "gegen"
-                    Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    LaufendesY -= Kurzbeschreibung.KastenHoehe
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    LaufendesY -= Kasten.KastenHoehe
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 If Zaehler < 7 Then
                     If RestText <> "" Then TempString = RestText Else TempString = DruckFormAgegenB(True)
-                    Kurzbeschreibung = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 55, 140, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 55, 140, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                     LaufendesY += 2
                 End If
                 If Zaehler < 8 Then
                     If RestText <> "" Then TempString = RestText Else TempString = "ein Schlichtungsverfahren eingeleitet und den Termin zur Verhandlung anberaumt auf"
-                    Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 End If
                 LaufendesY += 3
             End If
@@ -792,8 +788,8 @@ Public Class DruckLadung
                             End If
                         End If
                     End If
-                    Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                     If TempString <> "" Then LaufendesY += 3
                 Else
                     ' Online-only hearings skip the block but still advance Zaehler, so the later
@@ -859,7 +855,7 @@ Public Class DruckLadung
                 If RestText <> "" Then
                     TempString = RestText
                 Else
-                    If radioLadung.Checked And AusgabenText Then
+                    If radioLadung.Checked And FuerBeteiligte Then
                         PersonenTyp = ""
                         If Adressat.Anrede = PersonAnrede.Firma Then
                             If Adressat.Name2 = "" Then
@@ -881,7 +877,7 @@ Public Class DruckLadung
                             End If
                         End If
                         TempString = "Sie werden hierzu als " & PersonenTyp & " geladen."
-                    ElseIf radioLadung.Checked And Not AusgabenText Then
+                    ElseIf radioLadung.Checked And Not FuerBeteiligte Then
                         TempString = "Ich bitte Sie, als " & FormulierePersonenTypen(Adressat.Typ, Adressat.Anrede, Partei.Antragspartei, False, True) & " der " & InWelcherPartei(Adressat.IDPerson).AlsText & " an der Verhandlung teilzunehmen."
                     ElseIf radioNachricht.Checked Then
                         If Adressat.Typ = PersonTyp.Dolmetscher Then
@@ -895,8 +891,8 @@ Public Class DruckLadung
                         End If
                     End If
                 End If
-                Kurzbeschreibung = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                Kasten = TextKasten(g, TempString, FontFett, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                 If TempString <> "" Then LaufendesY += 3
             End If
 
@@ -914,8 +910,8 @@ Public Class DruckLadung
                         End If
                         If AktuellerTermin.HinweisOnline <> "" Then TempString = TempString & vbCrLf & vbCrLf & AktuellerTermin.HinweisOnline
                     End If
-                    Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                     If TempString <> "" Then LaufendesY += 4
                 Else
                     ' Without an online part the block is skipped but still counted.
@@ -925,22 +921,22 @@ Public Class DruckLadung
 
             ' Hinweis auf die Rechtsfolgen aus der ersten Ladung
             If Zaehler < 14 Then
-                If lblTermine1b.Visible And radioLadung.Checked And AusgabenText Then
+                If lblTermine1b.Visible And radioLadung.Checked And FuerBeteiligte Then
                     If RestText <> "" Then
                         TempString = RestText
                     Else
                         ' A postponed date in year 1 was never set (the Date default), so the date
                         ' itself counts, otherwise its postponed date. comboTermine2 indexes match
                         ' TempTerminListe because ZweiteTerminliste copies items from index 0 on.
-                        If TempTerminListe(comboTermine2.SelectedIndex).VerschobenerTermin.DatumUhrzeit.Year = "1" Then
+                        If TempTerminListe(comboTermine2.SelectedIndex).VerschobenerTermin.DatumUhrzeit.Year = 1 Then
                             ErsterTermin = TempTerminListe(comboTermine2.SelectedIndex)
                         Else
                             ErsterTermin = TempTerminListe(comboTermine2.SelectedIndex).VerschobenerTermin
                         End If
                         TempString = "Auf die in der Ladung zum 1. Verhandlungstermin (" & Format(ErsterTermin.DatumUhrzeit, "dd.MM.yyyy") & ") ausgeführten Rechtsfolgen eines unentschuldigten Ausbleibens weise ich erneut hin."
                     End If
-                    Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                     If TempString <> "" Then LaufendesY += 4
                 End If
             End If
@@ -968,8 +964,8 @@ Public Class DruckLadung
                         Next
                         TempString = OGText & " habe ich ein Ordnungsgeld gegen Sie festgesetzt. Der entsprechende Bescheid liegt dieser Ladung bei."
                     End If
-                    Kurzbeschreibung = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
-                    If Not Zaehlen(e, Kurzbeschreibung, TempString, 277) Then Exit Sub
+                    Kasten = TextKasten(g, TempString, FontNormal, LaufendesY, 249 - HoeheSchein - 3 - LaufendesY, 277 - LaufendesY, 15, 180, Ausrichtung.LinksOben, Ausrichtung.LinksOben)
+                    If Not Zaehlen(e, Kasten, TempString, 277) Then Exit Sub
                     If TempString <> "" Then LaufendesY += 4
                 End If
             End If
@@ -1121,7 +1117,7 @@ Public Class DruckLadung
         ' With no dates, AktuellerTermin keeps its previous value, initially an empty Termin.
         If TempTerminListe.Count > 0 Then
             ' Same year-1 rule as in Load.
-            If TempTerminListe(comboTermine.SelectedIndex).VerschobenerTermin.DatumUhrzeit.Year = "1" Then
+            If TempTerminListe(comboTermine.SelectedIndex).VerschobenerTermin.DatumUhrzeit.Year = 1 Then
                 AktuellerTermin = TempTerminListe(comboTermine.SelectedIndex)
             Else
                 AktuellerTermin = TempTerminListe(comboTermine.SelectedIndex).VerschobenerTermin
