@@ -675,7 +675,7 @@ Partial Module AllgemeineFunktionen
                             ' A postponed date whose year is 1 counts as unset, so the fine takes
                             ' the original hearing date. Otherwise it takes the postponed date,
                             ' without the time of day.
-                            If .Verfahren.Termine(0).VerschobenerTermin.DatumUhrzeit.Year = "1" Then
+                            If .Verfahren.Termine(0).VerschobenerTermin.DatumUhrzeit.Year = 1 Then
                                 .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).Datum = .Verfahren.Termine(0).DatumUhrzeit.Date
                             Else
                                 .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).Datum = .Verfahren.Termine(0).VerschobenerTermin.DatumUhrzeit.Date
@@ -687,7 +687,7 @@ Partial Module AllgemeineFunktionen
                             .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).TerminID = "t0"
                             .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).Value = WandleBetragZurueck(Trim(lesStrZeile(32)))
                             .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).Grund = CuFASDokumentVerfahrenFinanzenOrdnungsgeldGrund.VorzeitigVerlassen
-                            If .Verfahren.Termine(0).VerschobenerTermin.DatumUhrzeit.Year = "1" Then
+                            If .Verfahren.Termine(0).VerschobenerTermin.DatumUhrzeit.Year = 1 Then
                                 .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).Datum = .Verfahren.Termine(0).DatumUhrzeit.Date
                             Else
                                 .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).Datum = .Verfahren.Termine(0).VerschobenerTermin.DatumUhrzeit.Date
@@ -704,7 +704,7 @@ Partial Module AllgemeineFunktionen
                                 .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).TerminID = "t1"
                                 .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).Value = WandleBetragZurueck(Trim(lesStrZeile(31)))
                                 .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).Grund = CuFASDokumentVerfahrenFinanzenOrdnungsgeldGrund.NichtErschienen
-                                If .Verfahren.Termine(1).VerschobenerTermin.DatumUhrzeit.Year = "1" Then
+                                If .Verfahren.Termine(1).VerschobenerTermin.DatumUhrzeit.Year = 1 Then
                                     .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).Datum = .Verfahren.Termine(1).DatumUhrzeit.Date
                                 Else
                                     .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).Datum = .Verfahren.Termine(1).VerschobenerTermin.DatumUhrzeit.Date
@@ -716,7 +716,7 @@ Partial Module AllgemeineFunktionen
                                 .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).TerminID = "t1"
                                 .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).Value = WandleBetragZurueck(Trim(lesStrZeile(33)))
                                 .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).Grund = CuFASDokumentVerfahrenFinanzenOrdnungsgeldGrund.VorzeitigVerlassen
-                                If .Verfahren.Termine(1).VerschobenerTermin.DatumUhrzeit.Year = "1" Then
+                                If .Verfahren.Termine(1).VerschobenerTermin.DatumUhrzeit.Year = 1 Then
                                     .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).Datum = .Verfahren.Termine(1).DatumUhrzeit.Date
                                 Else
                                     .Verfahren.Finanzen.Ordnungsgeld(.Verfahren.Finanzen.Ordnungsgeld.Count - 1).Datum = .Verfahren.Termine(1).VerschobenerTermin.DatumUhrzeit.Date
@@ -1177,7 +1177,7 @@ Partial Module AllgemeineFunktionen
                             If Not .Verfahren.Protokoll.ErsterTerminID = "" Then LetzerTermin = 1
                             ' A postponed date whose year is 1 counts as unset. The print then
                             ' takes the original hearing's date and time.
-                            If Not .Verfahren.Termine(LetzerTermin).VerschobenerTermin.DatumUhrzeit.Year = "1" Then .Formulardruck.Protokoll(.Formulardruck.Protokoll.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(LetzerTermin).VerschobenerTermin.DatumUhrzeit Else .Formulardruck.Protokoll(.Formulardruck.Protokoll.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(LetzerTermin).DatumUhrzeit
+                            If Not .Verfahren.Termine(LetzerTermin).VerschobenerTermin.DatumUhrzeit.Year = 1 Then .Formulardruck.Protokoll(.Formulardruck.Protokoll.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(LetzerTermin).VerschobenerTermin.DatumUhrzeit Else .Formulardruck.Protokoll(.Formulardruck.Protokoll.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(LetzerTermin).DatumUhrzeit
                             .Formulardruck.Protokoll(.Formulardruck.Protokoll.Count - 1).inKostenrechnung = False
                             .Formulardruck.Protokoll(.Formulardruck.Protokoll.Count - 1).inKostenrechnungID = "r0"
                             .Formulardruck.Protokoll(.Formulardruck.Protokoll.Count - 1).Seiten = 2
@@ -1207,7 +1207,7 @@ Partial Module AllgemeineFunktionen
                             ' above.
                             LetzerTermin = Nothing
                             If Not .Verfahren.Protokoll.ErsterTerminID = "" Then LetzerTermin = 1
-                            If Not .Verfahren.Termine(LetzerTermin).VerschobenerTermin.DatumUhrzeit.Year = "1" Then .Formulardruck.Protokoll(.Formulardruck.Protokoll.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(LetzerTermin).VerschobenerTermin.DatumUhrzeit Else .Formulardruck.Protokoll(.Formulardruck.Protokoll.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(LetzerTermin).DatumUhrzeit
+                            If Not .Verfahren.Termine(LetzerTermin).VerschobenerTermin.DatumUhrzeit.Year = 1 Then .Formulardruck.Protokoll(.Formulardruck.Protokoll.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(LetzerTermin).VerschobenerTermin.DatumUhrzeit Else .Formulardruck.Protokoll(.Formulardruck.Protokoll.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(LetzerTermin).DatumUhrzeit
                             .Formulardruck.Protokoll(.Formulardruck.Protokoll.Count - 1).inKostenrechnung = True
                             .Formulardruck.Protokoll(.Formulardruck.Protokoll.Count - 1).inKostenrechnungID = "r0"
                             .Formulardruck.Protokoll(.Formulardruck.Protokoll.Count - 1).Seiten = 2
@@ -1231,7 +1231,7 @@ Partial Module AllgemeineFunktionen
                             Dim LetzerTermin As Integer
                             LetzerTermin = Nothing
                             If Not .Verfahren.Protokoll.ErsterTerminID = "" Then LetzerTermin = 1
-                            If Not .Verfahren.Termine(LetzerTermin).VerschobenerTermin.DatumUhrzeit.Year = "1" Then .Formulardruck.Protokoll(.Formulardruck.Protokoll.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(LetzerTermin).VerschobenerTermin.DatumUhrzeit Else .Formulardruck.Protokoll(.Formulardruck.Protokoll.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(LetzerTermin).DatumUhrzeit
+                            If Not .Verfahren.Termine(LetzerTermin).VerschobenerTermin.DatumUhrzeit.Year = 1 Then .Formulardruck.Protokoll(.Formulardruck.Protokoll.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(LetzerTermin).VerschobenerTermin.DatumUhrzeit Else .Formulardruck.Protokoll(.Formulardruck.Protokoll.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(LetzerTermin).DatumUhrzeit
                             .Formulardruck.Protokoll(.Formulardruck.Protokoll.Count - 1).inKostenrechnung = True
                             .Formulardruck.Protokoll(.Formulardruck.Protokoll.Count - 1).inKostenrechnungID = "r0"
                             .Formulardruck.Protokoll(.Formulardruck.Protokoll.Count - 1).Seiten = 2
@@ -1250,7 +1250,7 @@ Partial Module AllgemeineFunktionen
                             Dim LetzerTermin As Integer
                             LetzerTermin = Nothing
                             If Not .Verfahren.Protokoll.ErsterTerminID = "" Then LetzerTermin = 1
-                            If Not .Verfahren.Termine(LetzerTermin).VerschobenerTermin.DatumUhrzeit.Year = "1" Then .Formulardruck.ErfolglosSuehne(.Formulardruck.ErfolglosSuehne.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(LetzerTermin).VerschobenerTermin.DatumUhrzeit Else .Formulardruck.ErfolglosSuehne(.Formulardruck.ErfolglosSuehne.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(LetzerTermin).DatumUhrzeit
+                            If Not .Verfahren.Termine(LetzerTermin).VerschobenerTermin.DatumUhrzeit.Year = 1 Then .Formulardruck.ErfolglosSuehne(.Formulardruck.ErfolglosSuehne.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(LetzerTermin).VerschobenerTermin.DatumUhrzeit Else .Formulardruck.ErfolglosSuehne(.Formulardruck.ErfolglosSuehne.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(LetzerTermin).DatumUhrzeit
                             ' Notices of unsuccessful conciliation always go to p1 and are dated
                             ' with the last hearing.
                             .Formulardruck.ErfolglosSuehne(.Formulardruck.ErfolglosSuehne.Count - 1).EmpfaengerID = "p1"
@@ -1271,7 +1271,7 @@ Partial Module AllgemeineFunktionen
                             Dim LetzerTermin As Integer
                             LetzerTermin = Nothing
                             If Not .Verfahren.Protokoll.ErsterTerminID = "" Then LetzerTermin = 1
-                            If Not .Verfahren.Termine(LetzerTermin).VerschobenerTermin.DatumUhrzeit.Year = "1" Then .Formulardruck.Kostenrechnung(.Formulardruck.Kostenrechnung.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(LetzerTermin).VerschobenerTermin.DatumUhrzeit Else .Formulardruck.Kostenrechnung(.Formulardruck.Kostenrechnung.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(LetzerTermin).DatumUhrzeit
+                            If Not .Verfahren.Termine(LetzerTermin).VerschobenerTermin.DatumUhrzeit.Year = 1 Then .Formulardruck.Kostenrechnung(.Formulardruck.Kostenrechnung.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(LetzerTermin).VerschobenerTermin.DatumUhrzeit Else .Formulardruck.Kostenrechnung(.Formulardruck.Kostenrechnung.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(LetzerTermin).DatumUhrzeit
                             .Formulardruck.Kostenrechnung(.Formulardruck.Kostenrechnung.Count - 1).inKostenrechnung = False 'Das Original liegt bei der Behörde
                             .Formulardruck.Kostenrechnung(.Formulardruck.Kostenrechnung.Count - 1).RechnungID = "r0"
                             .Formulardruck.Kostenrechnung(.Formulardruck.Kostenrechnung.Count - 1).RechnungTyp = CuFASDokumentFormulardruckKostenrechnungRechnungTyp.Urschrift
@@ -1292,7 +1292,7 @@ Partial Module AllgemeineFunktionen
                             Dim LetzerTermin As Integer
                             LetzerTermin = Nothing
                             If Not .Verfahren.Protokoll.ErsterTerminID = "" Then LetzerTermin = 1
-                            If Not .Verfahren.Termine(LetzerTermin).VerschobenerTermin.DatumUhrzeit.Year = "1" Then .Formulardruck.Kostenrechnung(.Formulardruck.Kostenrechnung.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(LetzerTermin).VerschobenerTermin.DatumUhrzeit Else .Formulardruck.Kostenrechnung(.Formulardruck.Kostenrechnung.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(LetzerTermin).DatumUhrzeit
+                            If Not .Verfahren.Termine(LetzerTermin).VerschobenerTermin.DatumUhrzeit.Year = 1 Then .Formulardruck.Kostenrechnung(.Formulardruck.Kostenrechnung.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(LetzerTermin).VerschobenerTermin.DatumUhrzeit Else .Formulardruck.Kostenrechnung(.Formulardruck.Kostenrechnung.Count - 1).DatumUhrzeitDruck = .Verfahren.Termine(LetzerTermin).DatumUhrzeit
                             .Formulardruck.Kostenrechnung(.Formulardruck.Kostenrechnung.Count - 1).inKostenrechnung = False  ' Das Exemplar liegt in den Akten des Schiedsmannes
                             .Formulardruck.Kostenrechnung(.Formulardruck.Kostenrechnung.Count - 1).RechnungID = "r0"
                             .Formulardruck.Kostenrechnung(.Formulardruck.Kostenrechnung.Count - 1).RechnungTyp = CuFASDokumentFormulardruckKostenrechnungRechnungTyp.AbschriftSchuldner
@@ -1310,7 +1310,7 @@ Partial Module AllgemeineFunktionen
                             Dim LetzerTermin As Integer
                             LetzerTermin = Nothing
                             If Not .Verfahren.Protokoll.ErsterTerminID = "" Then LetzerTermin = 1
-                            If Not .Verfahren.Termine(LetzerTermin).VerschobenerTermin.DatumUhrzeit.Year = "1" Then tmpDatum = .Verfahren.Termine(LetzerTermin).VerschobenerTermin.DatumUhrzeit Else tmpDatum = .Verfahren.Termine(LetzerTermin).DatumUhrzeit
+                            If Not .Verfahren.Termine(LetzerTermin).VerschobenerTermin.DatumUhrzeit.Year = 1 Then tmpDatum = .Verfahren.Termine(LetzerTermin).VerschobenerTermin.DatumUhrzeit Else tmpDatum = .Verfahren.Termine(LetzerTermin).DatumUhrzeit
                             ' The municipal copy is dated one month after the hearing. AddMonths
                             ' clamps to the last day of the month, so a hearing on 31.01 gives
                             ' 28.02 or 29.02.

@@ -248,7 +248,7 @@ Partial Module AllgemeineFunktionen
                             If .Name2 <> "" Then Zusatz = Zusatz + "geb. " + .Name2 + ", "
                             ' An unset Date has year 1, so a birthday left at its default is
                             ' skipped rather than printed as year 1.
-                            If .Geburtstag.Year <> "1" Then Zusatz = Zusatz + "geb. am " + CStr(.Geburtstag)
+                            If .Geburtstag.Year <> 1 Then Zusatz = Zusatz + "geb. am " + CStr(.Geburtstag)
                         End If
                         Zusatz = Trim(Zusatz)
                         ' Drops the trailing comma left when the birth name is present but the

@@ -1204,7 +1204,7 @@ Module DruckFunktionen
                 ' Year 1 is the default Date value and stands for "not set" here. A postponed term
                 ' is judged only by the address entered for the postponement; its original address
                 ' is not used.
-                If AktuellerTermin.VerschobenerTermin.DatumUhrzeit.Year <> "1" Then
+                If AktuellerTermin.VerschobenerTermin.DatumUhrzeit.Year <> 1 Then
                     ' An alternative location counts as entered as soon as any part is filled,
                     ' even the name alone. Only then are street, PLZ and Ort demanded.
                     If AktuellerTermin.VerschobenerTermin.Adresse.Name <> "" _
@@ -1360,7 +1360,7 @@ Module DruckFunktionen
                 End If
             Case FehlerTest.Verfahrensende
                 ' Year 1 means the end date was never set.
-                If CuFASVerfahren.Verfahren.DatumVerfahrensende.Year = "1" Then
+                If CuFASVerfahren.Verfahren.DatumVerfahrensende.Year = 1 Then
                     Dim Fehler As New AllgemeineFunktionen.FehlerRueckgabe
                     Fehler.Fehlertext1 = "»Verfahren beendet«"
                     Fehler.Fehlertext2 = "im Hauptfenster, Seite »Verfahren«"

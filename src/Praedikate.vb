@@ -40,7 +40,7 @@ Module Praedikate
         Dim terminDT As DateTime
         ' A DateTime that was never set has year 1. In that case there is no postponed date and
         ' the original date applies. Otherwise the postponed date wins.
-        If termin.VerschobenerTermin.DatumUhrzeit.Year = "1" Then
+        If termin.VerschobenerTermin.DatumUhrzeit.Year = 1 Then
             terminDT = termin.DatumUhrzeit
         Else
             terminDT = termin.VerschobenerTermin.DatumUhrzeit
@@ -159,12 +159,12 @@ Module Praedikate
     ''' </summary>
     Public Function SortiereTermine(ByVal x As CuFASDokumentVerfahrenTermine, ByVal y As CuFASDokumentVerfahrenTermine) As Integer
         Dim terminDTx, terminDTy As DateTime
-        If x.VerschobenerTermin.DatumUhrzeit.Year = "1" Then
+        If x.VerschobenerTermin.DatumUhrzeit.Year = 1 Then
             terminDTx = x.DatumUhrzeit
         Else
             terminDTx = x.VerschobenerTermin.DatumUhrzeit
         End If
-        If y.VerschobenerTermin.DatumUhrzeit.Year = "1" Then
+        If y.VerschobenerTermin.DatumUhrzeit.Year = 1 Then
             terminDTy = y.DatumUhrzeit
         Else
             terminDTy = y.VerschobenerTermin.DatumUhrzeit

@@ -156,7 +156,7 @@ Public Class Seite8
         For Each myTermin As CuFASDokumentVerfahrenTermine In CuFASVerfahren.Verfahren.Termine
             ' An unset DateTime has year 1, so only Termine whose VerschobenerTermin holds an
             ' actual date count as moved.
-            If Not myTermin.VerschobenerTermin.DatumUhrzeit.Year = "1" Then
+            If Not myTermin.VerschobenerTermin.DatumUhrzeit.Year = 1 Then
                 counter = counter + 1
             End If
         Next
