@@ -571,7 +571,7 @@ Partial Module AllgemeineFunktionen
     ''' <summary>
     ''' Die gesetzlichen Vertreter der Person aus ihrer Partei.
     ''' </summary>
-    Public Function HatVertreter(ByVal PersonID As String) As List(Of CuFASDokumentVerfahrenPerson)
+    Public Function ErmittleVertreter(ByVal PersonID As String) As List(Of CuFASDokumentVerfahrenPerson)
         Dim Vertreter As New List(Of CuFASDokumentVerfahrenPerson)
         For Each Person As CuFASDokumentVerfahrenPerson In InWelcherPartei(PersonID).AlsListe
             If Person.Typ = PersonTyp.GesetzlicherVertreter And Person.BezugZuPersonID = PersonID Then Vertreter.Add(Person)

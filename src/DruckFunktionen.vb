@@ -679,7 +679,7 @@ Module DruckFunktionen
             End If
             ' Representatives are gathered for every main person, so the same one can come up more
             ' than once.
-            VertreterListe.AddRange(AllgemeineFunktionen.HatVertreter(Hauptpersonen(Zaehler).IDPerson))
+            VertreterListe.AddRange(AllgemeineFunktionen.ErmittleVertreter(Hauptpersonen(Zaehler).IDPerson))
         Next
         For Zaehler = 0 To VertreterListe.Count - 1
             ' Keeps only the first occurrence of each IDPerson, so a representative of several

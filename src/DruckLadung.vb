@@ -130,7 +130,7 @@ Public Class DruckLadung
                     If .Typ = PersonTyp.Hauptperson Then
                         ' Im Zivilverfahren kommen vertretene Hauptpersonen nur auf die Nachrichtenliste
                         If CuFASVerfahren.Verfahren.Rechtsform = CuFASDokumentVerfahrenRechtsform.Zivilrecht And
-                            HatVertreter(AktiveListe(i).IDPerson).Count > 0 Then
+                            ErmittleVertreter(AktiveListe(i).IDPerson).Count > 0 Then
                             NachrichtListe.Add(AktiveListe(i))
                         Else
                             LadungListe.Add(AktiveListe(i))
@@ -163,12 +163,12 @@ Public Class DruckLadung
                         NachrichtListe.Add(AktiveListe(i)) ' Vollmachtstragende Personen bekommen die Ladung und Nachricht zugestellt
 
                         ' With BezugZuPersonID set, the authorized person acts for that one
-                        ' person. That person's entries from HatVertreter go on the notice list,
+                        ' person. That person's entries from ErmittleVertreter go on the notice list,
                         ' and in criminal cases, or civil cases without such entries, so does the
                         ' person.
                         If .BezugZuPersonID <> "" Then
                             AktiveListe2.Clear()
-                            AktiveListe2.AddRange(HatVertreter(.BezugZuPersonID)) ' Zugehörige Personen, die eventuell über den Bevollmächtigten informiert werden müssen
+                            AktiveListe2.AddRange(ErmittleVertreter(.BezugZuPersonID)) ' Zugehörige Personen, die eventuell über den Bevollmächtigten informiert werden müssen
                             If AktiveListe2.Count > 0 Then
                                 For k = 0 To AktiveListe2.Count - 1
                                     FindString = AktiveListe2(k).IDPerson
@@ -192,7 +192,7 @@ Public Class DruckLadung
                             For k = 0 To AktiveListe.Count - 1
                                 AktiveListe2.Clear()
                                 If AktiveListe(k).Typ = PersonTyp.Hauptperson Then
-                                    AktiveListe2.AddRange(HatVertreter(AktiveListe(k).IDPerson))
+                                    AktiveListe2.AddRange(ErmittleVertreter(AktiveListe(k).IDPerson))
                                     If AktiveListe2.Count > 0 Then
                                         For r = 0 To AktiveListe2.Count - 1
                                             FindString = AktiveListe2(r).IDPerson

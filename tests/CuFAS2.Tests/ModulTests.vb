@@ -27,8 +27,8 @@ Public Class ModulTests
         Assert.Equal(AllgemeineFunktionen.Partei.Antragspartei, InWelcherPartei("p1").AlsTyp)
         Assert.Equal("Gegenpartei", InWelcherPartei("p3").AlsText)
         Assert.Same(CuFASVerfahren.Verfahren.Gegenpartei, InWelcherPartei("p2").AlsListe)
-        Assert.Equal({Vertreter}, HatVertreter("p2"))
-        Assert.Empty(HatVertreter("p1"))
+        Assert.Equal({Vertreter}, ErmittleVertreter("p2"))
+        Assert.Empty(ErmittleVertreter("p1"))
         Assert.Same(Beistand, ErmittlePerson("p4"))
     End Sub
 
