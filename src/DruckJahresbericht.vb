@@ -425,7 +425,7 @@ Public Class DruckJahresbericht
             ' Einstellungen vornehmen
             ' ------------------------
             '
-            Dim UeberTemp As New BerichtElement
+            Dim Summe As New BerichtElement
             .PageUnit = GraphicsUnit.Millimeter
 
 
@@ -453,7 +453,7 @@ Public Class DruckJahresbericht
             ' Berechnung durchführen
             ' ------------------------
             '
-            Dim UeberGebuehren As Single
+            Dim GebuehrenHaelfte As Single
 
             '
             ' Nur wenn der Vordruck automatisch ausgefüllt werden soll: Auslesen der Dateien und Berechnungen durchführen
@@ -470,7 +470,7 @@ Public Class DruckJahresbericht
 
                     ' Each BerichtElement holds 0 or 1 in most counters, so summing over all files
                     ' gives the yearly counts. StrafOrdnungsgeld and Gebuehren add real amounts.
-                    With UeberTemp
+                    With Summe
                         .Zivil += Eintrag.Zivil
                         .ZivilBeideErschienen += Eintrag.ZivilBeideErschienen
                         .ZivilVergleich += Eintrag.ZivilVergleich
@@ -485,7 +485,7 @@ Public Class DruckJahresbericht
                         ' and back through WandleBetragZurueck. It is overwritten on every pass,
                         ' so only the value after the last element is printed. With an empty list
                         ' the loop never runs and both fee lines print zero.
-                        UeberGebuehren = WandleBetragZurueck(FormatiereBetrag(.Gebuehren / 2))
+                        GebuehrenHaelfte = WandleBetragZurueck(FormatiereBetrag(.Gebuehren / 2))
                     End With
 
                 Next
@@ -562,7 +562,7 @@ Public Class DruckJahresbericht
             If radioAutomatisch.Checked Then
                 ' The value sits right-aligned in a box starting 4.5 mm above the fill-in line, so
                 ' it stands on that line.
-                TextKasten(e.Graphics, CStr(UeberTemp.Zivil), FontFormularFett, _
+                TextKasten(e.Graphics, CStr(Summe.Zivil), FontFormularFett, _
                             PosY - 4.5, 10, 10, _
                             173.5, 13, Ausrichtung.RechtsUnten, Ausrichtung.LinksOben)
             End If
@@ -581,7 +581,7 @@ Public Class DruckJahresbericht
             '
             .DrawLine(Stift, 173, PosY, 187, PosY)
             If radioAutomatisch.Checked Then
-                TextKasten(e.Graphics, CStr(UeberTemp.ZivilBeideErschienen), FontFormularFett, _
+                TextKasten(e.Graphics, CStr(Summe.ZivilBeideErschienen), FontFormularFett, _
                             PosY - 4.5, 10, 10, _
                             173.5, 13, Ausrichtung.RechtsUnten, Ausrichtung.LinksOben)
             End If
@@ -599,7 +599,7 @@ Public Class DruckJahresbericht
             '
             .DrawLine(Stift, 173, PosY, 187, PosY)
             If radioAutomatisch.Checked Then
-                TextKasten(e.Graphics, CStr(UeberTemp.ZivilVergleich), FontFormularFett, _
+                TextKasten(e.Graphics, CStr(Summe.ZivilVergleich), FontFormularFett, _
                             PosY - 4.5, 10, 10, _
                             173.5, 13, Ausrichtung.RechtsUnten, Ausrichtung.LinksOben)
             End If
@@ -617,7 +617,7 @@ Public Class DruckJahresbericht
             '
             .DrawLine(Stift, 173, PosY, 187, PosY)
             If radioAutomatisch.Checked Then
-                TextKasten(e.Graphics, CStr(UeberTemp.ZivilEineErschienen), FontFormularFett, _
+                TextKasten(e.Graphics, CStr(Summe.ZivilEineErschienen), FontFormularFett, _
                             PosY - 4.5, 10, 10, _
                             173.5, 13, Ausrichtung.RechtsUnten, Ausrichtung.LinksOben)
             End If
@@ -639,7 +639,7 @@ Public Class DruckJahresbericht
             '
             .DrawLine(Stift, 173, PosY, 187, PosY)
             If radioAutomatisch.Checked Then
-                TextKasten(e.Graphics, CStr(UeberTemp.ZivilNichtDurchgefuehrt), FontFormularFett, _
+                TextKasten(e.Graphics, CStr(Summe.ZivilNichtDurchgefuehrt), FontFormularFett, _
                             PosY - 4.5, 10, 10, _
                             173.5, 13, Ausrichtung.RechtsUnten, Ausrichtung.LinksOben)
             End If
@@ -694,7 +694,7 @@ Public Class DruckJahresbericht
             '
             .DrawLine(Stift, 173, PosY, 187, PosY)
             If radioAutomatisch.Checked Then
-                TextKasten(e.Graphics, CStr(UeberTemp.Straf), FontFormularFett, _
+                TextKasten(e.Graphics, CStr(Summe.Straf), FontFormularFett, _
                             PosY - 4.5, 10, 10, _
                             173.5, 13, Ausrichtung.RechtsUnten, Ausrichtung.LinksOben)
             End If
@@ -712,7 +712,7 @@ Public Class DruckJahresbericht
             '
             .DrawLine(Stift, 173, PosY, 187, PosY)
             If radioAutomatisch.Checked Then
-                TextKasten(e.Graphics, CStr(UeberTemp.StrafBeideErschienen), FontFormularFett, _
+                TextKasten(e.Graphics, CStr(Summe.StrafBeideErschienen), FontFormularFett, _
                             PosY - 4.5, 10, 10, _
                             173.5, 13, Ausrichtung.RechtsUnten, Ausrichtung.LinksOben)
             End If
@@ -730,7 +730,7 @@ Public Class DruckJahresbericht
             '
             .DrawLine(Stift, 173, PosY, 187, PosY)
             If radioAutomatisch.Checked Then
-                TextKasten(e.Graphics, CStr(UeberTemp.StrafVergleich), FontFormularFett, _
+                TextKasten(e.Graphics, CStr(Summe.StrafVergleich), FontFormularFett, _
                             PosY - 4.5, 10, 10, _
                             173.5, 13, Ausrichtung.RechtsUnten, Ausrichtung.LinksOben)
             End If
@@ -749,7 +749,7 @@ Public Class DruckJahresbericht
             '
             .DrawLine(Stift, 173, PosY, 187, PosY)
             If radioAutomatisch.Checked Then
-                TextKasten(e.Graphics, CStr(UeberTemp.StrafOrdnungsgeld), FontFormularFett, _
+                TextKasten(e.Graphics, CStr(Summe.StrafOrdnungsgeld), FontFormularFett, _
                             PosY - 4.5, 10, 10, _
                             173.5, 13, Ausrichtung.RechtsUnten, Ausrichtung.LinksOben)
             End If
@@ -813,13 +813,13 @@ Public Class DruckJahresbericht
             ' below are drawn from 144.5 and 169.5 to sit inside them.
             .DrawLine(Stift, 169, PosY, 178, PosY)
             If radioAutomatisch.Checked Then
-                TextKasten(e.Graphics, CStr(Math.Truncate(UeberGebuehren)), FontFormularFett, _
+                TextKasten(e.Graphics, CStr(Math.Truncate(GebuehrenHaelfte)), FontFormularFett, _
                             PosY - 4.5, 10, 10, _
                             144.5, 13, Ausrichtung.RechtsUnten, Ausrichtung.LinksOben)
                 ' The municipal share is split into whole euros and a cent field. The fraction
                 ' times 100 is rounded to a whole cent count. Example: 22.5 gives Truncate 22
                 ' euros and 0.5 × 100 = 50 cents.
-                TempString = Trim(Str(Decimal.Round(CDec((UeberGebuehren - CSng(Decimal.Floor(UeberGebuehren))) * 100))))
+                TempString = Trim(Str(Decimal.Round(CDec((GebuehrenHaelfte - CSng(Decimal.Floor(GebuehrenHaelfte))) * 100))))
                 ' A single digit gets a leading zero, so 5 cents print as 05 and a whole amount
                 ' as 00 cents.
                 If TempString.Length = 1 Then TempString = "0" & TempString
@@ -848,13 +848,13 @@ Public Class DruckJahresbericht
             .DrawLine(Stift, 144, PosY, 158, PosY)
             .DrawLine(Stift, 169, PosY, 178, PosY)
             If radioAutomatisch.Checked Then
-                TextKasten(e.Graphics, CStr(Math.Truncate(UeberTemp.Gebuehren - UeberGebuehren)), FontFormularFett, _
+                TextKasten(e.Graphics, CStr(Math.Truncate(Summe.Gebuehren - GebuehrenHaelfte)), FontFormularFett, _
                             PosY - 4.5, 10, 10, _
                             144.5, 13, Ausrichtung.RechtsUnten, Ausrichtung.LinksOben)
                 ' The office's share is the total minus the municipal share, so both lines always
                 ' add up to the total. Example: a total of 45 with a municipal half of 22.5 leaves
                 ' 22.5, printed as 22 euros and 50 cents.
-                TempString = Trim(Str(Decimal.Round(CDec((UeberTemp.Gebuehren - UeberGebuehren - CSng(Decimal.Floor(UeberTemp.Gebuehren - UeberGebuehren))) * 100))))
+                TempString = Trim(Str(Decimal.Round(CDec((Summe.Gebuehren - GebuehrenHaelfte - CSng(Decimal.Floor(Summe.Gebuehren - GebuehrenHaelfte))) * 100))))
                 If TempString.Length = 1 Then TempString = "0" & TempString
                 TextKasten(e.Graphics, TempString, FontFormularFett, _
                             PosY - 4.5, 10, 10, _

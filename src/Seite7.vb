@@ -216,7 +216,7 @@ Partial Public Class Seite7
     Public Sub ErstelleListeRechnungen()
         Dim i, j As Integer
         Dim ZahlSummeSaldo As Single
-        Dim SeitenZuelage As Single = 0
+        Dim SeitenZulage As Single = 0
         Dim SeitenSoll As Single = 0
         Dim AnzahlFormulare As Integer = 0
         Dim ausstaendig As Boolean = False
@@ -286,7 +286,7 @@ Partial Public Class Seite7
                     End If
                 Next
 
-                SeitenZuelage = 0
+                SeitenZulage = 0
                 SeitenSoll = 0
 
                 ' Form pages are priced in two tiers. Pages up to proFormular2abSeite cost
@@ -294,10 +294,10 @@ Partial Public Class Seite7
                 ' threshold of 50 and 60 pages, the fee is 50 × proFormular1 + 10 × proFormular2.
                 Select Case AnzahlFormulare
                     Case <= AllgemeineFunktionen.CuFASVerfahren.Verfahren.Finanzen.proFormular2abSeite
-                        SeitenZuelage = AnzahlFormulare * _
+                        SeitenZulage = AnzahlFormulare * _
                             AllgemeineFunktionen.CuFASVerfahren.Verfahren.Finanzen.proFormular1
                     Case > AllgemeineFunktionen.CuFASVerfahren.Verfahren.Finanzen.proFormular2abSeite
-                        SeitenZuelage = AllgemeineFunktionen.CuFASVerfahren.Verfahren.Finanzen.proFormular2abSeite * _
+                        SeitenZulage = AllgemeineFunktionen.CuFASVerfahren.Verfahren.Finanzen.proFormular2abSeite * _
                             AllgemeineFunktionen.CuFASVerfahren.Verfahren.Finanzen.proFormular1 + _
                             (AnzahlFormulare - AllgemeineFunktionen.CuFASVerfahren.Verfahren.Finanzen.proFormular2abSeite) * _
                             AllgemeineFunktionen.CuFASVerfahren.Verfahren.Finanzen.proFormular2
@@ -321,7 +321,7 @@ Partial Public Class Seite7
 
                 ' Tag is overwritten with the invoice total on every refresh and is then compared
                 ' against the payments.
-                .Tag = SeitenZuelage + SeitenSoll + .Porto.Value + _
+                .Tag = SeitenZulage + SeitenSoll + .Porto.Value + _
                     .TelefonFahrt.Value + .Sonstiges.Value
 
                 ' One underpaid invoice is enough to flag the whole list. The flag is never reset
